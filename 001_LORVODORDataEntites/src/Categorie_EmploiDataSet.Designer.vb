@@ -1,0 +1,1812 @@
+Option Strict Off
+Option Explicit On
+
+'''<summary>
+'''Represents a strongly typed in-memory cache of data.
+'''</summary>
+<Global.System.Serializable(),  _
+ Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ Global.System.ComponentModel.ToolboxItem(true),  _
+ Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedDataSetSchema"),  _
+ Global.System.Xml.Serialization.XmlRootAttribute("Categorie_EmploiDataSet"),  _
+ Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.DataSet")>  _
+Public Class Categorie_EmploiDataSet
+    Inherits Global.System.Data.DataSet
+    
+    Private tableCategorie_Emploi As Categorie_EmploiDataTable
+    
+    Private _schemaSerializationMode As Global.System.Data.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Sub New()
+        MyBase.New
+        Me.BeginInit
+        Me.InitClass
+        Dim schemaChangedHandler As Global.System.ComponentModel.CollectionChangeEventHandler = AddressOf Me.SchemaChanged
+        AddHandler MyBase.Tables.CollectionChanged, schemaChangedHandler
+        AddHandler MyBase.Relations.CollectionChanged, schemaChangedHandler
+        Me.EndInit
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+        MyBase.New(info, context, false)
+        If (Me.IsBinarySerialized(info, context) = true) Then
+            Me.InitVars(false)
+            Dim schemaChangedHandler1 As Global.System.ComponentModel.CollectionChangeEventHandler = AddressOf Me.SchemaChanged
+            AddHandler Me.Tables.CollectionChanged, schemaChangedHandler1
+            AddHandler Me.Relations.CollectionChanged, schemaChangedHandler1
+            Return
+        End If
+        Dim strSchema As String = CType(info.GetValue("XmlSchema", GetType(String)),String)
+        If (Me.DetermineSchemaSerializationMode(info, context) = Global.System.Data.SchemaSerializationMode.IncludeSchema) Then
+            Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet
+            ds.ReadXmlSchema(New Global.System.Xml.XmlTextReader(New Global.System.IO.StringReader(strSchema)))
+            If (Not (ds.Tables("Categorie_Emploi")) Is Nothing) Then
+                MyBase.Tables.Add(New Categorie_EmploiDataTable(ds.Tables("Categorie_Emploi")))
+            End If
+            Me.DataSetName = ds.DataSetName
+            Me.Prefix = ds.Prefix
+            Me.Namespace = ds.Namespace
+            Me.Locale = ds.Locale
+            Me.CaseSensitive = ds.CaseSensitive
+            Me.EnforceConstraints = ds.EnforceConstraints
+            Me.Merge(ds, false, Global.System.Data.MissingSchemaAction.Add)
+            Me.InitVars
+        Else
+            Me.ReadXmlSchema(New Global.System.Xml.XmlTextReader(New Global.System.IO.StringReader(strSchema)))
+        End If
+        Me.GetSerializationData(info, context)
+        Dim schemaChangedHandler As Global.System.ComponentModel.CollectionChangeEventHandler = AddressOf Me.SchemaChanged
+        AddHandler MyBase.Tables.CollectionChanged, schemaChangedHandler
+        AddHandler Me.Relations.CollectionChanged, schemaChangedHandler
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property Categorie_Emploi() As Categorie_EmploiDataTable
+        Get
+            Return Me.tableCategorie_Emploi
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.BrowsableAttribute(true),  _
+     Global.System.ComponentModel.DesignerSerializationVisibilityAttribute(Global.System.ComponentModel.DesignerSerializationVisibility.Visible)>  _
+    Public Overrides Property SchemaSerializationMode() As Global.System.Data.SchemaSerializationMode
+        Get
+            Return Me._schemaSerializationMode
+        End Get
+        Set
+            Me._schemaSerializationMode = value
+        End Set
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.DesignerSerializationVisibilityAttribute(Global.System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
+    Public Shadows ReadOnly Property Tables() As Global.System.Data.DataTableCollection
+        Get
+            Return MyBase.Tables
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.DesignerSerializationVisibilityAttribute(Global.System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
+    Public Shadows ReadOnly Property Relations() As Global.System.Data.DataRelationCollection
+        Get
+            Return MyBase.Relations
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Overrides Sub InitializeDerivedDataSet()
+        Me.BeginInit
+        Me.InitClass
+        Me.EndInit
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Overrides Function Clone() As Global.System.Data.DataSet
+        Dim cln As Categorie_EmploiDataSet = CType(MyBase.Clone,Categorie_EmploiDataSet)
+        cln.InitVars
+        cln.SchemaSerializationMode = Me.SchemaSerializationMode
+        Return cln
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Overrides Function ShouldSerializeTables() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Overrides Function ShouldSerializeRelations() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Overrides Sub ReadXmlSerializable(ByVal reader As Global.System.Xml.XmlReader)
+        If (Me.DetermineSchemaSerializationMode(reader) = Global.System.Data.SchemaSerializationMode.IncludeSchema) Then
+            Me.Reset
+            Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet
+            ds.ReadXml(reader)
+            If (Not (ds.Tables("Categorie_Emploi")) Is Nothing) Then
+                MyBase.Tables.Add(New Categorie_EmploiDataTable(ds.Tables("Categorie_Emploi")))
+            End If
+            Me.DataSetName = ds.DataSetName
+            Me.Prefix = ds.Prefix
+            Me.Namespace = ds.Namespace
+            Me.Locale = ds.Locale
+            Me.CaseSensitive = ds.CaseSensitive
+            Me.EnforceConstraints = ds.EnforceConstraints
+            Me.Merge(ds, false, Global.System.Data.MissingSchemaAction.Add)
+            Me.InitVars
+        Else
+            Me.ReadXml(reader)
+            Me.InitVars
+        End If
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Overrides Function GetSchemaSerializable() As Global.System.Xml.Schema.XmlSchema
+        Dim stream As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream
+        Me.WriteXmlSchema(New Global.System.Xml.XmlTextWriter(stream, Nothing))
+        stream.Position = 0
+        Return Global.System.Xml.Schema.XmlSchema.Read(New Global.System.Xml.XmlTextReader(stream), Nothing)
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Friend Overloads Sub InitVars()
+        Me.InitVars(true)
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Friend Overloads Sub InitVars(ByVal initTable As Boolean)
+        Me.tableCategorie_Emploi = CType(MyBase.Tables("Categorie_Emploi"),Categorie_EmploiDataTable)
+        If (initTable = true) Then
+            If (Not (Me.tableCategorie_Emploi) Is Nothing) Then
+                Me.tableCategorie_Emploi.InitVars
+            End If
+        End If
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Sub InitClass()
+        Me.DataSetName = "Categorie_EmploiDataSet"
+        Me.Prefix = ""
+        Me.Namespace = "http://tempuri.org/Categorie_EmploiDataSet.xsd"
+        Me.EnforceConstraints = true
+        Me.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
+        Me.tableCategorie_Emploi = New Categorie_EmploiDataTable
+        MyBase.Tables.Add(Me.tableCategorie_Emploi)
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function ShouldSerializeCategorie_Emploi() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Sub SchemaChanged(ByVal sender As Object, ByVal e As Global.System.ComponentModel.CollectionChangeEventArgs)
+        If (e.Action = Global.System.ComponentModel.CollectionChangeAction.Remove) Then
+            Me.InitVars
+        End If
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Shared Function GetTypedDataSetSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
+        Dim ds As Categorie_EmploiDataSet = New Categorie_EmploiDataSet
+        Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType
+        Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence
+        Dim any As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny
+        any.Namespace = ds.Namespace
+        sequence.Items.Add(any)
+        type.Particle = sequence
+        Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
+        If xs.Contains(dsSchema.TargetNamespace) Then
+            Dim s1 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream
+            Dim s2 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream
+            Try 
+                Dim schema As Global.System.Xml.Schema.XmlSchema = Nothing
+                dsSchema.Write(s1)
+                Dim schemas As Global.System.Collections.IEnumerator = xs.Schemas(dsSchema.TargetNamespace).GetEnumerator
+                Do While schemas.MoveNext
+                    schema = CType(schemas.Current,Global.System.Xml.Schema.XmlSchema)
+                    s2.SetLength(0)
+                    schema.Write(s2)
+                    If (s1.Length = s2.Length) Then
+                        s1.Position = 0
+                        s2.Position = 0
+                        
+                        Do While ((s1.Position <> s1.Length)  _
+                                    AndAlso (s1.ReadByte = s2.ReadByte))
+                            
+                            
+                        Loop
+                        If (s1.Position = s1.Length) Then
+                            Return type
+                        End If
+                    End If
+                    
+                Loop
+            Finally
+                If (Not (s1) Is Nothing) Then
+                    s1.Close
+                End If
+                If (Not (s2) Is Nothing) Then
+                    s2.Close
+                End If
+            End Try
+        End If
+        xs.Add(dsSchema)
+        Return type
+    End Function
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub Categorie_EmploiRowChangeEventHandler(ByVal sender As Object, ByVal e As Categorie_EmploiRowChangeEvent)
+    
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    <Global.System.Serializable(),  _
+     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
+    Public Class Categorie_EmploiDataTable
+        Inherits Global.System.Data.TypedTableBase(Of Categorie_EmploiRow)
+        
+        Private columncateg_empl_ID As Global.System.Data.DataColumn
+        
+        Private columnSous_dossierID As Global.System.Data.DataColumn
+        
+        Private columncateg_num As Global.System.Data.DataColumn
+        
+        Private columncateg_nom As Global.System.Data.DataColumn
+        
+        Private columncateg_taux_horaire As Global.System.Data.DataColumn
+        
+        Private columncateg_ecart_calc_dollar As Global.System.Data.DataColumn
+        
+        Private columncateg_ecart_calc_pourcen As Global.System.Data.DataColumn
+        
+        Private columncateg_nbr_versement As Global.System.Data.DataColumn
+        
+        Private columncateg_choix_mod_ind As Global.System.Data.DataColumn
+        
+        Private columncateg_resp_semb As Global.System.Data.DataColumn
+        
+        Private columncateg_taux_unique As Global.System.Data.DataColumn
+        
+        Private columncateg_meme_echelle As Global.System.Data.DataColumn
+        
+        Private columncateg_progression As Global.System.Data.DataColumn
+        
+        Private columncateg_flex_av_semb As Global.System.Data.DataColumn
+        
+        Private columncateg_justification As Global.System.Data.DataColumn
+        
+        Private columncateg_nbr_femme As Global.System.Data.DataColumn
+        
+        Private columncateg_nbr_homme As Global.System.Data.DataColumn
+        
+        Private columncateg_stereotype As Global.System.Data.DataColumn
+        
+        Private columncateg_historique As Global.System.Data.DataColumn
+        
+        Private columncateg_pourcen_effectif As Global.System.Data.DataColumn
+        
+        Private columncateg_decis_predomin As Global.System.Data.DataColumn
+        
+        Private columncateg_just_decis_predomin As Global.System.Data.DataColumn
+        
+        Private columncateg_valeur_pontg As Global.System.Data.DataColumn
+        
+        Private columngroupe_avantage_id As Global.System.Data.DataColumn
+        
+        Private columncateg_remun_flexible As Global.System.Data.DataColumn
+        
+        Private columncateg_avantage_pecun As Global.System.Data.DataColumn
+        
+        Private columncateg_ecart_autorise As Global.System.Data.DataColumn
+        
+        Private columncateg_just_ecart_autorise As Global.System.Data.DataColumn
+        
+        Private columncateg_ecart_calc_exercice As Global.System.Data.DataColumn
+        
+        Private columncateg_nbr_versement_exercice As Global.System.Data.DataColumn
+        
+        Private columncateg_taux_compar_exercice As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "Categorie_Emploi"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+            Me.InitVars
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_empl_IDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_empl_ID
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Sous_dossierIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSous_dossierID
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_numColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_num
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_nomColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_nom
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_taux_horaireColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_taux_horaire
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_ecart_calc_dollarColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_ecart_calc_dollar
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_ecart_calc_pourcenColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_ecart_calc_pourcen
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_nbr_versementColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_nbr_versement
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_choix_mod_indColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_choix_mod_ind
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_resp_sembColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_resp_semb
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_taux_uniqueColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_taux_unique
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_meme_echelleColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_meme_echelle
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_progressionColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_progression
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_flex_av_sembColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_flex_av_semb
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_justificationColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_justification
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_nbr_femmeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_nbr_femme
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_nbr_hommeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_nbr_homme
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_stereotypeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_stereotype
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_historiqueColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_historique
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_pourcen_effectifColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_pourcen_effectif
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_decis_predominColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_decis_predomin
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_just_decis_predominColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_just_decis_predomin
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_valeur_pontgColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_valeur_pontg
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property groupe_avantage_idColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columngroupe_avantage_id
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_remun_flexibleColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_remun_flexible
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_avantage_pecunColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_avantage_pecun
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_ecart_autoriseColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_ecart_autorise
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_just_ecart_autoriseColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_just_ecart_autorise
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_ecart_calc_exerciceColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_ecart_calc_exercice
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_nbr_versement_exerciceColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_nbr_versement_exercice
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property categ_taux_compar_exerciceColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncateg_taux_compar_exercice
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Browsable(false)>  _
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Default ReadOnly Property Item(ByVal index As Integer) As Categorie_EmploiRow
+            Get
+                Return CType(Me.Rows(index),Categorie_EmploiRow)
+            End Get
+        End Property
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event Categorie_EmploiRowChanging As Categorie_EmploiRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event Categorie_EmploiRowChanged As Categorie_EmploiRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event Categorie_EmploiRowDeleting As Categorie_EmploiRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event Categorie_EmploiRowDeleted As Categorie_EmploiRowChangeEventHandler
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overloads Sub AddCategorie_EmploiRow(ByVal row As Categorie_EmploiRow)
+            Me.Rows.Add(row)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overloads Function AddCategorie_EmploiRow( _
+                    ByVal Sous_dossierID As Integer,  _
+                    ByVal categ_num As Integer,  _
+                    ByVal categ_nom As String,  _
+                    ByVal categ_taux_horaire As Decimal,  _
+                    ByVal categ_ecart_calc_dollar As Decimal,  _
+                    ByVal categ_ecart_calc_pourcen As Decimal,  _
+                    ByVal categ_nbr_versement As Integer,  _
+                    ByVal categ_choix_mod_ind As Integer,  _
+                    ByVal categ_resp_semb As Boolean,  _
+                    ByVal categ_taux_unique As Boolean,  _
+                    ByVal categ_meme_echelle As Boolean,  _
+                    ByVal categ_progression As Boolean,  _
+                    ByVal categ_flex_av_semb As Boolean,  _
+                    ByVal categ_justification As String,  _
+                    ByVal categ_nbr_femme As Integer,  _
+                    ByVal categ_nbr_homme As Integer,  _
+                    ByVal categ_stereotype As String,  _
+                    ByVal categ_historique As String,  _
+                    ByVal categ_pourcen_effectif As String,  _
+                    ByVal categ_decis_predomin As String,  _
+                    ByVal categ_just_decis_predomin As String,  _
+                    ByVal categ_valeur_pontg As Integer,  _
+                    ByVal groupe_avantage_id As Integer,  _
+                    ByVal categ_remun_flexible As Decimal,  _
+                    ByVal categ_avantage_pecun As Decimal,  _
+                    ByVal categ_ecart_autorise As Decimal,  _
+                    ByVal categ_just_ecart_autorise As String,  _
+                    ByVal categ_ecart_calc_exercice As Decimal,  _
+                    ByVal categ_nbr_versement_exercice As Integer,  _
+                    ByVal categ_ecart_saisi_exercice As Decimal) As Categorie_EmploiRow
+            Dim rowCategorie_EmploiRow As Categorie_EmploiRow = CType(Me.NewRow,Categorie_EmploiRow)
+            Dim columnValuesArray() As Object = New Object() {Nothing, Sous_dossierID, categ_num, categ_nom, categ_taux_horaire, categ_ecart_calc_dollar, categ_ecart_calc_pourcen, categ_nbr_versement, categ_choix_mod_ind, categ_resp_semb, categ_taux_unique, categ_meme_echelle, categ_progression, categ_flex_av_semb, categ_justification, categ_nbr_femme, categ_nbr_homme, categ_stereotype, categ_historique, categ_pourcen_effectif, categ_decis_predomin, categ_just_decis_predomin, categ_valeur_pontg, groupe_avantage_id, categ_remun_flexible, categ_avantage_pecun, categ_ecart_autorise, categ_just_ecart_autorise, categ_ecart_calc_exercice, categ_nbr_versement_exercice, categ_ecart_saisi_exercice}
+            rowCategorie_EmploiRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowCategorie_EmploiRow)
+            Return rowCategorie_EmploiRow
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function FindBycateg_empl_ID(ByVal categ_empl_ID As Integer) As Categorie_EmploiRow
+            Return CType(Me.Rows.Find(New Object() {categ_empl_ID}),Categorie_EmploiRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As Categorie_EmploiDataTable = CType(MyBase.Clone,Categorie_EmploiDataTable)
+            cln.InitVars
+            Return cln
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New Categorie_EmploiDataTable
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub InitVars()
+            Me.columncateg_empl_ID = MyBase.Columns("categ_empl_ID")
+            Me.columnSous_dossierID = MyBase.Columns("Sous_dossierID")
+            Me.columncateg_num = MyBase.Columns("categ_num")
+            Me.columncateg_nom = MyBase.Columns("categ_nom")
+            Me.columncateg_taux_horaire = MyBase.Columns("categ_taux_horaire")
+            Me.columncateg_ecart_calc_dollar = MyBase.Columns("categ_ecart_calc_dollar")
+            Me.columncateg_ecart_calc_pourcen = MyBase.Columns("categ_ecart_calc_pourcen")
+            Me.columncateg_nbr_versement = MyBase.Columns("categ_nbr_versement")
+            Me.columncateg_choix_mod_ind = MyBase.Columns("categ_choix_mod_ind")
+            Me.columncateg_resp_semb = MyBase.Columns("categ_resp_semb")
+            Me.columncateg_taux_unique = MyBase.Columns("categ_taux_unique")
+            Me.columncateg_meme_echelle = MyBase.Columns("categ_meme_echelle")
+            Me.columncateg_progression = MyBase.Columns("categ_progression")
+            Me.columncateg_flex_av_semb = MyBase.Columns("categ_flex_av_semb")
+            Me.columncateg_justification = MyBase.Columns("categ_justification")
+            Me.columncateg_nbr_femme = MyBase.Columns("categ_nbr_femme")
+            Me.columncateg_nbr_homme = MyBase.Columns("categ_nbr_homme")
+            Me.columncateg_stereotype = MyBase.Columns("categ_stereotype")
+            Me.columncateg_historique = MyBase.Columns("categ_historique")
+            Me.columncateg_pourcen_effectif = MyBase.Columns("categ_pourcen_effectif")
+            Me.columncateg_decis_predomin = MyBase.Columns("categ_decis_predomin")
+            Me.columncateg_just_decis_predomin = MyBase.Columns("categ_just_decis_predomin")
+            Me.columncateg_valeur_pontg = MyBase.Columns("categ_valeur_pontg")
+            Me.columngroupe_avantage_id = MyBase.Columns("groupe_avantage_id")
+            Me.columncateg_remun_flexible = MyBase.Columns("categ_remun_flexible")
+            Me.columncateg_avantage_pecun = MyBase.Columns("categ_avantage_pecun")
+            Me.columncateg_ecart_autorise = MyBase.Columns("categ_ecart_autorise")
+            Me.columncateg_just_ecart_autorise = MyBase.Columns("categ_just_ecart_autorise")
+            Me.columncateg_ecart_calc_exercice = MyBase.Columns("categ_ecart_calc_exercice")
+            Me.columncateg_nbr_versement_exercice = MyBase.Columns("categ_nbr_versement_exercice")
+            Me.columncateg_taux_compar_exercice = MyBase.Columns("categ_ecart_saisi_exercice")
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitClass()
+            Me.columncateg_empl_ID = New Global.System.Data.DataColumn("categ_empl_ID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_empl_ID)
+            Me.columnSous_dossierID = New Global.System.Data.DataColumn("Sous_dossierID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSous_dossierID)
+            Me.columncateg_num = New Global.System.Data.DataColumn("categ_num", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_num)
+            Me.columncateg_nom = New Global.System.Data.DataColumn("categ_nom", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_nom)
+            Me.columncateg_taux_horaire = New Global.System.Data.DataColumn("categ_taux_horaire", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_taux_horaire)
+            Me.columncateg_ecart_calc_dollar = New Global.System.Data.DataColumn("categ_ecart_calc_dollar", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_ecart_calc_dollar)
+            Me.columncateg_ecart_calc_pourcen = New Global.System.Data.DataColumn("categ_ecart_calc_pourcen", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_ecart_calc_pourcen)
+            Me.columncateg_nbr_versement = New Global.System.Data.DataColumn("categ_nbr_versement", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_nbr_versement)
+            Me.columncateg_choix_mod_ind = New Global.System.Data.DataColumn("categ_choix_mod_ind", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_choix_mod_ind)
+            Me.columncateg_resp_semb = New Global.System.Data.DataColumn("categ_resp_semb", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_resp_semb)
+            Me.columncateg_taux_unique = New Global.System.Data.DataColumn("categ_taux_unique", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_taux_unique)
+            Me.columncateg_meme_echelle = New Global.System.Data.DataColumn("categ_meme_echelle", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_meme_echelle)
+            Me.columncateg_progression = New Global.System.Data.DataColumn("categ_progression", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_progression)
+            Me.columncateg_flex_av_semb = New Global.System.Data.DataColumn("categ_flex_av_semb", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_flex_av_semb)
+            Me.columncateg_justification = New Global.System.Data.DataColumn("categ_justification", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_justification)
+            Me.columncateg_nbr_femme = New Global.System.Data.DataColumn("categ_nbr_femme", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_nbr_femme)
+            Me.columncateg_nbr_homme = New Global.System.Data.DataColumn("categ_nbr_homme", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_nbr_homme)
+            Me.columncateg_stereotype = New Global.System.Data.DataColumn("categ_stereotype", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_stereotype)
+            Me.columncateg_historique = New Global.System.Data.DataColumn("categ_historique", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_historique)
+            Me.columncateg_pourcen_effectif = New Global.System.Data.DataColumn("categ_pourcen_effectif", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_pourcen_effectif)
+            Me.columncateg_decis_predomin = New Global.System.Data.DataColumn("categ_decis_predomin", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_decis_predomin)
+            Me.columncateg_just_decis_predomin = New Global.System.Data.DataColumn("categ_just_decis_predomin", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_just_decis_predomin)
+            Me.columncateg_valeur_pontg = New Global.System.Data.DataColumn("categ_valeur_pontg", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_valeur_pontg)
+            Me.columngroupe_avantage_id = New Global.System.Data.DataColumn("groupe_avantage_id", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columngroupe_avantage_id)
+            Me.columncateg_remun_flexible = New Global.System.Data.DataColumn("categ_remun_flexible", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_remun_flexible)
+            Me.columncateg_avantage_pecun = New Global.System.Data.DataColumn("categ_avantage_pecun", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_avantage_pecun)
+            Me.columncateg_ecart_autorise = New Global.System.Data.DataColumn("categ_ecart_autorise", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_ecart_autorise)
+            Me.columncateg_just_ecart_autorise = New Global.System.Data.DataColumn("categ_just_ecart_autorise", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_just_ecart_autorise)
+            Me.columncateg_ecart_calc_exercice = New Global.System.Data.DataColumn("categ_ecart_calc_exercice", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_ecart_calc_exercice)
+            Me.columncateg_nbr_versement_exercice = New Global.System.Data.DataColumn("categ_nbr_versement_exercice", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_nbr_versement_exercice)
+            Me.columncateg_taux_compar_exercice = New Global.System.Data.DataColumn("categ_ecart_saisi_exercice", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncateg_taux_compar_exercice)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columncateg_empl_ID}, true))
+            Me.columncateg_empl_ID.AutoIncrement = true
+            Me.columncateg_empl_ID.AutoIncrementSeed = -1
+            Me.columncateg_empl_ID.AutoIncrementStep = -1
+            Me.columncateg_empl_ID.AllowDBNull = false
+            Me.columncateg_empl_ID.Unique = true
+            Me.columnSous_dossierID.AllowDBNull = false
+            Me.columncateg_nom.AllowDBNull = false
+            Me.columncateg_nom.MaxLength = 75
+            Me.columncateg_taux_horaire.AllowDBNull = false
+            Me.columncateg_justification.MaxLength = 2147483647
+            Me.columncateg_stereotype.MaxLength = 1
+            Me.columncateg_historique.MaxLength = 1
+            Me.columncateg_pourcen_effectif.MaxLength = 1
+            Me.columncateg_decis_predomin.MaxLength = 1
+            Me.columncateg_just_decis_predomin.MaxLength = 300
+            Me.columncateg_just_ecart_autorise.MaxLength = 300
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function NewCategorie_EmploiRow() As Categorie_EmploiRow
+            Return CType(Me.NewRow,Categorie_EmploiRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New Categorie_EmploiRow(builder)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(Categorie_EmploiRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            If (Not (Me.Categorie_EmploiRowChangedEvent) Is Nothing) Then
+                RaiseEvent Categorie_EmploiRowChanged(Me, New Categorie_EmploiRowChangeEvent(CType(e.Row,Categorie_EmploiRow), e.Action))
+            End If
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            If (Not (Me.Categorie_EmploiRowChangingEvent) Is Nothing) Then
+                RaiseEvent Categorie_EmploiRowChanging(Me, New Categorie_EmploiRowChangeEvent(CType(e.Row,Categorie_EmploiRow), e.Action))
+            End If
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            If (Not (Me.Categorie_EmploiRowDeletedEvent) Is Nothing) Then
+                RaiseEvent Categorie_EmploiRowDeleted(Me, New Categorie_EmploiRowChangeEvent(CType(e.Row,Categorie_EmploiRow), e.Action))
+            End If
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            If (Not (Me.Categorie_EmploiRowDeletingEvent) Is Nothing) Then
+                RaiseEvent Categorie_EmploiRowDeleting(Me, New Categorie_EmploiRowChangeEvent(CType(e.Row,Categorie_EmploiRow), e.Action))
+            End If
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub RemoveCategorie_EmploiRow(ByVal row As Categorie_EmploiRow)
+            Me.Rows.Remove(row)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Shared Function GetTypedTableSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
+            Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType
+            Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence
+            Dim ds As Categorie_EmploiDataSet = New Categorie_EmploiDataSet
+            Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny
+            any1.Namespace = "http://www.w3.org/2001/XMLSchema"
+            any1.MinOccurs = New Decimal(0)
+            any1.MaxOccurs = Decimal.MaxValue
+            any1.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
+            sequence.Items.Add(any1)
+            Dim any2 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny
+            any2.Namespace = "urn:schemas-microsoft-com:xml-diffgram-v1"
+            any2.MinOccurs = New Decimal(1)
+            any2.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
+            sequence.Items.Add(any2)
+            Dim attribute1 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute
+            attribute1.Name = "namespace"
+            attribute1.FixedValue = ds.Namespace
+            type.Attributes.Add(attribute1)
+            Dim attribute2 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute
+            attribute2.Name = "tableTypeName"
+            attribute2.FixedValue = "Categorie_EmploiDataTable"
+            type.Attributes.Add(attribute2)
+            type.Particle = sequence
+            Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
+            If xs.Contains(dsSchema.TargetNamespace) Then
+                Dim s1 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream
+                Dim s2 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream
+                Try 
+                    Dim schema As Global.System.Xml.Schema.XmlSchema = Nothing
+                    dsSchema.Write(s1)
+                    Dim schemas As Global.System.Collections.IEnumerator = xs.Schemas(dsSchema.TargetNamespace).GetEnumerator
+                    Do While schemas.MoveNext
+                        schema = CType(schemas.Current,Global.System.Xml.Schema.XmlSchema)
+                        s2.SetLength(0)
+                        schema.Write(s2)
+                        If (s1.Length = s2.Length) Then
+                            s1.Position = 0
+                            s2.Position = 0
+                            
+                            Do While ((s1.Position <> s1.Length)  _
+                                        AndAlso (s1.ReadByte = s2.ReadByte))
+                                
+                                
+                            Loop
+                            If (s1.Position = s1.Length) Then
+                                Return type
+                            End If
+                        End If
+                        
+                    Loop
+                Finally
+                    If (Not (s1) Is Nothing) Then
+                        s1.Close
+                    End If
+                    If (Not (s2) Is Nothing) Then
+                        s2.Close
+                    End If
+                End Try
+            End If
+            xs.Add(dsSchema)
+            Return type
+        End Function
+    End Class
+    
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Public Class Categorie_EmploiRow
+        Inherits Global.System.Data.DataRow
+        
+        Private tableCategorie_Emploi As Categorie_EmploiDataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableCategorie_Emploi = CType(Me.Table,Categorie_EmploiDataTable)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_empl_ID() As Integer
+            Get
+                Return CType(Me(Me.tableCategorie_Emploi.categ_empl_IDColumn),Integer)
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_empl_IDColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Sous_dossierID() As Integer
+            Get
+                Return CType(Me(Me.tableCategorie_Emploi.Sous_dossierIDColumn),Integer)
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.Sous_dossierIDColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_num() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_numColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_num' dans la table 'Categorie_Emploi' est DBNu"& _ 
+                            "ll.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_numColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_nom() As String
+            Get
+                Return CType(Me(Me.tableCategorie_Emploi.categ_nomColumn),String)
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_nomColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_taux_horaire() As Decimal
+            Get
+                Return CType(Me(Me.tableCategorie_Emploi.categ_taux_horaireColumn),Decimal)
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_taux_horaireColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_ecart_calc_dollar() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_ecart_calc_dollarColumn),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_ecart_calc_dollar' dans la table 'Categorie_E"& _ 
+                            "mploi' est DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_ecart_calc_dollarColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_ecart_calc_pourcen() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_ecart_calc_pourcenColumn),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_ecart_calc_pourcen' dans la table 'Categorie_"& _ 
+                            "Emploi' est DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_ecart_calc_pourcenColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_nbr_versement() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_nbr_versementColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_nbr_versement' dans la table 'Categorie_Emploi"& _ 
+                            "' est DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_nbr_versementColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_choix_mod_ind() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_choix_mod_indColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_choix_mod_ind' dans la table 'Categorie_Emploi'"& _ 
+                            " est DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_choix_mod_indColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_resp_semb() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_resp_sembColumn),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_resp_semb' dans la table 'Categorie_Emploi' e"& _ 
+                            "st DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_resp_sembColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_taux_unique() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_taux_uniqueColumn),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_taux_unique' dans la table 'Categorie_Emploi' "& _ 
+                            "est DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_taux_uniqueColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_meme_echelle() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_meme_echelleColumn),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_meme_echelle' dans la table 'Categorie_Emploi' "& _ 
+                            "est DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_meme_echelleColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_progression() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_progressionColumn),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_progression' dans la table 'Categorie_Emploi' "& _ 
+                            "est DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_progressionColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_flex_av_semb() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_flex_av_sembColumn),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_flex_av_semb' dans la table 'Categorie_Emploi' "& _ 
+                            "est DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_flex_av_sembColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_justification() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_justificationColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_justification' dans la table 'Categorie_Emploi"& _ 
+                            "' est DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_justificationColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_nbr_femme() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_nbr_femmeColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_nbr_femme' dans la table 'Categorie_Emploi' es"& _ 
+                            "t DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_nbr_femmeColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_nbr_homme() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_nbr_hommeColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_nbr_homme' dans la table 'Categorie_Emploi' es"& _ 
+                            "t DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_nbr_hommeColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_stereotype() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_stereotypeColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_stereotype' dans la table 'Categorie_Emploi' e"& _ 
+                            "st DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_stereotypeColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_historique() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_historiqueColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_historique' dans la table 'Categorie_Emploi' e"& _ 
+                            "st DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_historiqueColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_pourcen_effectif() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_pourcen_effectifColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_pourcen_effectif' dans la table 'Categorie_Emplo"& _ 
+                            "i' est DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_pourcen_effectifColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_decis_predomin() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_decis_predominColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_decis_predomin' dans la table 'Categorie_Emploi'"& _ 
+                            " est DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_decis_predominColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_just_decis_predomin() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_just_decis_predominColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_just_decis_predomin' dans la table 'Categorie_Em"& _ 
+                            "ploi' est DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_just_decis_predominColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_valeur_pontg() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_valeur_pontgColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_valeur_pontg' dans la table 'Categorie_Emploi' "& _ 
+                            "est DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_valeur_pontgColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property groupe_avantage_id() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.groupe_avantage_idColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'groupe_avantage_id' dans la table 'Categorie_Emploi' e"& _ 
+                            "st DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.groupe_avantage_idColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_remun_flexible() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_remun_flexibleColumn),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_remun_flexible' dans la table 'Categorie_Emploi"& _ 
+                            "' est DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_remun_flexibleColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_avantage_pecun() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_avantage_pecunColumn),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_avantage_pecun' dans la table 'Categorie_Emploi'"& _ 
+                            " est DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_avantage_pecunColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_ecart_autorise() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_ecart_autoriseColumn),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_ecart_autorise' dans la table 'Categorie_Emploi'"& _ 
+                            " est DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_ecart_autoriseColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_just_ecart_autorise() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_just_ecart_autoriseColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_just_ecart_autorise' dans la table 'Categorie_Emp"& _ 
+                            "loi' est DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_just_ecart_autoriseColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_ecart_calc_exercice() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_ecart_calc_exerciceColumn),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_ecart_calc_exercice' dans la table 'Categorie_Em"& _ 
+                            "ploi' est DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_ecart_calc_exerciceColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_nbr_versement_exercice() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_nbr_versement_exerciceColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_nbr_versement_exercice' dans la table 'Categorie"& _ 
+                            "_Emploi' est DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_nbr_versement_exerciceColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property categ_ecart_saisi_exercice() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.tableCategorie_Emploi.categ_taux_compar_exerciceColumn),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'categ_ecart_saisi_exercice' dans la table 'Categorie_Em"& _ 
+                            "ploi' est DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCategorie_Emploi.categ_taux_compar_exerciceColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_numNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_numColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_numNull()
+            Me(Me.tableCategorie_Emploi.categ_numColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_ecart_calc_dollarNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_ecart_calc_dollarColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_ecart_calc_dollarNull()
+            Me(Me.tableCategorie_Emploi.categ_ecart_calc_dollarColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_ecart_calc_pourcenNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_ecart_calc_pourcenColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_ecart_calc_pourcenNull()
+            Me(Me.tableCategorie_Emploi.categ_ecart_calc_pourcenColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_nbr_versementNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_nbr_versementColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_nbr_versementNull()
+            Me(Me.tableCategorie_Emploi.categ_nbr_versementColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_choix_mod_indNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_choix_mod_indColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_choix_mod_indNull()
+            Me(Me.tableCategorie_Emploi.categ_choix_mod_indColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_resp_sembNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_resp_sembColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_resp_sembNull()
+            Me(Me.tableCategorie_Emploi.categ_resp_sembColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_taux_uniqueNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_taux_uniqueColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_taux_uniqueNull()
+            Me(Me.tableCategorie_Emploi.categ_taux_uniqueColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_meme_echelleNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_meme_echelleColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_meme_echelleNull()
+            Me(Me.tableCategorie_Emploi.categ_meme_echelleColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_progressionNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_progressionColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_progressionNull()
+            Me(Me.tableCategorie_Emploi.categ_progressionColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_flex_av_sembNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_flex_av_sembColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_flex_av_sembNull()
+            Me(Me.tableCategorie_Emploi.categ_flex_av_sembColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_justificationNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_justificationColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_justificationNull()
+            Me(Me.tableCategorie_Emploi.categ_justificationColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_nbr_femmeNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_nbr_femmeColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_nbr_femmeNull()
+            Me(Me.tableCategorie_Emploi.categ_nbr_femmeColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_nbr_hommeNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_nbr_hommeColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_nbr_hommeNull()
+            Me(Me.tableCategorie_Emploi.categ_nbr_hommeColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_stereotypeNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_stereotypeColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_stereotypeNull()
+            Me(Me.tableCategorie_Emploi.categ_stereotypeColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_historiqueNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_historiqueColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_historiqueNull()
+            Me(Me.tableCategorie_Emploi.categ_historiqueColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_pourcen_effectifNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_pourcen_effectifColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_pourcen_effectifNull()
+            Me(Me.tableCategorie_Emploi.categ_pourcen_effectifColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_decis_predominNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_decis_predominColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_decis_predominNull()
+            Me(Me.tableCategorie_Emploi.categ_decis_predominColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_just_decis_predominNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_just_decis_predominColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_just_decis_predominNull()
+            Me(Me.tableCategorie_Emploi.categ_just_decis_predominColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_valeur_pontgNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_valeur_pontgColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_valeur_pontgNull()
+            Me(Me.tableCategorie_Emploi.categ_valeur_pontgColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Isgroupe_avantage_idNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.groupe_avantage_idColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setgroupe_avantage_idNull()
+            Me(Me.tableCategorie_Emploi.groupe_avantage_idColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_remun_flexibleNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_remun_flexibleColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_remun_flexibleNull()
+            Me(Me.tableCategorie_Emploi.categ_remun_flexibleColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_avantage_pecunNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_avantage_pecunColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_avantage_pecunNull()
+            Me(Me.tableCategorie_Emploi.categ_avantage_pecunColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_ecart_autoriseNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_ecart_autoriseColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_ecart_autoriseNull()
+            Me(Me.tableCategorie_Emploi.categ_ecart_autoriseColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_just_ecart_autoriseNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_just_ecart_autoriseColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_just_ecart_autoriseNull()
+            Me(Me.tableCategorie_Emploi.categ_just_ecart_autoriseColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_ecart_calc_exerciceNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_ecart_calc_exerciceColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_ecart_calc_exerciceNull()
+            Me(Me.tableCategorie_Emploi.categ_ecart_calc_exerciceColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_nbr_versement_exerciceNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_nbr_versement_exerciceColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_nbr_versement_exerciceNull()
+            Me(Me.tableCategorie_Emploi.categ_nbr_versement_exerciceColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Iscateg_taux_compar_exerciceNull() As Boolean
+            Return Me.IsNull(Me.tableCategorie_Emploi.categ_taux_compar_exerciceColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Setcateg_taux_compar_exerciceNull()
+            Me(Me.tableCategorie_Emploi.categ_taux_compar_exerciceColumn) = Global.System.Convert.DBNull
+        End Sub
+    End Class
+    
+    '''<summary>
+    '''Row event argument class
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Class Categorie_EmploiRowChangeEvent
+        Inherits Global.System.EventArgs
+        
+        Private eventRow As Categorie_EmploiRow
+        
+        Private eventAction As Global.System.Data.DataRowAction
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New(ByVal row As Categorie_EmploiRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Row() As Categorie_EmploiRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
+End Class

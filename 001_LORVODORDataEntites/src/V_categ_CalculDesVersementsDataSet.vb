@@ -1,0 +1,2 @@
+Partial Class V_categ_CalculDesVersementsDataSet
+End Class

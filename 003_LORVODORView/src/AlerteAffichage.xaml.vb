@@ -1,0 +1,5 @@
+''' <summary>
+''' This window has no code-behind members; it is defined by its XAML alone.
+''' </summary>
+Public Class AlerteAffichage
+End Class

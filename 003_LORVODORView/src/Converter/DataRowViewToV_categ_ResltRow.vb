@@ -1,0 +1,32 @@
+Imports System.Windows.Data
+Imports System.Globalization
+
+Namespace Converter
+''' <summary>
+''' Converti un DataRow de type V_categ_ResltDataSet.V_categ_ResltRow en DataRowView
+''' </summary>
+''' <remarks></remarks>
+Public Class DataRowViewToV_categ_ResltRow
+    Implements IValueConverter
+
+    Public Function Convert(value As Object, targetType As Type, parameter As Object, culture As CultureInfo) As Object Implements IValueConverter.Convert
+        Dim retour As DataRowView = Nothing
+        If TypeOf value Is LORVODOR.Data.Entites.V_categ_ResltDataSet.V_categ_ResltRow Then
+            Dim row As LORVODOR.Data.Entites.V_categ_ResltDataSet.V_categ_ResltRow = CType(value, LORVODOR.Data.Entites.V_categ_ResltDataSet.V_categ_ResltRow)
+            ' The index in Table.Rows is reused in DefaultView. That picks the right row only
+            ' while the default view has no sort or filter and hides no deleted rows.
+            retour = row.Table.DefaultView.Item(row.Table.Rows.IndexOf(row))
+        End If
+        Return retour
+    End Function
+
+    Public Function ConvertBack(value As Object, targetType As Type, parameter As Object, culture As CultureInfo) As Object Implements IValueConverter.ConvertBack
+        Dim retour As LORVODOR.Data.Entites.V_categ_ResltDataSet.V_categ_ResltRow = Nothing
+        ' A view over another row type makes the cast throw. Other values give Nothing.
+        If TypeOf value Is DataRowView Then
+            retour = CType(CType(value, DataRowView).Row, LORVODOR.Data.Entites.V_categ_ResltDataSet.V_categ_ResltRow)
+        End If
+        Return retour
+    End Function
+End Class
+End Namespace

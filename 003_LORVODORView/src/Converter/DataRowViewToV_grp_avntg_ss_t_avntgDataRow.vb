@@ -1,0 +1,33 @@
+Imports System.Windows.Data
+Imports System.Globalization
+
+Namespace Converter
+''' <summary>
+''' Converti un DataRow de type V_grp_avntg_ss_t_avntgDataSet.V_grp_avntg_ss_t_avntgRow en DataRowView
+''' </summary>
+''' <remarks></remarks>
+Public Class DataRowViewToV_grp_avntg_ss_t_avntgDataRow
+    Implements IValueConverter
+
+    Public Function Convert(value As Object, targetType As Type, parameter As Object, culture As CultureInfo) As Object Implements IValueConverter.Convert
+        Dim retour As DataRowView = Nothing
+        If TypeOf value Is LORVODOR.Data.Entites.V_grp_avntg_ss_t_avntgDataSet.V_grp_avntg_ss_t_avntgRow Then
+            Dim row As LORVODOR.Data.Entites.V_grp_avntg_ss_t_avntgDataSet.V_grp_avntg_ss_t_avntgRow = CType(value, LORVODOR.Data.Entites.V_grp_avntg_ss_t_avntgDataSet.V_grp_avntg_ss_t_avntgRow)
+            ' The row's position in Table.Rows is used as its DefaultView position. The two line
+            ' up only while the default view is unsorted, unfiltered and hides no deleted rows.
+            retour = row.Table.DefaultView.Item(row.Table.Rows.IndexOf(row))
+        End If
+        Return retour
+    End Function
+
+    Public Function ConvertBack(value As Object, targetType As Type, parameter As Object, culture As CultureInfo) As Object Implements IValueConverter.ConvertBack
+        Dim retour As LORVODOR.Data.Entites.V_grp_avntg_ss_t_avntgDataSet.V_grp_avntg_ss_t_avntgRow = Nothing
+        ' A DataRowView whose row belongs to another table type makes the cast throw. Any other
+        ' value gives Nothing.
+        If TypeOf value Is DataRowView Then
+            retour = CType(CType(value, DataRowView).Row, LORVODOR.Data.Entites.V_grp_avntg_ss_t_avntgDataSet.V_grp_avntg_ss_t_avntgRow)
+        End If
+        Return retour
+    End Function
+End Class
+End Namespace

@@ -1,0 +1,19 @@
+Imports System.Windows
+
+''' <summary>
+''' Interaction logic for EcartRemuneration.xaml
+''' </summary>
+Partial Public Class EcartRemuneration
+    Inherits Window
+    ''' <summary>
+    ''' Process.Start passes the URL to the shell, which opens the default browser. The dialog stays
+    ''' open.
+    ''' </summary>
+    Private Sub Hyperlink1_Click(sender As Object, e As RoutedEventArgs) Handles Hyperlink1.Click
+        System.Diagnostics.Process.Start("https://www.cnesst.gouv.qc.ca/fr/demarches-formulaires/employeur/connaitre-realiser-ses-obligations-dequite/maintenir-lequite-salariale/calculer-ecarts-salariaux")
+    End Sub
+
+    Private Sub Button1_Click(sender As Object, e As RoutedEventArgs) Handles Button1.Click
+        Me.Close()
+    End Sub
+End Class

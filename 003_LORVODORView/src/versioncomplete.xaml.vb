@@ -1,0 +1,15 @@
+''' <summary>
+''' Notice dialog that links to the download page.
+''' </summary>
+Public Class VersionComplete
+
+	Private Sub Hyperlink1_Click(sender As Object, e As System.Windows.RoutedEventArgs) Handles Hyperlink1.Click
+		' Opens the link with the shell's default handler, normally the browser.
+		Process.Start("https://www.logiciels-publics.example/fr/applications-outils/telechargement#telecharger")
+	End Sub
+
+	Private Sub Button1_Click(sender As Object, e As System.Windows.RoutedEventArgs) Handles Button1.Click
+		Me.DialogResult = True
+		Me.Close()
+	End Sub
+End Class
