@@ -1,0 +1,5 @@
+Module Programme
+Sub Main()
+Console.WriteLine(GetType(Npgsql.NpgsqlConnection).Assembly.FullName)
+End Sub
+End Module
