@@ -43,6 +43,8 @@ Public Class Groupe_avantageDataSet
         
         Private columnnom_group_avantage As Global.System.Data.DataColumn
         
+        Private columnSous_dossierID As Global.System.Data.DataColumn
+        
         Public Sub New()
             MyBase.New
             Me.TableName = "Groupe_avantage"
@@ -69,6 +71,12 @@ Public Class Groupe_avantageDataSet
             End Get
         End Property
         
+        Public ReadOnly Property Sous_dossierIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSous_dossierID
+            End Get
+        End Property
+        
         Public Overrides Function Clone() As Global.System.Data.DataTable
             Dim cln As Groupe_avantageDataTable = CType(MyBase.Clone,Groupe_avantageDataTable)
             cln.InitVars
@@ -83,6 +91,7 @@ Public Class Groupe_avantageDataSet
             Me.columnGroupe_avantage_id = MyBase.Columns("Groupe_avantage_id")
             Me.columnnum_group_avantage = MyBase.Columns("num_group_avantage")
             Me.columnnom_group_avantage = MyBase.Columns("nom_group_avantage")
+            Me.columnSous_dossierID = MyBase.Columns("Sous_dossierID")
         End Sub
         
         Private Sub InitClass()
@@ -92,6 +101,8 @@ Public Class Groupe_avantageDataSet
             MyBase.Columns.Add(Me.columnnum_group_avantage)
             Me.columnnom_group_avantage = New Global.System.Data.DataColumn("nom_group_avantage", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnnom_group_avantage)
+            Me.columnSous_dossierID = New Global.System.Data.DataColumn("Sous_dossierID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSous_dossierID)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnGroupe_avantage_id}, true))
             Me.columnGroupe_avantage_id.AutoIncrement = true
             Me.columnGroupe_avantage_id.AutoIncrementSeed = -1
@@ -155,6 +166,19 @@ Public Class Groupe_avantageDataSet
             End Get
             Set
                 Me(Me.tableGroupe_avantage.nom_group_avantageColumn) = value
+            End Set
+        End Property
+        
+        Public Property Sous_dossierID() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableGroupe_avantage.Sous_dossierIDColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'Sous_dossierID' dans la table 'Groupe_avantage' est DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableGroupe_avantage.Sous_dossierIDColumn) = value
             End Set
         End Property
         

@@ -417,7 +417,7 @@ Public Class CalculIndemniteViewModel
             .DateDebutAjustement = CType(IIf(DatePremierePeriode IsNot Nothing, DatePremierePeriode.Value, Nothing), Date)
             .NombreVersement = NombreVersements
             .NombreHeureSuggere = NombreHeuresSemaine
-            .ModeCalculAjustement = CType(IIf(MainContext.SousDossier.sdoss_mode_versement = "$", EnumModeCalculAjustement.ModeDollars, EnumModeCalculAjustement.ModeJour), Data.Entites.EnumModeCalculAjustement)
+            .ModeCalculAjustement = CType(IIf(MainContext.SousDossier.sdoss_mode_versement = "$", EnumModeCalculAjustement.Prorata, EnumModeCalculAjustement.Taux_Horaire), Data.Entites.EnumModeCalculAjustement)
         End With
 
         If ResultatCalculIndemniteCourant.ParametresCalculCourant IsNot Nothing Then
@@ -530,7 +530,7 @@ Public Class CalculIndemniteViewModel
         Dim datePremierVersementApp As Date = If(DatePremierVersement IsNot Nothing, DatePremierVersement.Value, New Date())
         ' "$" maps to ModeDollars and any other value, including Nothing, to ModeJour. SousDossier
         ' must be set even when the selection checks below fail.
-        Dim modeVersementApp As EnumModeCalculAjustement = CType(IIf(MainContext.SousDossier.sdoss_mode_versement = "$", EnumModeCalculAjustement.ModeDollars, EnumModeCalculAjustement.ModeJour), Data.Entites.EnumModeCalculAjustement)
+        Dim modeVersementApp As EnumModeCalculAjustement = CType(IIf(MainContext.SousDossier.sdoss_mode_versement = "$", EnumModeCalculAjustement.Prorata, EnumModeCalculAjustement.Taux_Horaire), Data.Entites.EnumModeCalculAjustement)
         If SelectionCalculIndemnite Is Nothing Then Return False
         If ResultatCalculIndemniteCourant Is Nothing Then Return False
         If ResultatCalculIndemniteCourant.PreferencesCalcul Is Nothing Then

@@ -380,6 +380,20 @@ Public Class AssistantRecuperation
 
             dossiersDataTable.AddDossiersRow(dossier)
 
+            ' Vers l'instance du progiciel : le fichier y est attaché sur place et le dossier inscrit tel quel,
+            ' puis ses sous-dossiers reçoivent le nouvel identifiant (comme à la réinsertion depuis la copie XML).
+            If Me.FormatDestination = TypeDestination.InstanceProgiciel Then
+                Using utilitaireBD As New Utilitaires.BD
+                    utilitaireBD.AttachDB(dossier.doss_Nom_BD, Me.FichierSelection.Emplacement, False)
+                End Using
+                dossier.doss_path_dossier = IO.Path.GetDirectoryName(Me.FichierSelection.Emplacement)
+                Dim modelDossiers As New Model.Dossiers
+                modelDossiers.InsererTelQuel(dossier)
+                Dim sousDossiers As New Model.Sous_dossier(dossier.DossiersID)
+                sousDossiers.UpdateAllDossierID(New Sous_dossierCritere With {.DossierID = dossier.DossiersID})
+                etatNode.InnerText = "succès"
+                Exit Try
+            End If
 
             Dim SourceMdfFichier As String = Me.FichierSelection.Emplacement
             Dim destinationXmlDossier As String = IO.Path.Combine(Me.CheminDestination, "dossier.xml")

@@ -4,7 +4,7 @@ Namespace Base
 ''' type also serves as the key type, and a row is named by all four of its values together.
 ''' </summary>
 Public MustInherit Class Catgr_calcl_compr_Base
-Inherits LORVODOR.Model.ServiceBase(Of LORVODOR.Data.Entites.Catgr_calcl_comprDataSet,
+Inherits LORVODOR.Model.Base.ServiceBase(Of LORVODOR.Data.Entites.Catgr_calcl_comprDataSet,
                                   LORVODOR.Data.Entites.Catgr_calcl_comprDataSet.catgr_calcl_comprDataTable,
                                   LORVODOR.Data.Entites.Catgr_calcl_comprDataSet.catgr_calcl_comprRow,
                                   LORVODOR.Data.Entites.Catgr_calcl_comprCritere,

@@ -3,7 +3,7 @@ Namespace Base
 ''' Service for committee members, keyed by the integer ComiteID.
 ''' </summary>
 Public MustInherit Class Comite_Base
-Inherits LORVODOR.Model.ServiceBase(Of LORVODOR.Data.Entites.ComiteDataSet,
+Inherits LORVODOR.Model.Base.ServiceBase(Of LORVODOR.Data.Entites.ComiteDataSet,
                                   LORVODOR.Data.Entites.ComiteDataSet.ComiteDataTable,
                                   LORVODOR.Data.Entites.ComiteDataSet.ComiteRow,
                                   LORVODOR.Data.Entites.ComiteCritere,

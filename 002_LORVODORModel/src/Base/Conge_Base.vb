@@ -4,7 +4,7 @@ Namespace Base
 ''' and Delete, and Insert takes it from the caller rather than getting one back from the database.
 ''' </summary>
 Public MustInherit Class Conge_Base
-Inherits LORVODOR.Model.ServiceBase(Of LORVODOR.Data.Entites.CongeDataSet,
+Inherits LORVODOR.Model.Base.ServiceBase(Of LORVODOR.Data.Entites.CongeDataSet,
                                   LORVODOR.Data.Entites.CongeDataSet.CongeDataTable,
                                   LORVODOR.Data.Entites.CongeDataSet.CongeRow,
                                   LORVODOR.Data.Entites.CongeCritere,

@@ -5,7 +5,7 @@ Namespace Base
 ''' against existing rows.
 ''' </summary>
 Public MustInherit Class Critere_Justification_Base
-Inherits LORVODOR.Model.ServiceBase(Of LORVODOR.Data.Entites.Critere_JustificationDataSet,
+Inherits LORVODOR.Model.Base.ServiceBase(Of LORVODOR.Data.Entites.Critere_JustificationDataSet,
                                   LORVODOR.Data.Entites.Critere_JustificationDataSet.Critere_JustificationDataTable,
                                   LORVODOR.Data.Entites.Critere_JustificationDataSet.Critere_JustificationRow,
                                   LORVODOR.Data.Entites.Critere_JustificationCritere,

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports LORVODOR.BD
 Imports LORVODOR.Data.Entites
-Imports LORVODOR.Utilitaire
+Imports LORVODOR.Utilitaires
 
 Namespace Base
     ''' <summary>

@@ -9,13 +9,13 @@ Public Class Migrer
     
 #Region "Propriétés"
 
-    Private Property MigrerQuestion As Migration
+    Private Property MigrerQuestion As Data.Migration
 
 #End Region
 
 #Region "Constructeurs"
 
-    Public Sub New(ByVal migrerQuestion As Migration)
+    Public Sub New(ByVal migrerQuestion As Data.Migration)
         MyBase.New(Nothing)
         Me.MigrerQuestion = migrerQuestion
         ' No end dialog is shown when this routine completes.
@@ -23,6 +23,19 @@ Public Class Migrer
     End Sub
 
 #End Region
+
+    ''' <summary>
+    ''' When the check finds dossiers to migrate, the second program moves them and its exit code
+    ''' (0, or 1000 on failure) goes to the start-up log.
+    ''' </summary>
+    Public Overrides Sub Executer()
+        If MigrerQuestion.EstMigrationNecessaire Then
+            Using processus As Process = Process.Start(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "LORVODOR.MigrerDossiers.exe"))
+                processus.WaitForExit()
+                Trace.WriteLine(String.Format("Code de sortie de la migration : {0}", processus.ExitCode))
+            End Using
+        End If
+    End Sub
 
     Public Overrides Sub Finaliser()
 

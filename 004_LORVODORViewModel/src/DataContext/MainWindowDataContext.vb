@@ -1034,7 +1034,7 @@ Namespace DataContext
 
                         ' The query uses the loaded sub-file's ID, not the maintenance sub-file's
                         ' ID.
-                        Return modele.EstEcartSalarialPresent(New IntrantEstEcartSalarialPresent() With {.IdSousDossier = Me.SousDossierID, .CategorieEcartCalcul = EnumCategorieEcartCalcul.EcartExistant})
+                        Return modele.EstEcartSalarialPresent(New IntrantEstEcartSalarialPresent() With {.IdSousDossierMaintient = Me.SousDossierID, .CategorieEcartCalcul = EnumCategorieEcartCalcul.EcartExistant})
                     End If
                 End If
 

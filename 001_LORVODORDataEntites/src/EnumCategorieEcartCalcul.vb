@@ -1,0 +1,7 @@
+''' <summary>
+''' Catégories d'emplois retenues pour vérifier la présence d'écarts salariaux.
+''' </summary>
+Public Enum EnumCategorieEcartCalcul
+    Tous
+    EcartExistant
+End Enum

@@ -1,0 +1,7 @@
+''' <summary>
+''' Sens du déplacement vers un autre titulaire.
+''' </summary>
+Public Enum SuivantPrecedent
+    Suivant
+    Precedent
+End Enum
