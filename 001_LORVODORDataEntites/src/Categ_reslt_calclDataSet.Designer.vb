@@ -5,54 +5,32 @@ Option Explicit On
 '''Represents a strongly typed in-memory cache of data.
 '''</summary>
 Public Class Categ_reslt_calclDataSet
-    Inherits Global.System.Data.DataSet
-    
+    Inherits DataSet
+
     Private tablecateg_reslt_calcl As categ_reslt_calclDataTable
-    
+
     Public Sub New()
         MyBase.New
-        Me.BeginInit
-        Me.InitClass
-        Me.EndInit
+        Me.DataSetName = "Categ_reslt_calclDataSet"
+        Me.Namespace = "http://tempuri.org/Categ_reslt_calclDataSet.xsd"
+        Me.tablecateg_reslt_calcl = New categ_reslt_calclDataTable
+        MyBase.Tables.Add(Me.tablecateg_reslt_calcl)
     End Sub
-    
+
     Public ReadOnly Property categ_reslt_calcl() As categ_reslt_calclDataTable
         Get
             Return Me.tablecateg_reslt_calcl
         End Get
     End Property
-    
-    Private Sub InitClass()
-        Me.DataSetName = "Categ_reslt_calclDataSet"
-        Me.Prefix = ""
-        Me.Namespace = "http://tempuri.org/Categ_reslt_calclDataSet.xsd"
-        Me.EnforceConstraints = true
-        Me.tablecateg_reslt_calcl = New categ_reslt_calclDataTable
-        MyBase.Tables.Add(Me.tablecateg_reslt_calcl)
-    End Sub
-    
+
     '''<summary>
     '''Represents the strongly named DataTable class.
     '''</summary>
     Public Class categ_reslt_calclDataTable
-        Inherits Global.System.Data.TypedTableBase(Of categ_reslt_calclRow)
-        
-        Private columnsous_dossierID As Global.System.Data.DataColumn
-        
-        Private columncateg_empl_ID As Global.System.Data.DataColumn
-        
-        Private columnmethd_globl_m As Global.System.Data.DataColumn
-        
-        Private columnmethd_globl_b As Global.System.Data.DataColumn
-        
-        Private columnmethd_globl_taux_calcl As Global.System.Data.DataColumn
-        
-        Private columnmethd_indiv_paire As Global.System.Data.DataColumn
-        
-        Private columnmethd_indiv_regle_trois As Global.System.Data.DataColumn
-        
-        Private columnmethd_indiv_valr_point As Global.System.Data.DataColumn
-        
+        Inherits TypedTableBase(Of categ_reslt_calclRow)
+
+        Friend columnsous_dossierID, columncateg_empl_ID, columnmethd_globl_m, columnmethd_globl_b, columnmethd_globl_taux_calcl, columnmethd_indiv_paire, columnmethd_indiv_regle_trois, columnmethd_indiv_valr_point As DataColumn
+
         Public Sub New()
             MyBase.New
             Me.TableName = "categ_reslt_calcl"
@@ -60,65 +38,17 @@ Public Class Categ_reslt_calclDataSet
             Me.InitClass
             Me.EndInit
         End Sub
-        
-        Public ReadOnly Property sous_dossierIDColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnsous_dossierID
-            End Get
-        End Property
-        
-        Public ReadOnly Property categ_empl_IDColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columncateg_empl_ID
-            End Get
-        End Property
-        
-        Public ReadOnly Property methd_globl_mColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnmethd_globl_m
-            End Get
-        End Property
-        
-        Public ReadOnly Property methd_globl_bColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnmethd_globl_b
-            End Get
-        End Property
-        
-        Public ReadOnly Property methd_globl_taux_calclColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnmethd_globl_taux_calcl
-            End Get
-        End Property
-        
-        Public ReadOnly Property methd_indiv_paireColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnmethd_indiv_paire
-            End Get
-        End Property
-        
-        Public ReadOnly Property methd_indiv_regle_troisColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnmethd_indiv_regle_trois
-            End Get
-        End Property
-        
-        Public ReadOnly Property methd_indiv_valr_pointColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnmethd_indiv_valr_point
-            End Get
-        End Property
-        
-        Public Overrides Function Clone() As Global.System.Data.DataTable
+
+        Public Overrides Function Clone() As DataTable
             Dim cln As categ_reslt_calclDataTable = CType(MyBase.Clone,categ_reslt_calclDataTable)
             cln.InitVars
             Return cln
         End Function
-        
-        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+
+        Protected Overrides Function CreateInstance() As DataTable
             Return New categ_reslt_calclDataTable
         End Function
-        
+
         Friend Sub InitVars()
             Me.columnsous_dossierID = MyBase.Columns("sous_dossierID")
             Me.columncateg_empl_ID = MyBase.Columns("categ_empl_ID")
@@ -129,192 +59,184 @@ Public Class Categ_reslt_calclDataSet
             Me.columnmethd_indiv_regle_trois = MyBase.Columns("methd_indiv_regle_trois")
             Me.columnmethd_indiv_valr_point = MyBase.Columns("methd_indiv_valr_point")
         End Sub
-        
+
         Private Sub InitClass()
-            Me.columnsous_dossierID = New Global.System.Data.DataColumn("sous_dossierID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnsous_dossierID)
-            Me.columncateg_empl_ID = New Global.System.Data.DataColumn("categ_empl_ID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columncateg_empl_ID)
-            Me.columnmethd_globl_m = New Global.System.Data.DataColumn("methd_globl_m", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnmethd_globl_m)
-            Me.columnmethd_globl_b = New Global.System.Data.DataColumn("methd_globl_b", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnmethd_globl_b)
-            Me.columnmethd_globl_taux_calcl = New Global.System.Data.DataColumn("methd_globl_taux_calcl", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnmethd_globl_taux_calcl)
-            Me.columnmethd_indiv_paire = New Global.System.Data.DataColumn("methd_indiv_paire", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnmethd_indiv_paire)
-            Me.columnmethd_indiv_regle_trois = New Global.System.Data.DataColumn("methd_indiv_regle_trois", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnmethd_indiv_regle_trois)
-            Me.columnmethd_indiv_valr_point = New Global.System.Data.DataColumn("methd_indiv_valr_point", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnmethd_indiv_valr_point)
+            Me.columnsous_dossierID = MyBase.Columns.Add("sous_dossierID", GetType(Integer))
+            Me.columncateg_empl_ID = MyBase.Columns.Add("categ_empl_ID", GetType(Integer))
+            Me.columnmethd_globl_m = MyBase.Columns.Add("methd_globl_m", GetType(Double))
+            Me.columnmethd_globl_b = MyBase.Columns.Add("methd_globl_b", GetType(Double))
+            Me.columnmethd_globl_taux_calcl = MyBase.Columns.Add("methd_globl_taux_calcl", GetType(Double))
+            Me.columnmethd_indiv_paire = MyBase.Columns.Add("methd_indiv_paire", GetType(Double))
+            Me.columnmethd_indiv_regle_trois = MyBase.Columns.Add("methd_indiv_regle_trois", GetType(Double))
+            Me.columnmethd_indiv_valr_point = MyBase.Columns.Add("methd_indiv_valr_point", GetType(Double))
             Me.columnsous_dossierID.AllowDBNull = false
             Me.columncateg_empl_ID.AllowDBNull = false
         End Sub
-        
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
             Return New categ_reslt_calclRow(builder)
         End Function
-        
-        Protected Overrides Function GetRowType() As Global.System.Type
+
+        Protected Overrides Function GetRowType() As Type
             Return GetType(categ_reslt_calclRow)
         End Function
     End Class
-    
+
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
     Public Class categ_reslt_calclRow
-        Inherits Global.System.Data.DataRow
-        
+        Inherits DataRow
+
         Private tablecateg_reslt_calcl As categ_reslt_calclDataTable
-        
-        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+
+        Friend Sub New(ByVal rb As DataRowBuilder)
             MyBase.New(rb)
             Me.tablecateg_reslt_calcl = CType(Me.Table,categ_reslt_calclDataTable)
         End Sub
-        
+
         Public Property sous_dossierID() As Integer
             Get
-                Return CType(Me(Me.tablecateg_reslt_calcl.sous_dossierIDColumn),Integer)
+                Return CType(Me(Me.tablecateg_reslt_calcl.columnsous_dossierID),Integer)
             End Get
             Set
-                Me(Me.tablecateg_reslt_calcl.sous_dossierIDColumn) = value
+                Me(Me.tablecateg_reslt_calcl.columnsous_dossierID) = value
             End Set
         End Property
-        
+
         Public Property categ_empl_ID() As Integer
             Get
-                Return CType(Me(Me.tablecateg_reslt_calcl.categ_empl_IDColumn),Integer)
+                Return CType(Me(Me.tablecateg_reslt_calcl.columncateg_empl_ID),Integer)
             End Get
             Set
-                Me(Me.tablecateg_reslt_calcl.categ_empl_IDColumn) = value
+                Me(Me.tablecateg_reslt_calcl.columncateg_empl_ID) = value
             End Set
         End Property
-        
+
         Public Property methd_globl_m() As Double
             Get
-                Try 
-                    Return CType(Me(Me.tablecateg_reslt_calcl.methd_globl_mColumn),Double)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'methd_globl_m' dans la table 'categ_reslt_calcl' est DBNull.", e)
+                Try
+                    Return CType(Me(Me.tablecateg_reslt_calcl.columnmethd_globl_m),Double)
+                Catch e As InvalidCastException
+                    Throw New StrongTypingException("La valeur pour la colonne 'methd_globl_m' dans la table 'categ_reslt_calcl' est DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me.tablecateg_reslt_calcl.methd_globl_mColumn) = value
+                Me(Me.tablecateg_reslt_calcl.columnmethd_globl_m) = value
             End Set
         End Property
-        
+
         Public Property methd_globl_b() As Double
             Get
-                Try 
-                    Return CType(Me(Me.tablecateg_reslt_calcl.methd_globl_bColumn),Double)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'methd_globl_b' dans la table 'categ_reslt_calcl' est DBNull.", e)
+                Try
+                    Return CType(Me(Me.tablecateg_reslt_calcl.columnmethd_globl_b),Double)
+                Catch e As InvalidCastException
+                    Throw New StrongTypingException("La valeur pour la colonne 'methd_globl_b' dans la table 'categ_reslt_calcl' est DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me.tablecateg_reslt_calcl.methd_globl_bColumn) = value
+                Me(Me.tablecateg_reslt_calcl.columnmethd_globl_b) = value
             End Set
         End Property
-        
+
         Public Property methd_globl_taux_calcl() As Double
             Get
-                Try 
-                    Return CType(Me(Me.tablecateg_reslt_calcl.methd_globl_taux_calclColumn),Double)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'methd_globl_taux_calcl' dans la table 'categ_reslt_calcl' est DBNull.", e)
+                Try
+                    Return CType(Me(Me.tablecateg_reslt_calcl.columnmethd_globl_taux_calcl),Double)
+                Catch e As InvalidCastException
+                    Throw New StrongTypingException("La valeur pour la colonne 'methd_globl_taux_calcl' dans la table 'categ_reslt_calcl' est DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me.tablecateg_reslt_calcl.methd_globl_taux_calclColumn) = value
+                Me(Me.tablecateg_reslt_calcl.columnmethd_globl_taux_calcl) = value
             End Set
         End Property
-        
+
         Public Property methd_indiv_paire() As Double
             Get
-                Try 
-                    Return CType(Me(Me.tablecateg_reslt_calcl.methd_indiv_paireColumn),Double)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'methd_indiv_paire' dans la table 'categ_reslt_calcl' est DBNull.", e)
+                Try
+                    Return CType(Me(Me.tablecateg_reslt_calcl.columnmethd_indiv_paire),Double)
+                Catch e As InvalidCastException
+                    Throw New StrongTypingException("La valeur pour la colonne 'methd_indiv_paire' dans la table 'categ_reslt_calcl' est DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me.tablecateg_reslt_calcl.methd_indiv_paireColumn) = value
+                Me(Me.tablecateg_reslt_calcl.columnmethd_indiv_paire) = value
             End Set
         End Property
-        
+
         Public Property methd_indiv_regle_trois() As Double
             Get
-                Try 
-                    Return CType(Me(Me.tablecateg_reslt_calcl.methd_indiv_regle_troisColumn),Double)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'methd_indiv_regle_trois' dans la table 'categ_reslt_calcl' est DBNull.", e)
+                Try
+                    Return CType(Me(Me.tablecateg_reslt_calcl.columnmethd_indiv_regle_trois),Double)
+                Catch e As InvalidCastException
+                    Throw New StrongTypingException("La valeur pour la colonne 'methd_indiv_regle_trois' dans la table 'categ_reslt_calcl' est DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me.tablecateg_reslt_calcl.methd_indiv_regle_troisColumn) = value
+                Me(Me.tablecateg_reslt_calcl.columnmethd_indiv_regle_trois) = value
             End Set
         End Property
-        
+
         Public Property methd_indiv_valr_point() As Double
             Get
-                Try 
-                    Return CType(Me(Me.tablecateg_reslt_calcl.methd_indiv_valr_pointColumn),Double)
-                Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("La valeur pour la colonne 'methd_indiv_valr_point' dans la table 'categ_reslt_calcl' est DBNull.", e)
+                Try
+                    Return CType(Me(Me.tablecateg_reslt_calcl.columnmethd_indiv_valr_point),Double)
+                Catch e As InvalidCastException
+                    Throw New StrongTypingException("La valeur pour la colonne 'methd_indiv_valr_point' dans la table 'categ_reslt_calcl' est DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me.tablecateg_reslt_calcl.methd_indiv_valr_pointColumn) = value
+                Me(Me.tablecateg_reslt_calcl.columnmethd_indiv_valr_point) = value
             End Set
         End Property
-        
+
         Public Function Ismethd_globl_mNull() As Boolean
-            Return Me.IsNull(Me.tablecateg_reslt_calcl.methd_globl_mColumn)
+            Return Me.IsNull(Me.tablecateg_reslt_calcl.columnmethd_globl_m)
         End Function
-        
+
         Public Sub Setmethd_globl_mNull()
-            Me(Me.tablecateg_reslt_calcl.methd_globl_mColumn) = Global.System.Convert.DBNull
+            Me(Me.tablecateg_reslt_calcl.columnmethd_globl_m) = Convert.DBNull
         End Sub
-        
+
         Public Function Ismethd_globl_bNull() As Boolean
-            Return Me.IsNull(Me.tablecateg_reslt_calcl.methd_globl_bColumn)
+            Return Me.IsNull(Me.tablecateg_reslt_calcl.columnmethd_globl_b)
         End Function
-        
+
         Public Sub Setmethd_globl_bNull()
-            Me(Me.tablecateg_reslt_calcl.methd_globl_bColumn) = Global.System.Convert.DBNull
+            Me(Me.tablecateg_reslt_calcl.columnmethd_globl_b) = Convert.DBNull
         End Sub
-        
+
         Public Function Ismethd_globl_taux_calclNull() As Boolean
-            Return Me.IsNull(Me.tablecateg_reslt_calcl.methd_globl_taux_calclColumn)
+            Return Me.IsNull(Me.tablecateg_reslt_calcl.columnmethd_globl_taux_calcl)
         End Function
-        
+
         Public Sub Setmethd_globl_taux_calclNull()
-            Me(Me.tablecateg_reslt_calcl.methd_globl_taux_calclColumn) = Global.System.Convert.DBNull
+            Me(Me.tablecateg_reslt_calcl.columnmethd_globl_taux_calcl) = Convert.DBNull
         End Sub
-        
+
         Public Function Ismethd_indiv_paireNull() As Boolean
-            Return Me.IsNull(Me.tablecateg_reslt_calcl.methd_indiv_paireColumn)
+            Return Me.IsNull(Me.tablecateg_reslt_calcl.columnmethd_indiv_paire)
         End Function
-        
+
         Public Sub Setmethd_indiv_paireNull()
-            Me(Me.tablecateg_reslt_calcl.methd_indiv_paireColumn) = Global.System.Convert.DBNull
+            Me(Me.tablecateg_reslt_calcl.columnmethd_indiv_paire) = Convert.DBNull
         End Sub
-        
+
         Public Function Ismethd_indiv_regle_troisNull() As Boolean
-            Return Me.IsNull(Me.tablecateg_reslt_calcl.methd_indiv_regle_troisColumn)
+            Return Me.IsNull(Me.tablecateg_reslt_calcl.columnmethd_indiv_regle_trois)
         End Function
-        
+
         Public Sub Setmethd_indiv_regle_troisNull()
-            Me(Me.tablecateg_reslt_calcl.methd_indiv_regle_troisColumn) = Global.System.Convert.DBNull
+            Me(Me.tablecateg_reslt_calcl.columnmethd_indiv_regle_trois) = Convert.DBNull
         End Sub
-        
+
         Public Function Ismethd_indiv_valr_pointNull() As Boolean
-            Return Me.IsNull(Me.tablecateg_reslt_calcl.methd_indiv_valr_pointColumn)
+            Return Me.IsNull(Me.tablecateg_reslt_calcl.columnmethd_indiv_valr_point)
         End Function
-        
+
         Public Sub Setmethd_indiv_valr_pointNull()
-            Me(Me.tablecateg_reslt_calcl.methd_indiv_valr_pointColumn) = Global.System.Convert.DBNull
+            Me(Me.tablecateg_reslt_calcl.columnmethd_indiv_valr_point) = Convert.DBNull
         End Sub
     End Class
 End Class

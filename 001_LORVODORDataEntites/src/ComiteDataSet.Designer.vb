@@ -5,46 +5,32 @@ Option Explicit On
 '''Represents a strongly typed in-memory cache of data.
 '''</summary>
 Public Class ComiteDataSet
-    Inherits Global.System.Data.DataSet
-    
+    Inherits DataSet
+
     Private tableComite As ComiteDataTable
-    
+
     Public Sub New()
         MyBase.New
-        Me.BeginInit
-        Me.InitClass
-        Me.EndInit
+        Me.DataSetName = "ComiteDataSet"
+        Me.Namespace = "http://tempuri.org/ComiteDataSet.xsd"
+        Me.tableComite = New ComiteDataTable
+        MyBase.Tables.Add(Me.tableComite)
     End Sub
-    
+
     Public ReadOnly Property Comite() As ComiteDataTable
         Get
             Return Me.tableComite
         End Get
     End Property
-    
-    Private Sub InitClass()
-        Me.DataSetName = "ComiteDataSet"
-        Me.Prefix = ""
-        Me.Namespace = "http://tempuri.org/ComiteDataSet.xsd"
-        Me.EnforceConstraints = true
-        Me.tableComite = New ComiteDataTable
-        MyBase.Tables.Add(Me.tableComite)
-    End Sub
-    
+
     '''<summary>
     '''Represents the strongly named DataTable class.
     '''</summary>
     Public Class ComiteDataTable
-        Inherits Global.System.Data.TypedTableBase(Of ComiteRow)
-        
-        Private columnComiteID As Global.System.Data.DataColumn
-        
-        Private columnSous_dossierID As Global.System.Data.DataColumn
-        
-        Private columnComiteNomMembre As Global.System.Data.DataColumn
-        
-        Private columnComiteRepresentant As Global.System.Data.DataColumn
-        
+        Inherits TypedTableBase(Of ComiteRow)
+
+        Friend columnComiteID, columnSous_dossierID, columnComiteNomMembre, columnComiteRepresentant As DataColumn
+
         Public Sub New()
             MyBase.New
             Me.TableName = "Comite"
@@ -52,127 +38,98 @@ Public Class ComiteDataSet
             Me.InitClass
             Me.EndInit
         End Sub
-        
-        Public ReadOnly Property ComiteIDColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnComiteID
-            End Get
-        End Property
-        
-        Public ReadOnly Property Sous_dossierIDColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnSous_dossierID
-            End Get
-        End Property
-        
-        Public ReadOnly Property ComiteNomMembreColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnComiteNomMembre
-            End Get
-        End Property
-        
-        Public ReadOnly Property ComiteRepresentantColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnComiteRepresentant
-            End Get
-        End Property
-        
-        Public Overrides Function Clone() As Global.System.Data.DataTable
+
+        Public Function NewComiteRow() As ComiteRow
+            Return CType(Me.NewRow,ComiteRow)
+        End Function
+
+        Public Overrides Function Clone() As DataTable
             Dim cln As ComiteDataTable = CType(MyBase.Clone,ComiteDataTable)
             cln.InitVars
             Return cln
         End Function
-        
-        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+
+        Protected Overrides Function CreateInstance() As DataTable
             Return New ComiteDataTable
         End Function
-        
+
         Friend Sub InitVars()
             Me.columnComiteID = MyBase.Columns("ComiteID")
             Me.columnSous_dossierID = MyBase.Columns("Sous_dossierID")
             Me.columnComiteNomMembre = MyBase.Columns("ComiteNomMembre")
             Me.columnComiteRepresentant = MyBase.Columns("ComiteRepresentant")
         End Sub
-        
+
         Private Sub InitClass()
-            Me.columnComiteID = New Global.System.Data.DataColumn("ComiteID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnComiteID)
-            Me.columnSous_dossierID = New Global.System.Data.DataColumn("Sous_dossierID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnSous_dossierID)
-            Me.columnComiteNomMembre = New Global.System.Data.DataColumn("ComiteNomMembre", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnComiteNomMembre)
-            Me.columnComiteRepresentant = New Global.System.Data.DataColumn("ComiteRepresentant", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnComiteRepresentant)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnComiteID}, true))
+            Me.columnComiteID = MyBase.Columns.Add("ComiteID", GetType(Integer))
+            Me.columnSous_dossierID = MyBase.Columns.Add("Sous_dossierID", GetType(Integer))
+            Me.columnComiteNomMembre = MyBase.Columns.Add("ComiteNomMembre", GetType(String))
+            Me.columnComiteRepresentant = MyBase.Columns.Add("ComiteRepresentant", GetType(String))
+            Me.Constraints.Add(New UniqueConstraint("Constraint1", New DataColumn() {Me.columnComiteID}, true))
             Me.columnComiteID.AutoIncrement = true
             Me.columnComiteID.AutoIncrementSeed = -1
             Me.columnComiteID.AutoIncrementStep = -1
             Me.columnComiteID.AllowDBNull = false
-            Me.columnComiteID.Unique = true
             Me.columnSous_dossierID.AllowDBNull = false
             Me.columnComiteNomMembre.AllowDBNull = false
             Me.columnComiteRepresentant.AllowDBNull = false
         End Sub
-        
-        Public Function NewComiteRow() As ComiteRow
-            Return CType(Me.NewRow,ComiteRow)
-        End Function
-        
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
             Return New ComiteRow(builder)
         End Function
-        
-        Protected Overrides Function GetRowType() As Global.System.Type
+
+        Protected Overrides Function GetRowType() As Type
             Return GetType(ComiteRow)
         End Function
     End Class
-    
+
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
     Public Class ComiteRow
-        Inherits Global.System.Data.DataRow
-        
+        Inherits DataRow
+
         Private tableComite As ComiteDataTable
-        
-        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+
+        Friend Sub New(ByVal rb As DataRowBuilder)
             MyBase.New(rb)
             Me.tableComite = CType(Me.Table,ComiteDataTable)
         End Sub
-        
+
         Public Property ComiteID() As Integer
             Get
-                Return CType(Me(Me.tableComite.ComiteIDColumn),Integer)
+                Return CType(Me(Me.tableComite.columnComiteID),Integer)
             End Get
             Set
-                Me(Me.tableComite.ComiteIDColumn) = value
+                Me(Me.tableComite.columnComiteID) = value
             End Set
         End Property
-        
+
         Public Property Sous_dossierID() As Integer
             Get
-                Return CType(Me(Me.tableComite.Sous_dossierIDColumn),Integer)
+                Return CType(Me(Me.tableComite.columnSous_dossierID),Integer)
             End Get
             Set
-                Me(Me.tableComite.Sous_dossierIDColumn) = value
+                Me(Me.tableComite.columnSous_dossierID) = value
             End Set
         End Property
-        
+
         Public Property ComiteNomMembre() As String
             Get
-                Return CType(Me(Me.tableComite.ComiteNomMembreColumn),String)
+                Return CType(Me(Me.tableComite.columnComiteNomMembre),String)
             End Get
             Set
-                Me(Me.tableComite.ComiteNomMembreColumn) = value
+                Me(Me.tableComite.columnComiteNomMembre) = value
             End Set
         End Property
-        
+
         Public Property ComiteRepresentant() As String
             Get
-                Return CType(Me(Me.tableComite.ComiteRepresentantColumn),String)
+                Return CType(Me(Me.tableComite.columnComiteRepresentant),String)
             End Get
             Set
-                Me(Me.tableComite.ComiteRepresentantColumn) = value
+                Me(Me.tableComite.columnComiteRepresentant) = value
             End Set
         End Property
     End Class

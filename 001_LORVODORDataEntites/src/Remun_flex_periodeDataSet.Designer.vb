@@ -5,46 +5,32 @@ Option Explicit On
 '''Represents a strongly typed in-memory cache of data.
 '''</summary>
 Public Class Remun_flex_periodeDataSet
-    Inherits Global.System.Data.DataSet
-    
+    Inherits DataSet
+
     Private tableRemun_flex_periode As Remun_flex_periodeDataTable
-    
+
     Public Sub New()
         MyBase.New
-        Me.BeginInit
-        Me.InitClass
-        Me.EndInit
+        Me.DataSetName = "Remun_flex_periodeDataSet"
+        Me.Namespace = "http://tempuri.org/Remun_flex_periodeDataSet.xsd"
+        Me.tableRemun_flex_periode = New Remun_flex_periodeDataTable
+        MyBase.Tables.Add(Me.tableRemun_flex_periode)
     End Sub
-    
+
     Public ReadOnly Property Remun_flex_periode() As Remun_flex_periodeDataTable
         Get
             Return Me.tableRemun_flex_periode
         End Get
     End Property
-    
-    Private Sub InitClass()
-        Me.DataSetName = "Remun_flex_periodeDataSet"
-        Me.Prefix = ""
-        Me.Namespace = "http://tempuri.org/Remun_flex_periodeDataSet.xsd"
-        Me.EnforceConstraints = true
-        Me.tableRemun_flex_periode = New Remun_flex_periodeDataTable
-        MyBase.Tables.Add(Me.tableRemun_flex_periode)
-    End Sub
-    
+
     '''<summary>
     '''Represents the strongly named DataTable class.
     '''</summary>
     Public Class Remun_flex_periodeDataTable
-        Inherits Global.System.Data.TypedTableBase(Of Remun_flex_periodeRow)
-        
-        Private columnRemun_flex_id As Global.System.Data.DataColumn
-        
-        Private columnRemun_flex_periode_int As Global.System.Data.DataColumn
-        
-        Private columnremun_num_period As Global.System.Data.DataColumn
-        
-        Private columnremun_mnt_period As Global.System.Data.DataColumn
-        
+        Inherits TypedTableBase(Of Remun_flex_periodeRow)
+
+        Friend columnRemun_flex_id, columnRemun_flex_periode_int, columnremun_num_period, columnremun_mnt_period As DataColumn
+
         Public Sub New()
             MyBase.New
             Me.TableName = "Remun_flex_periode"
@@ -52,127 +38,98 @@ Public Class Remun_flex_periodeDataSet
             Me.InitClass
             Me.EndInit
         End Sub
-        
-        Public ReadOnly Property Remun_flex_idColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnRemun_flex_id
-            End Get
-        End Property
-        
-        Public ReadOnly Property Remun_flex_periode_intColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnRemun_flex_periode_int
-            End Get
-        End Property
-        
-        Public ReadOnly Property remun_num_periodColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnremun_num_period
-            End Get
-        End Property
-        
-        Public ReadOnly Property remun_mnt_periodColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnremun_mnt_period
-            End Get
-        End Property
-        
-        Public Overrides Function Clone() As Global.System.Data.DataTable
+
+        Public Function NewRemun_flex_periodeRow() As Remun_flex_periodeRow
+            Return CType(Me.NewRow,Remun_flex_periodeRow)
+        End Function
+
+        Public Overrides Function Clone() As DataTable
             Dim cln As Remun_flex_periodeDataTable = CType(MyBase.Clone,Remun_flex_periodeDataTable)
             cln.InitVars
             Return cln
         End Function
-        
-        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+
+        Protected Overrides Function CreateInstance() As DataTable
             Return New Remun_flex_periodeDataTable
         End Function
-        
+
         Friend Sub InitVars()
             Me.columnRemun_flex_id = MyBase.Columns("Remun_flex_id")
             Me.columnRemun_flex_periode_int = MyBase.Columns("Remun_flex_periode_int")
             Me.columnremun_num_period = MyBase.Columns("remun_num_period")
             Me.columnremun_mnt_period = MyBase.Columns("remun_mnt_period")
         End Sub
-        
+
         Private Sub InitClass()
-            Me.columnRemun_flex_id = New Global.System.Data.DataColumn("Remun_flex_id", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnRemun_flex_id)
-            Me.columnRemun_flex_periode_int = New Global.System.Data.DataColumn("Remun_flex_periode_int", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnRemun_flex_periode_int)
-            Me.columnremun_num_period = New Global.System.Data.DataColumn("remun_num_period", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnremun_num_period)
-            Me.columnremun_mnt_period = New Global.System.Data.DataColumn("remun_mnt_period", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnremun_mnt_period)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnRemun_flex_periode_int}, true))
+            Me.columnRemun_flex_id = MyBase.Columns.Add("Remun_flex_id", GetType(Integer))
+            Me.columnRemun_flex_periode_int = MyBase.Columns.Add("Remun_flex_periode_int", GetType(Integer))
+            Me.columnremun_num_period = MyBase.Columns.Add("remun_num_period", GetType(Integer))
+            Me.columnremun_mnt_period = MyBase.Columns.Add("remun_mnt_period", GetType(Decimal))
+            Me.Constraints.Add(New UniqueConstraint("Constraint1", New DataColumn() {Me.columnRemun_flex_periode_int}, true))
             Me.columnRemun_flex_id.AllowDBNull = false
             Me.columnRemun_flex_periode_int.AutoIncrement = true
             Me.columnRemun_flex_periode_int.AutoIncrementSeed = -1
             Me.columnRemun_flex_periode_int.AutoIncrementStep = -1
             Me.columnRemun_flex_periode_int.AllowDBNull = false
-            Me.columnRemun_flex_periode_int.Unique = true
             Me.columnremun_num_period.AllowDBNull = false
             Me.columnremun_mnt_period.AllowDBNull = false
         End Sub
-        
-        Public Function NewRemun_flex_periodeRow() As Remun_flex_periodeRow
-            Return CType(Me.NewRow,Remun_flex_periodeRow)
-        End Function
-        
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
             Return New Remun_flex_periodeRow(builder)
         End Function
-        
-        Protected Overrides Function GetRowType() As Global.System.Type
+
+        Protected Overrides Function GetRowType() As Type
             Return GetType(Remun_flex_periodeRow)
         End Function
     End Class
-    
+
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
     Public Class Remun_flex_periodeRow
-        Inherits Global.System.Data.DataRow
-        
+        Inherits DataRow
+
         Private tableRemun_flex_periode As Remun_flex_periodeDataTable
-        
-        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+
+        Friend Sub New(ByVal rb As DataRowBuilder)
             MyBase.New(rb)
             Me.tableRemun_flex_periode = CType(Me.Table,Remun_flex_periodeDataTable)
         End Sub
-        
+
         Public Property Remun_flex_id() As Integer
             Get
-                Return CType(Me(Me.tableRemun_flex_periode.Remun_flex_idColumn),Integer)
+                Return CType(Me(Me.tableRemun_flex_periode.columnRemun_flex_id),Integer)
             End Get
             Set
-                Me(Me.tableRemun_flex_periode.Remun_flex_idColumn) = value
+                Me(Me.tableRemun_flex_periode.columnRemun_flex_id) = value
             End Set
         End Property
-        
+
         Public Property Remun_flex_periode_int() As Integer
             Get
-                Return CType(Me(Me.tableRemun_flex_periode.Remun_flex_periode_intColumn),Integer)
+                Return CType(Me(Me.tableRemun_flex_periode.columnRemun_flex_periode_int),Integer)
             End Get
             Set
-                Me(Me.tableRemun_flex_periode.Remun_flex_periode_intColumn) = value
+                Me(Me.tableRemun_flex_periode.columnRemun_flex_periode_int) = value
             End Set
         End Property
-        
+
         Public Property remun_num_period() As Integer
             Get
-                Return CType(Me(Me.tableRemun_flex_periode.remun_num_periodColumn),Integer)
+                Return CType(Me(Me.tableRemun_flex_periode.columnremun_num_period),Integer)
             End Get
             Set
-                Me(Me.tableRemun_flex_periode.remun_num_periodColumn) = value
+                Me(Me.tableRemun_flex_periode.columnremun_num_period) = value
             End Set
         End Property
-        
+
         Public Property remun_mnt_period() As Decimal
             Get
-                Return CType(Me(Me.tableRemun_flex_periode.remun_mnt_periodColumn),Decimal)
+                Return CType(Me(Me.tableRemun_flex_periode.columnremun_mnt_period),Decimal)
             End Get
             Set
-                Me(Me.tableRemun_flex_periode.remun_mnt_periodColumn) = value
+                Me(Me.tableRemun_flex_periode.columnremun_mnt_period) = value
             End Set
         End Property
     End Class

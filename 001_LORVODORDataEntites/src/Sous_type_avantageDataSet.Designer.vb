@@ -5,46 +5,32 @@ Option Explicit On
 '''Represents a strongly typed in-memory cache of data.
 '''</summary>
 Public Class Sous_type_avantageDataSet
-    Inherits Global.System.Data.DataSet
-    
+    Inherits DataSet
+
     Private tableSous_type_avantage As Sous_type_avantageDataTable
-    
+
     Public Sub New()
         MyBase.New
-        Me.BeginInit
-        Me.InitClass
-        Me.EndInit
+        Me.DataSetName = "Sous_type_avantageDataSet"
+        Me.Namespace = "http://tempuri.org/Sous_type_avantageDataSet.xsd"
+        Me.tableSous_type_avantage = New Sous_type_avantageDataTable
+        MyBase.Tables.Add(Me.tableSous_type_avantage)
     End Sub
-    
+
     Public ReadOnly Property Sous_type_avantage() As Sous_type_avantageDataTable
         Get
             Return Me.tableSous_type_avantage
         End Get
     End Property
-    
-    Private Sub InitClass()
-        Me.DataSetName = "Sous_type_avantageDataSet"
-        Me.Prefix = ""
-        Me.Namespace = "http://tempuri.org/Sous_type_avantageDataSet.xsd"
-        Me.EnforceConstraints = true
-        Me.tableSous_type_avantage = New Sous_type_avantageDataTable
-        MyBase.Tables.Add(Me.tableSous_type_avantage)
-    End Sub
-    
+
     '''<summary>
     '''Represents the strongly named DataTable class.
     '''</summary>
     Public Class Sous_type_avantageDataTable
-        Inherits Global.System.Data.TypedTableBase(Of Sous_type_avantageRow)
-        
-        Private columnSous_type_avntg_id As Global.System.Data.DataColumn
-        
-        Private columnType_avantage_id As Global.System.Data.DataColumn
-        
-        Private columnSous_type_avntg_desc As Global.System.Data.DataColumn
-        
-        Private columnType_avntg_type_donne As Global.System.Data.DataColumn
-        
+        Inherits TypedTableBase(Of Sous_type_avantageRow)
+
+        Friend columnSous_type_avntg_id, columnType_avantage_id, columnSous_type_avntg_desc, columnType_avntg_type_donne As DataColumn
+
         Public Sub New()
             MyBase.New
             Me.TableName = "Sous_type_avantage"
@@ -52,120 +38,91 @@ Public Class Sous_type_avantageDataSet
             Me.InitClass
             Me.EndInit
         End Sub
-        
-        Public ReadOnly Property Sous_type_avntg_idColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnSous_type_avntg_id
-            End Get
-        End Property
-        
-        Public ReadOnly Property Type_avantage_idColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnType_avantage_id
-            End Get
-        End Property
-        
-        Public ReadOnly Property Sous_type_avntg_descColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnSous_type_avntg_desc
-            End Get
-        End Property
-        
-        Public ReadOnly Property Type_avntg_type_donneColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnType_avntg_type_donne
-            End Get
-        End Property
-        
-        Public Overrides Function Clone() As Global.System.Data.DataTable
+
+        Public Overrides Function Clone() As DataTable
             Dim cln As Sous_type_avantageDataTable = CType(MyBase.Clone,Sous_type_avantageDataTable)
             cln.InitVars
             Return cln
         End Function
-        
-        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+
+        Protected Overrides Function CreateInstance() As DataTable
             Return New Sous_type_avantageDataTable
         End Function
-        
+
         Friend Sub InitVars()
             Me.columnSous_type_avntg_id = MyBase.Columns("Sous_type_avntg_id")
             Me.columnType_avantage_id = MyBase.Columns("Type_avantage_id")
             Me.columnSous_type_avntg_desc = MyBase.Columns("Sous_type_avntg_desc")
             Me.columnType_avntg_type_donne = MyBase.Columns("Type_avntg_type_donne")
         End Sub
-        
+
         Private Sub InitClass()
-            Me.columnSous_type_avntg_id = New Global.System.Data.DataColumn("Sous_type_avntg_id", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnSous_type_avntg_id)
-            Me.columnType_avantage_id = New Global.System.Data.DataColumn("Type_avantage_id", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnType_avantage_id)
-            Me.columnSous_type_avntg_desc = New Global.System.Data.DataColumn("Sous_type_avntg_desc", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnSous_type_avntg_desc)
-            Me.columnType_avntg_type_donne = New Global.System.Data.DataColumn("Type_avntg_type_donne", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnType_avntg_type_donne)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnSous_type_avntg_id}, true))
+            Me.columnSous_type_avntg_id = MyBase.Columns.Add("Sous_type_avntg_id", GetType(Integer))
+            Me.columnType_avantage_id = MyBase.Columns.Add("Type_avantage_id", GetType(Integer))
+            Me.columnSous_type_avntg_desc = MyBase.Columns.Add("Sous_type_avntg_desc", GetType(String))
+            Me.columnType_avntg_type_donne = MyBase.Columns.Add("Type_avntg_type_donne", GetType(Integer))
+            Me.Constraints.Add(New UniqueConstraint("Constraint1", New DataColumn() {Me.columnSous_type_avntg_id}, true))
             Me.columnSous_type_avntg_id.AllowDBNull = false
-            Me.columnSous_type_avntg_id.Unique = true
             Me.columnType_avantage_id.AllowDBNull = false
             Me.columnSous_type_avntg_desc.AllowDBNull = false
             Me.columnType_avntg_type_donne.AllowDBNull = false
         End Sub
-        
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
             Return New Sous_type_avantageRow(builder)
         End Function
-        
-        Protected Overrides Function GetRowType() As Global.System.Type
+
+        Protected Overrides Function GetRowType() As Type
             Return GetType(Sous_type_avantageRow)
         End Function
     End Class
-    
+
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
     Public Class Sous_type_avantageRow
-        Inherits Global.System.Data.DataRow
-        
+        Inherits DataRow
+
         Private tableSous_type_avantage As Sous_type_avantageDataTable
-        
-        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+
+        Friend Sub New(ByVal rb As DataRowBuilder)
             MyBase.New(rb)
             Me.tableSous_type_avantage = CType(Me.Table,Sous_type_avantageDataTable)
         End Sub
-        
+
         Public Property Sous_type_avntg_id() As Integer
             Get
-                Return CType(Me(Me.tableSous_type_avantage.Sous_type_avntg_idColumn),Integer)
+                Return CType(Me(Me.tableSous_type_avantage.columnSous_type_avntg_id),Integer)
             End Get
             Set
-                Me(Me.tableSous_type_avantage.Sous_type_avntg_idColumn) = value
+                Me(Me.tableSous_type_avantage.columnSous_type_avntg_id) = value
             End Set
         End Property
-        
+
         Public Property Type_avantage_id() As Integer
             Get
-                Return CType(Me(Me.tableSous_type_avantage.Type_avantage_idColumn),Integer)
+                Return CType(Me(Me.tableSous_type_avantage.columnType_avantage_id),Integer)
             End Get
             Set
-                Me(Me.tableSous_type_avantage.Type_avantage_idColumn) = value
+                Me(Me.tableSous_type_avantage.columnType_avantage_id) = value
             End Set
         End Property
-        
+
         Public Property Sous_type_avntg_desc() As String
             Get
-                Return CType(Me(Me.tableSous_type_avantage.Sous_type_avntg_descColumn),String)
+                Return CType(Me(Me.tableSous_type_avantage.columnSous_type_avntg_desc),String)
             End Get
             Set
-                Me(Me.tableSous_type_avantage.Sous_type_avntg_descColumn) = value
+                Me(Me.tableSous_type_avantage.columnSous_type_avntg_desc) = value
             End Set
         End Property
-        
+
         Public Property Type_avntg_type_donne() As Integer
             Get
-                Return CType(Me(Me.tableSous_type_avantage.Type_avntg_type_donneColumn),Integer)
+                Return CType(Me(Me.tableSous_type_avantage.columnType_avntg_type_donne),Integer)
             End Get
             Set
-                Me(Me.tableSous_type_avantage.Type_avntg_type_donneColumn) = value
+                Me(Me.tableSous_type_avantage.columnType_avntg_type_donne) = value
             End Set
         End Property
     End Class

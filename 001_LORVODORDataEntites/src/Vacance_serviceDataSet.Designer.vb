@@ -5,48 +5,32 @@ Option Explicit On
 '''Represents a strongly typed in-memory cache of data.
 '''</summary>
 Public Class Vacance_serviceDataSet
-    Inherits Global.System.Data.DataSet
-    
+    Inherits DataSet
+
     Private tablevacance_service As vacance_serviceDataTable
-    
+
     Public Sub New()
         MyBase.New
-        Me.BeginInit
-        Me.InitClass
-        Me.EndInit
+        Me.DataSetName = "Vacance_serviceDataSet"
+        Me.Namespace = "http://tempuri.org/Vacance_serviceDataSet.xsd"
+        Me.tablevacance_service = New vacance_serviceDataTable
+        MyBase.Tables.Add(Me.tablevacance_service)
     End Sub
-    
+
     Public ReadOnly Property vacance_service() As vacance_serviceDataTable
         Get
             Return Me.tablevacance_service
         End Get
     End Property
-    
-    Private Sub InitClass()
-        Me.DataSetName = "Vacance_serviceDataSet"
-        Me.Prefix = ""
-        Me.Namespace = "http://tempuri.org/Vacance_serviceDataSet.xsd"
-        Me.EnforceConstraints = true
-        Me.tablevacance_service = New vacance_serviceDataTable
-        MyBase.Tables.Add(Me.tablevacance_service)
-    End Sub
-    
+
     '''<summary>
     '''Represents the strongly named DataTable class.
     '''</summary>
     Public Class vacance_serviceDataTable
-        Inherits Global.System.Data.TypedTableBase(Of vacance_serviceRow)
-        
-        Private columnvac_an_id As Global.System.Data.DataColumn
-        
-        Private columnvac_serv_id As Global.System.Data.DataColumn
-        
-        Private columnvac_nbr_an_min As Global.System.Data.DataColumn
-        
-        Private columnvac_nbr_an_max As Global.System.Data.DataColumn
-        
-        Private columnvac_nbr_sem As Global.System.Data.DataColumn
-        
+        Inherits TypedTableBase(Of vacance_serviceRow)
+
+        Friend columnvac_an_id, columnvac_serv_id, columnvac_nbr_an_min, columnvac_nbr_an_max, columnvac_nbr_sem As DataColumn
+
         Public Sub New()
             MyBase.New
             Me.TableName = "vacance_service"
@@ -54,47 +38,21 @@ Public Class Vacance_serviceDataSet
             Me.InitClass
             Me.EndInit
         End Sub
-        
-        Public ReadOnly Property vac_an_idColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnvac_an_id
-            End Get
-        End Property
-        
-        Public ReadOnly Property vac_serv_idColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnvac_serv_id
-            End Get
-        End Property
-        
-        Public ReadOnly Property vac_nbr_an_minColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnvac_nbr_an_min
-            End Get
-        End Property
-        
-        Public ReadOnly Property vac_nbr_an_maxColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnvac_nbr_an_max
-            End Get
-        End Property
-        
-        Public ReadOnly Property vac_nbr_semColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnvac_nbr_sem
-            End Get
-        End Property
-        
-        Public Overrides Function Clone() As Global.System.Data.DataTable
+
+        Public Function Newvacance_serviceRow() As vacance_serviceRow
+            Return CType(Me.NewRow,vacance_serviceRow)
+        End Function
+
+        Public Overrides Function Clone() As DataTable
             Dim cln As vacance_serviceDataTable = CType(MyBase.Clone,vacance_serviceDataTable)
             cln.InitVars
             Return cln
         End Function
-        
-        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+
+        Protected Overrides Function CreateInstance() As DataTable
             Return New vacance_serviceDataTable
         End Function
-        
+
         Friend Sub InitVars()
             Me.columnvac_an_id = MyBase.Columns("vac_an_id")
             Me.columnvac_serv_id = MyBase.Columns("vac_serv_id")
@@ -102,98 +60,88 @@ Public Class Vacance_serviceDataSet
             Me.columnvac_nbr_an_max = MyBase.Columns("vac_nbr_an_max")
             Me.columnvac_nbr_sem = MyBase.Columns("vac_nbr_sem")
         End Sub
-        
+
         Private Sub InitClass()
-            Me.columnvac_an_id = New Global.System.Data.DataColumn("vac_an_id", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnvac_an_id)
-            Me.columnvac_serv_id = New Global.System.Data.DataColumn("vac_serv_id", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnvac_serv_id)
-            Me.columnvac_nbr_an_min = New Global.System.Data.DataColumn("vac_nbr_an_min", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnvac_nbr_an_min)
-            Me.columnvac_nbr_an_max = New Global.System.Data.DataColumn("vac_nbr_an_max", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnvac_nbr_an_max)
-            Me.columnvac_nbr_sem = New Global.System.Data.DataColumn("vac_nbr_sem", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnvac_nbr_sem)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnvac_serv_id}, true))
+            Me.columnvac_an_id = MyBase.Columns.Add("vac_an_id", GetType(Integer))
+            Me.columnvac_serv_id = MyBase.Columns.Add("vac_serv_id", GetType(Integer))
+            Me.columnvac_nbr_an_min = MyBase.Columns.Add("vac_nbr_an_min", GetType(Decimal))
+            Me.columnvac_nbr_an_max = MyBase.Columns.Add("vac_nbr_an_max", GetType(Decimal))
+            Me.columnvac_nbr_sem = MyBase.Columns.Add("vac_nbr_sem", GetType(Decimal))
+            Me.Constraints.Add(New UniqueConstraint("Constraint1", New DataColumn() {Me.columnvac_serv_id}, true))
             Me.columnvac_an_id.AllowDBNull = false
             Me.columnvac_serv_id.AutoIncrement = true
             Me.columnvac_serv_id.AutoIncrementSeed = -1
             Me.columnvac_serv_id.AutoIncrementStep = -1
             Me.columnvac_serv_id.AllowDBNull = false
-            Me.columnvac_serv_id.Unique = true
             Me.columnvac_nbr_an_min.AllowDBNull = false
             Me.columnvac_nbr_an_max.AllowDBNull = false
             Me.columnvac_nbr_sem.AllowDBNull = false
         End Sub
-        
-        Public Function Newvacance_serviceRow() As vacance_serviceRow
-            Return CType(Me.NewRow,vacance_serviceRow)
-        End Function
-        
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
             Return New vacance_serviceRow(builder)
         End Function
-        
-        Protected Overrides Function GetRowType() As Global.System.Type
+
+        Protected Overrides Function GetRowType() As Type
             Return GetType(vacance_serviceRow)
         End Function
     End Class
-    
+
     '''<summary>
     '''Represents strongly named DataRow class.
     '''</summary>
     Public Class vacance_serviceRow
-        Inherits Global.System.Data.DataRow
-        
+        Inherits DataRow
+
         Private tablevacance_service As vacance_serviceDataTable
-        
-        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+
+        Friend Sub New(ByVal rb As DataRowBuilder)
             MyBase.New(rb)
             Me.tablevacance_service = CType(Me.Table,vacance_serviceDataTable)
         End Sub
-        
+
         Public Property vac_an_id() As Integer
             Get
-                Return CType(Me(Me.tablevacance_service.vac_an_idColumn),Integer)
+                Return CType(Me(Me.tablevacance_service.columnvac_an_id),Integer)
             End Get
             Set
-                Me(Me.tablevacance_service.vac_an_idColumn) = value
+                Me(Me.tablevacance_service.columnvac_an_id) = value
             End Set
         End Property
-        
+
         Public Property vac_serv_id() As Integer
             Get
-                Return CType(Me(Me.tablevacance_service.vac_serv_idColumn),Integer)
+                Return CType(Me(Me.tablevacance_service.columnvac_serv_id),Integer)
             End Get
             Set
-                Me(Me.tablevacance_service.vac_serv_idColumn) = value
+                Me(Me.tablevacance_service.columnvac_serv_id) = value
             End Set
         End Property
-        
+
         Public Property vac_nbr_an_min() As Decimal
             Get
-                Return CType(Me(Me.tablevacance_service.vac_nbr_an_minColumn),Decimal)
+                Return CType(Me(Me.tablevacance_service.columnvac_nbr_an_min),Decimal)
             End Get
             Set
-                Me(Me.tablevacance_service.vac_nbr_an_minColumn) = value
+                Me(Me.tablevacance_service.columnvac_nbr_an_min) = value
             End Set
         End Property
-        
+
         Public Property vac_nbr_an_max() As Decimal
             Get
-                Return CType(Me(Me.tablevacance_service.vac_nbr_an_maxColumn),Decimal)
+                Return CType(Me(Me.tablevacance_service.columnvac_nbr_an_max),Decimal)
             End Get
             Set
-                Me(Me.tablevacance_service.vac_nbr_an_maxColumn) = value
+                Me(Me.tablevacance_service.columnvac_nbr_an_max) = value
             End Set
         End Property
-        
+
         Public Property vac_nbr_sem() As Decimal
             Get
-                Return CType(Me(Me.tablevacance_service.vac_nbr_semColumn),Decimal)
+                Return CType(Me(Me.tablevacance_service.columnvac_nbr_sem),Decimal)
             End Get
             Set
-                Me(Me.tablevacance_service.vac_nbr_semColumn) = value
+                Me(Me.tablevacance_service.columnvac_nbr_sem) = value
             End Set
         End Property
     End Class
