@@ -110,9 +110,9 @@ Partial Friend Class Session
         Return Commande("SELECT count(*) FROM pg_database WHERE datname = @a0", pg).ToString() <> "0"
     End Function
 
-    ''' <summary>A database's file: the one it was attached or restored to (kept as its comment), else DataFolder/name.mdf.</summary>
+    ''' <summary>A database's file: the one it was attached or restored to (kept as its comment 'tds-file:path'), else DataFolder/name.mdf.</summary>
     Private Function FichierDe(ByVal pg As String) As String
-        Return CStr(Commande("SELECT coalesce((SELECT shobj_description(oid, 'pg_database') FROM pg_database WHERE datname = @a0), @a1)",
+        Return CStr(Commande("SELECT coalesce((SELECT substr(shobj_description(oid, 'pg_database'), 10) FROM pg_database WHERE datname = @a0 AND shobj_description(oid, 'pg_database') LIKE 'tds-file:%'), @a1)",
                           pg, Path.Combine(_dossierFichiers, pg & ".mdf")))
     End Function
 
@@ -135,7 +135,7 @@ Partial Friend Class Session
             Commande("DROP DATABASE " & Quoter(pg) & " WITH (FORCE)")
             Throw
         End Try
-        If fichierBd IsNot Nothing Then Commande("COMMENT ON DATABASE " & Quoter(pg) & " IS " & Litteral(fichierBd))
+        If fichierBd IsNot Nothing Then Commande("COMMENT ON DATABASE " & Quoter(pg) & " IS " & Litteral("tds-file:" & fichierBd))
     End Sub
 
     ''' <summary>Runs pg_dump or pg_restore against the PostgreSQL server; its standard output, or an error with its messages.</summary>
@@ -149,7 +149,7 @@ Partial Friend Class Session
             Dim erreurs As Threading.Tasks.Task(Of String) = processus.StandardError.ReadToEndAsync()
             Dim sortie As String = processus.StandardOutput.ReadToEnd()
             processus.WaitForExit()
-            If processus.ExitCode <> 0 Then Throw New InvalidOperationException(programme & ": " & erreurs.Result.Trim())
+            If processus.ExitCode <> 0 Then Throw New InvalidOperationException(erreurs.Result.Trim())
             Return sortie
         End Using
     End Function

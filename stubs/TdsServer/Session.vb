@@ -256,8 +256,8 @@ Partial Friend Class Session
     Private Sub Signaler(ByVal ex As Exception)
         Dim pg As PostgresException = TryCast(ex, PostgresException)
         If pg IsNot Nothing Then
-            Dim numero As Integer = 50000
-            Numeros.TryGetValue(pg.SqlState, numero)
+            Dim numero As Integer
+            If Not Numeros.TryGetValue(pg.SqlState, numero) Then numero = 50000
             _r.Message(numero, 16, pg.MessageText, _procedure, 1)
         Else
             _r.Message(50000, 16, ex.Message, _procedure, 1)

@@ -182,7 +182,7 @@ Friend Module Traduction
                                                          Case "databases"
                                                              table = "SELECT CASE datname WHEN 'postgres' THEN 'master' ELSE datname::text END AS name, oid::int AS database_id FROM pg_database WHERE NOT datistemplate"
                                                          Case "master_files"
-                                                             table = "SELECT oid::int AS database_id, 0 AS type, datname::text AS name, coalesce(shobj_description(oid, 'pg_database'), " &
+                                                             table = "SELECT oid::int AS database_id, 0 AS type, datname::text AS name, coalesce(substr(substring(shobj_description(oid, 'pg_database') FROM '^tds-file:.*'), 10), " &
                                                                      Litteral(dossierFichiers.TrimEnd("/"c) & "/") & " || datname || '.mdf') AS physical_name FROM pg_database"
                                                          Case Else
                                                              table = "SELECT rolname::text AS name FROM pg_roles"

@@ -7,7 +7,7 @@ STATE=${PGDATA_DIR}.started
 [ -f "$STATE" ] || exit 0
 while read -r quoi pid; do
   case $quoi in
-    tds) kill "$pid" 2>/dev/null ;;
+    tds) ps -p "$pid" -o args= 2>/dev/null | grep -q TdsServer.exe && kill "$pid" ;;
     pg) if [ "$(id -u)" = 0 ]; then runuser -u postgres -- "$PGBIN/pg_ctl" -D "$PGDATA_DIR" -m fast -w stop >/dev/null
         else "$PGBIN/pg_ctl" -D "$PGDATA_DIR" -m fast -w stop >/dev/null; fi ;;
   esac
