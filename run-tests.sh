@@ -3,6 +3,10 @@
 set -e
 cd "$(dirname "$0")"
 dotnet build LORVODOR.slnx -v q -nologo
+# PostgreSQL and the SQL Server stand-in, started when not running and stopped at the end if started here.
+ETAT=${PGDATA_DIR:-/tmp/lorvodor-pg}.started
+[ -f "$ETAT" ] || trap "bash '$PWD/stubs/TdsServer/pg-stop.sh'" EXIT
+bash stubs/TdsServer/pg-start.sh
 export MONO_IOMAP=all
 XUNIT=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 cd tests/LORVODOR.Tests/bin/Debug

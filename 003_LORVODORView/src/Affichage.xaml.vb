@@ -263,7 +263,7 @@ Public Class Affichage
                 ligneAffichageSouDossier("sdoss_obsv_rens_addi") = Me.tbxRenseignementsAdditionnels.Text
 
                 ' When no choice has been made, the cell is left empty.
-                If Me.AffichageVM.MaintientRealisePar <> RealisationMaintient.RealisationMaintient.None Then
+                If Me.AffichageVM.MaintientRealisePar <> RealisationMaintient.RealisationMaintienLACEtat.nonDefini Then
                     ligneAffichageSouDossier("sdoss_maintien_realise_par") = RealisationMaintient.ToInteger(Me.AffichageVM.MaintientRealisePar)
                 End If
 

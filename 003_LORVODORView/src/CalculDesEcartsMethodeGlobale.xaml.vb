@@ -4,7 +4,7 @@ Imports LORVODOR.Data.Entites
 Imports LORVODOR.Data.Entites.LORVODOR3.x.xml
 
 Imports Microsoft.Research.DynamicDataDisplay.DataSources
-Imports LORVODOR.Utilitaire
+Imports LORVODOR.Utilitaires
 Imports LORVODOR.Model
 Imports LORVODOR.View.Graphique
 Imports LORVODOR.ViewModel.DataContext

@@ -202,25 +202,25 @@ Partial Public Class EvaluationCategories : Inherits System.Windows.Controls.Pag
     ''' the values must follow the column order declared in the XAML. The values are used both as an
     ''' index into Columns and as a DisplayIndex, so a moved column breaks both uses.
     ''' </summary>
-    Private ReadOnly Property Colonnes() As System.Collections.Generic.Dictionary(Of SousFacteurCritereJustification, Integer)
+    Private ReadOnly Property Colonnes() As System.Collections.Generic.Dictionary(Of SousFacteurCritereJustificationValeur, Integer)
         Get
             If _colonnes Is Nothing Then
-                _colonnes = New Dictionary(Of SousFacteurCritereJustification, Integer)
-                _colonnes.Add(SousFacteurCritereJustification.Formation, 2)
-                _colonnes.Add(SousFacteurCritereJustification.Experience, 3)
-                _colonnes.Add(SousFacteurCritereJustification.Dexterite, 4)
-                _colonnes.Add(SousFacteurCritereJustification.Imputabilite, 5)
-                _colonnes.Add(SousFacteurCritereJustification.Communication, 6)
-                _colonnes.Add(SousFacteurCritereJustification.Supervision, 7)
-                _colonnes.Add(SousFacteurCritereJustification.EffortMental, 8)
-                _colonnes.Add(SousFacteurCritereJustification.Concentration, 9)
-                _colonnes.Add(SousFacteurCritereJustification.EffortPhysique, 10)
-                _colonnes.Add(SousFacteurCritereJustification.Inconvenients, 11)
+                _colonnes = New Dictionary(Of SousFacteurCritereJustificationValeur, Integer)
+                _colonnes.Add(SousFacteurCritereJustificationValeur.Formation, 2)
+                _colonnes.Add(SousFacteurCritereJustificationValeur.Experience, 3)
+                _colonnes.Add(SousFacteurCritereJustificationValeur.Dexterite, 4)
+                _colonnes.Add(SousFacteurCritereJustificationValeur.Imputabilite, 5)
+                _colonnes.Add(SousFacteurCritereJustificationValeur.Communication, 6)
+                _colonnes.Add(SousFacteurCritereJustificationValeur.Supervision, 7)
+                _colonnes.Add(SousFacteurCritereJustificationValeur.EffortIntellectuel, 8)
+                _colonnes.Add(SousFacteurCritereJustificationValeur.Concentration, 9)
+                _colonnes.Add(SousFacteurCritereJustificationValeur.EffortPhysique, 10)
+                _colonnes.Add(SousFacteurCritereJustificationValeur.Inconvenient, 11)
             End If
             Return _colonnes
         End Get
     End Property
-    Private _colonnes As Dictionary(Of SousFacteurCritereJustification, Integer)
+    Private _colonnes As Dictionary(Of SousFacteurCritereJustificationValeur, Integer)
 
     Private ReadOnly Property ColonneSelectionne() As Integer
         Get
@@ -230,7 +230,7 @@ Partial Public Class EvaluationCategories : Inherits System.Windows.Controls.Pag
         End Get
     End Property
 
-    Private Function GetCritereIDByColonneIdx(ByVal colonneIdx As Integer) As SousFacteurCritereJustification
+    Private Function GetCritereIDByColonneIdx(ByVal colonneIdx As Integer) As SousFacteurCritereJustificationValeur
         ' For positions 0 and 1 no key matches, and FirstOrDefault returns the enum's default
         ' value.
         Return (From k In Colonnes Where k.Value = colonneIdx Select k.Key).FirstOrDefault

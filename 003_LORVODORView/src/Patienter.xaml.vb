@@ -77,12 +77,12 @@ Public Class Patienter
         If e.Error Is Nothing Then
             ' For any other result, Finaliser is skipped and the window is left as it is.
             ' TraitementComplete is still raised.
-            If Me.Instigateur.Resultat = ResultatOperation.ResultatOperation.NonDefini OrElse _
-                Me.Instigateur.Resultat = ResultatOperation.ResultatOperation.Succes OrElse _
-                Me.Instigateur.Resultat = ResultatOperation.ResultatOperation.TraitementIncomplet OrElse _
-                Me.Instigateur.Resultat = ResultatOperation.ResultatOperation.SuccesAvecAvertissement OrElse _
-                Me.Instigateur.Resultat = ResultatOperation.ResultatOperation.EchecAnnule OrElse _
-                Me.Instigateur.Resultat = ResultatOperation.ResultatOperation.SuccesUCS Then
+            If Me.Instigateur.Resultat = ResultatOperation.ResultatEnum.NonDefini OrElse _
+                Me.Instigateur.Resultat = ResultatOperation.ResultatEnum.Succes OrElse _
+                Me.Instigateur.Resultat = ResultatOperation.ResultatEnum.TraitementIncomplet OrElse _
+                Me.Instigateur.Resultat = ResultatOperation.ResultatEnum.SuccesAvecAvertissement OrElse _
+                Me.Instigateur.Resultat = ResultatOperation.ResultatEnum.EchecAnnule OrElse _
+                Me.Instigateur.Resultat = ResultatOperation.ResultatEnum.SuccesUCS Then
 
                 Me.Instigateur.Finaliser()
 

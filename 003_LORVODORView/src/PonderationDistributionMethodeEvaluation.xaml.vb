@@ -85,12 +85,12 @@ Partial Public Class PonderationDistributionMethodeEvaluation
         ' Only the frames of visible tabs get a page. Frames of collapsed tabs are never
         ' navigated, so their Content stays Nothing.
         Select Case mainContexte.MethodeEvaluation
-            Case ModeEvaluation.ModeEvaluation.MethodeLORVODOR
+            Case ModeEvaluation.ModeEval.MethodeLORVODOR
                 frmPonderation.Navigate(New Ponderation)
                 frmDistribution.Navigate(New DistributionDesPoints)
                 frmValeursMethodeLORVODOR.Navigate(New ValeursMethodeLORVODOR)
                 TabValeursAutreMethode.Visibility = Windows.Visibility.Collapsed
-            Case ModeEvaluation.ModeEvaluation.AutreMethode
+            Case ModeEvaluation.ModeEval.MethodeAutre
                 TabPonderation.Visibility = Windows.Visibility.Collapsed
                 TabDistribution.Visibility = Windows.Visibility.Collapsed
                 TabValeursMethodeLORVODOR.Visibility = Windows.Visibility.Collapsed

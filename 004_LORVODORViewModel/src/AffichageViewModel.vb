@@ -85,11 +85,11 @@ Partial Public Class AffichageViewModel
                 Case "EA", "EA1", "ENA", "ENA1"
                     '"EA" considéré comme un 1er affichage
                     Select Case TailleEntreprise.ToTailleEntreprise(SousDossier.sdoss_taille_entreprise) 'Taille de l'entreprise
-                        Case TailleEntreprise.ab.De10A49
+                        Case TailleEntreprise.TailleEntrepriseEnum.De10A49
                             affichage = ModeAffichage.Affichage
-                        Case TailleEntreprise.ab.De50A99
+                        Case TailleEntreprise.TailleEntrepriseEnum.De50A99
                             affichage = ModeAffichage.Affichage1_50
-                        Case TailleEntreprise.ab.CentEtPlus
+                        Case TailleEntreprise.TailleEntrepriseEnum.CentEtPlus
                             affichage = ModeAffichage.Affichage1_100
                         Case Else
                             Throw New NotImplementedException
@@ -97,19 +97,19 @@ Partial Public Class AffichageViewModel
 
                 Case "EA2", "ENA2"
                     Select Case TailleEntreprise.ToTailleEntreprise(SousDossier.sdoss_taille_entreprise)
-                        Case TailleEntreprise.ab.CentEtPlus
+                        Case TailleEntreprise.TailleEntrepriseEnum.CentEtPlus
                             affichage = ModeAffichage.Affichage2_100
-                        Case TailleEntreprise.ab.De50A99
+                        Case TailleEntreprise.TailleEntrepriseEnum.De50A99
                             affichage = ModeAffichage.Affichage2_50
                         Case Else
                             Throw New NotImplementedException
                     End Select
                 Case Else
                     Select Case MaintientRealisePar
-                        Case RealisationMaintient.u.comiteConjoint
+                        Case RealisationMaintient.RealisationMaintienLACEtat.comiteConjoint
                             affichage = ModeAffichage.AffichageMaintienConjoint
 
-                        Case RealisationMaintient.u.comiteFormel
+                        Case RealisationMaintient.RealisationMaintienLACEtat.comiteFormel
                             affichage = ModeAffichage.AffichageMaintientComite
 
                         Case Else
@@ -149,9 +149,9 @@ Partial Public Class AffichageViewModel
                         Select Case True
                             Case categorieModel.GetNombreCategoriePredominance(New Categorie_EmploiCritere With {.Categ_decis_predomin = "F", .Sous_dossierID = MainContext.SousDossierID}) = 0
                                 Return "Sommaire de la démarche suivie"
-                            Case ModeEvaluation.ToModeEvaluation(SousDossier.sdoss_mode_evaluation) = ModeEvaluation.m.MethodeLORVODOR
+                            Case ModeEvaluation.ToModeEvaluation(SousDossier.sdoss_mode_evaluation) = ModeEvaluation.ModeEval.MethodeLORVODOR
                                 Return "Description de la démarche d’évaluation"
-                            Case ModeEvaluation.ToModeEvaluation(SousDossier.sdoss_mode_evaluation) = ModeEvaluation.m.MethodeAutre
+                            Case ModeEvaluation.ToModeEvaluation(SousDossier.sdoss_mode_evaluation) = ModeEvaluation.ModeEval.MethodeAutre
                                 Return "Description de la méthode, des outils et de la démarche d’évaluation"
                             Case Else
                                 Return "Sommaire de la démarche suivie"
@@ -613,7 +613,7 @@ Partial Public Class AffichageViewModel
 
     '---- Étape Avis d'affichage
     Dim _dateAffichage As Date?
-    Dim _maintientRealisePar As RealisationMaintient.u
+    Dim _maintientRealisePar As RealisationMaintient.RealisationMaintienLACEtat
     Dim _nomAssociationAccredite As String
     Dim _nbMembreComite As Integer?
     Public Property DateAffichage() As Date?
@@ -631,17 +631,17 @@ Partial Public Class AffichageViewModel
         End Set
     End Property
 
-    Public Property MaintientRealisePar() As RealisationMaintient.u
+    Public Property MaintientRealisePar() As RealisationMaintient.RealisationMaintienLACEtat
         Get
             Return _maintientRealisePar
         End Get
-        Set(ByVal value As RealisationMaintient.u)
+        Set(ByVal value As RealisationMaintient.RealisationMaintienLACEtat)
             If _maintientRealisePar <> value Then
                 _maintientRealisePar = value
 
                 ' Any choice other than a formal committee sets the member count to 0, which
                 ' through the NbMembreComite setter removes every committee row.
-                If value <> RealisationMaintient.u.comiteFormel Then
+                If value <> RealisationMaintient.RealisationMaintienLACEtat.comiteFormel Then
                     NbMembreComite = 0
                 End If
 
@@ -1009,7 +1009,7 @@ Partial Public Class AffichageViewModel
         _dateNouvelAffichage = Nothing
         _estModifNouvelAffichage = Nothing
         _descModifNouvelAffichage = Nothing
-        _maintientRealisePar = RealisationMaintient.u.nonDefini
+        _maintientRealisePar = RealisationMaintient.RealisationMaintienLACEtat.nonDefini
         _existeDemRensAddi = Nothing
         _existeComiEquiSalari = Nothing
         _sommaireDemRensAddi = Nothing
@@ -1094,7 +1094,7 @@ Partial Public Class AffichageViewModel
             If Not SousDossier.Issdoss_taille_entrepriseNull Then
                 ' Must stay in step with the column choice in MettreAjour.
                 Select Case TailleEntreprise.ToTailleEntreprise(SousDossier.sdoss_taille_entreprise)
-                    Case TailleEntreprise.ab.De10A49
+                    Case TailleEntreprise.TailleEntrepriseEnum.De10A49
                         If Not SousDossier.Issdoss_description_affich_10_49Null Then
                             _descriptionAffichage = SousDossier.sdoss_description_affich_10_49
                         End If
@@ -1298,7 +1298,7 @@ Partial Public Class AffichageViewModel
         If Not TypeSousDossier.EstDossierMaintient(affichSousDossier.sdoss_type) Then
             If Not affichSousDossier.Issdoss_taille_entrepriseNull Then
                 Select Case TailleEntreprise.ToTailleEntreprise(affichSousDossier.sdoss_taille_entreprise)
-                    Case TailleEntreprise.ab.De10A49
+                    Case TailleEntreprise.TailleEntrepriseEnum.De10A49
                         If Not String.IsNullOrEmpty(DescriptionAffichage) Then
                             affichSousDossier.sdoss_description_affich_10_49 = DescriptionAffichage
                         Else
@@ -1326,7 +1326,7 @@ Partial Public Class AffichageViewModel
             affichSousDossier.SetSdoss_presence_assocNull()
         End If
 
-        If MaintientRealisePar <> RealisationMaintient.u.nonDefini Then
+        If MaintientRealisePar <> RealisationMaintient.RealisationMaintienLACEtat.nonDefini Then
             affichSousDossier.sdoss_maintien_realise_par = RealisationMaintient.ToInteger(MaintientRealisePar)
         Else
             affichSousDossier.Setsdoss_maintien_realise_parNull()
@@ -1553,9 +1553,9 @@ Partial Public Class AffichageViewModel
                                 End If
                             End If
                             Select Case MaintientRealisePar
-                                Case RealisationMaintient.u.comiteConjoint
+                                Case RealisationMaintient.RealisationMaintienLACEtat.comiteConjoint
                                     listePropriete.Add("NomAssociationAccredite")
-                                Case RealisationMaintient.u.comiteFormel
+                                Case RealisationMaintient.RealisationMaintienLACEtat.comiteFormel
                                     listePropriete.Add("NbMembreComite")
                                     listePropriete.Add("Comite")
                                 Case Else
@@ -1825,7 +1825,7 @@ Partial Public Class AffichageViewModel
                             "AFF-000017")
                     End If
                 Case "MaintientRealisePar"
-                    If MaintientRealisePar = RealisationMaintient.u.nonDefini Then
+                    If MaintientRealisePar = RealisationMaintient.RealisationMaintienLACEtat.nonDefini Then
                         _messageErreur = GetDomaineValeurMessage(
                             "AFF-000018")
                     End If
@@ -1913,7 +1913,7 @@ Partial Public Class AffichageViewModel
 
             ' The size column must be set, since a typed DataSet accessor throws on a null value.
             Select Case TailleEntreprise.ToTailleEntreprise(sousDossier.sdoss_taille_entreprise)
-                Case TailleEntreprise.ab.De10A49
+                Case TailleEntreprise.TailleEntrepriseEnum.De10A49
                     Select Case sousDossier.sdoss_type
                         Case "EA"
                             If aucuneCEPF = False Then
@@ -1924,14 +1924,14 @@ Partial Public Class AffichageViewModel
                             'Prochain dossier est MA
                     End Select
 
-                Case TailleEntreprise.ab.De50A99
+                Case TailleEntreprise.TailleEntrepriseEnum.De50A99
                     Select Case sousDossier.sdoss_type
                         Case "EA1"
                             If aucuneCEPF = False Then
                                 Select Case ModeEvaluation.ToModeEvaluation(sousDossier.sdoss_mode_evaluation)
-                                    Case ModeEvaluation.m.MethodeLORVODOR
+                                    Case ModeEvaluation.ModeEval.MethodeLORVODOR
                                         rapportDef = New Rapport("50_99AffichageMethodeLORVODOR", configXML)
-                                    Case ModeEvaluation.m.MethodeAutre
+                                    Case ModeEvaluation.ModeEval.MethodeAutre
                                         rapportDef = New Rapport("50_99AffichageAutreMethode", configXML)
                                 End Select
                             ElseIf aucuneCEPF = True Then
@@ -1939,21 +1939,21 @@ Partial Public Class AffichageViewModel
                             End If
                         Case "EA2"
                             Select Case MethodeEstimationEcart.ToMethodeEstimationEcart(sousDossier.sdoss_methode_estimation)
-                                Case MethodeEstimationEcart.m.MethodeGlobale
+                                Case MethodeEstimationEcart.MethodeEstimationEcartEnum.Globale
                                     rapportDef = New Rapport("50_992emeAffichageGlobal", configXML)
-                                Case MethodeEstimationEcart.m.MethodeIndividuelle
+                                Case MethodeEstimationEcart.MethodeEstimationEcartEnum.Individuelle
                                     rapportDef = New Rapport("50_992emeAffichageIndviduelle", configXML)
                             End Select
                             'Prochain dossier est MA2
                     End Select
-                Case TailleEntreprise.ab.CentEtPlus
+                Case TailleEntreprise.TailleEntrepriseEnum.CentEtPlus
                     Select Case sousDossier.sdoss_type
                         Case "EA1"
                             If aucuneCEPF = False Then
                                 Select Case ModeEvaluation.ToModeEvaluation(sousDossier.sdoss_mode_evaluation)
-                                    Case ModeEvaluation.m.MethodeLORVODOR
+                                    Case ModeEvaluation.ModeEval.MethodeLORVODOR
                                         rapportDef = New Rapport("100pAffichageMethodeLORVODOR", configXML)
-                                    Case ModeEvaluation.m.MethodeAutre
+                                    Case ModeEvaluation.ModeEval.MethodeAutre
                                         rapportDef = New Rapport("100pAffichageAutreMethode", configXML)
                                 End Select
                             ElseIf aucuneCEPF = True Then
@@ -1961,9 +1961,9 @@ Partial Public Class AffichageViewModel
                             End If
                         Case "EA2"
                             Select Case MethodeEstimationEcart.ToMethodeEstimationEcart(sousDossier.sdoss_methode_estimation)
-                                Case MethodeEstimationEcart.m.MethodeGlobale
+                                Case MethodeEstimationEcart.MethodeEstimationEcartEnum.Globale
                                     rapportDef = New Rapport("100p2emeAffichageGlobal", configXML)
-                                Case MethodeEstimationEcart.m.MethodeIndividuelle
+                                Case MethodeEstimationEcart.MethodeEstimationEcartEnum.Individuelle
                                     rapportDef = New Rapport("100p2emeAffichageIndividuelle", configXML)
                             End Select
                             'Prochain dossier est Maintien
@@ -1978,15 +1978,15 @@ Partial Public Class AffichageViewModel
             dossierNonMtn = sousDossier.sdoss_type.Contains("N")
             If (Not sousDossier.Issdoss_maintien_realise_parNull) Then
                 Select Case RealisationMaintient.ToRealisationMaintient(sousDossier.sdoss_maintien_realise_par)
-                    Case RealisationMaintient.u.comiteConjoint
+                    Case RealisationMaintient.RealisationMaintienLACEtat.comiteConjoint
                         If Not dossierNonMtn Then
                             rapportDef = New Rapport("MaintienEmployeurSeul", configXML)
                         End If
-                    Case RealisationMaintient.u.comiteFormel
+                    Case RealisationMaintient.RealisationMaintienLACEtat.comiteFormel
                         If Not dossierNonMtn Then
                             rapportDef = New Rapport("MaintienComite", configXML)
                         End If
-                    Case RealisationMaintient.u.employeurSeul
+                    Case RealisationMaintient.RealisationMaintienLACEtat.employeurSeul
                         If Not dossierNonMtn Then
                             rapportDef = New Rapport("MaintienAssociation", configXML)
                         End If
@@ -2014,12 +2014,12 @@ Partial Public Class AffichageViewModel
                 New Categorie_EmploiCritere With {.Sous_dossierID = sousDossier.Sous_dossierID, .Categ_decis_predomin = "F"}) = 0
 
             Select Case TailleEntreprise.ToTailleEntreprise(sousDossier.sdoss_taille_entreprise)
-                Case TailleEntreprise.ab.De10A49
+                Case TailleEntreprise.TailleEntrepriseEnum.De10A49
                     Select Case sousDossier.sdoss_type
                         Case "ENA"
                             rapportDef = New Rapport("10_49NouvelAffichage", configXML)
                     End Select
-                Case TailleEntreprise.ab.De50A99
+                Case TailleEntreprise.TailleEntrepriseEnum.De50A99
                     Select Case sousDossier.sdoss_type
                         Case "ENA1"
                             If Not aucuneCEPF Then
@@ -2031,7 +2031,7 @@ Partial Public Class AffichageViewModel
                             rapportDef = New Rapport("50_99NouvelAffichage2", configXML)
                     End Select
 
-                Case TailleEntreprise.ab.CentEtPlus
+                Case TailleEntreprise.TailleEntrepriseEnum.CentEtPlus
                     Select Case sousDossier.sdoss_type
                         Case "ENA1"
                             If Not aucuneCEPF Then
@@ -2049,7 +2049,7 @@ Partial Public Class AffichageViewModel
         Else 'Rapports de maintien
             dossierNonMtn = sousDossier.sdoss_type.Contains("N")
             Select Case RealisationMaintient.ToRealisationMaintient(sousDossier.sdoss_maintien_realise_par)
-                Case RealisationMaintient.u.comiteConjoint
+                Case RealisationMaintient.RealisationMaintienLACEtat.comiteConjoint
                     If dossierNonMtn Then
                         ' Reads the screen's current answer, not a column of the row; Nothing
                         ' counts as False.
@@ -2059,12 +2059,12 @@ Partial Public Class AffichageViewModel
                             rapportDef = New Rapport("MaintienNouvelAffichageEmployeurSeul", configXML)
                         End If
                     End If
-                Case RealisationMaintient.u.comiteFormel
+                Case RealisationMaintient.RealisationMaintienLACEtat.comiteFormel
                     If dossierNonMtn Then
                         rapportDef = New Rapport("MaintienNouvelAffichageComite", configXML)
                     Else
                     End If
-                Case RealisationMaintient.u.employeurSeul
+                Case RealisationMaintient.RealisationMaintienLACEtat.employeurSeul
                     If dossierNonMtn Then
                         rapportDef = New Rapport("MaintienNouvelAffichageAssociation", configXML)
                     Else
@@ -2085,7 +2085,7 @@ Partial Public Class AffichageViewModel
             Dim sousDossierDataTable = New Sous_dossierDataSet.Sous_dossierDataTable
             sousDossierDataTable.ImportRow(Me.SousDossier)
             Dim sousDossierRow As Sous_dossierDataSet.Sous_dossierRow = CType(sousDossierDataTable.Rows(0), Sous_dossierDataSet.Sous_dossierRow)
-            If (Me.MaintientRealisePar <> RealisationMaintient.u.nonDefini) Then sousDossierRow.sdoss_maintien_realise_par = RealisationMaintient.ToInteger(MaintientRealisePar)
+            If (Me.MaintientRealisePar <> RealisationMaintient.RealisationMaintienLACEtat.nonDefini) Then sousDossierRow.sdoss_maintien_realise_par = RealisationMaintient.ToInteger(MaintientRealisePar)
             sousDossierTemp = sousDossierRow
         Else
             Dim sousDossierModel As New Sous_dossier(MainContext.DossiersID)
@@ -2104,7 +2104,7 @@ Partial Public Class AffichageViewModel
             Dim sousDossierDataTable = New Sous_dossierDataSet.Sous_dossierDataTable
             sousDossierDataTable.ImportRow(Me.SousDossier)
             Dim sousDossierRow As Sous_dossierDataSet.Sous_dossierRow = CType(sousDossierDataTable.Rows(0), Sous_dossierDataSet.Sous_dossierRow)
-            If (Me.MaintientRealisePar <> RealisationMaintient.u.nonDefini) Then sousDossierRow.sdoss_maintien_realise_par = RealisationMaintient.ToInteger(MaintientRealisePar)
+            If (Me.MaintientRealisePar <> RealisationMaintient.RealisationMaintienLACEtat.nonDefini) Then sousDossierRow.sdoss_maintien_realise_par = RealisationMaintient.ToInteger(MaintientRealisePar)
             sousDossierTemp = sousDossierRow
         Else
             Dim sousDossierModel As New Sous_dossier(MainContext.DossiersID)
@@ -2241,7 +2241,7 @@ Partial Public Class AffichageViewModel
                    AffichageCourant = ModeAffichage.AffichageMaintientComite Then
 
                     EstMsgResultDispoAffiche = EstMsgResultDispoAffiche AndAlso
-                        MaintientRealisePar <> RealisationMaintient.u.nonDefini
+                        MaintientRealisePar <> RealisationMaintient.RealisationMaintienLACEtat.nonDefini
                 End If
             ElseIf EstNouvelAffichageDisponible Then
                 If EstNouvelAffichageDisponible Then

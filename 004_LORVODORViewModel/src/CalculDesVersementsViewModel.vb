@@ -481,7 +481,7 @@ Partial Public Class CalculDesVersementsViewModel
                 If Not MainContext.SousDossier.Issdoss_mode_versementNull() Then
                     _modeVersement = MainContext.SousDossier.sdoss_mode_versement
                 Else
-                    _modeVersement = Enums.ModeVersement.ModeVersementToChar(Enums.ModeVersement.q.Dollar)
+                    _modeVersement = Enums.ModeVersement.ModeVersementToChar(Enums.ModeVersement.ModeVersementValeur.Dollar)
                 End If
             End If
             Return _modeVersement
@@ -628,7 +628,7 @@ Partial Public Class CalculDesVersementsViewModel
         Get
             Dim retour As Boolean = False
             If ModeVersement IsNot Nothing Then
-                retour = ModeVersement.Equals(Enums.ModeVersement.ModeVersementToChar(Enums.ModeVersement.q.Dollar))
+                retour = ModeVersement.Equals(Enums.ModeVersement.ModeVersementToChar(Enums.ModeVersement.ModeVersementValeur.Dollar))
             End If
 
             ' Both modes read False outside an exercise sub-dossier, so maintien and event mode
@@ -642,7 +642,7 @@ Partial Public Class CalculDesVersementsViewModel
         Get
             Dim retour As Boolean = False
             If ModeVersement IsNot Nothing Then
-                retour = ModeVersement.Equals(Enums.ModeVersement.ModeVersementToChar(Enums.ModeVersement.q.Pourcentage))
+                retour = ModeVersement.Equals(Enums.ModeVersement.ModeVersementToChar(Enums.ModeVersement.ModeVersementValeur.Pourcentage))
             End If
             Return retour And IsTypeSousDossierExercice
         End Get

@@ -1052,7 +1052,7 @@ Public Class CalculIndemniteViewModel
     Private Function ObtenirNombreCategoriesEmploiPredominanceFeminine() As Integer
 
         Dim servDB As Categorie_Emploi = New Categorie_Emploi(MainContext.DossiersID)
-        Dim intrant As Categorie_EmploiCritere = New Categorie_EmploiCritere With {.Categ_decis_predomin = Sexe.SexeToString(Sexe.y.Feminin), .Sous_dossierID = MainContext.SousDossierID}
+        Dim intrant As Categorie_EmploiCritere = New Categorie_EmploiCritere With {.Categ_decis_predomin = Sexe.SexeToString(Sexe.SexeValeur.Feminin), .Sous_dossierID = MainContext.SousDossierID}
         Return servDB.GetNombreCategoriePredominance(intrant)
 
     End Function

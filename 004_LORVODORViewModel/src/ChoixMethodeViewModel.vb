@@ -18,7 +18,7 @@ Public Class ChoixMethodeViewModel
 
 #Region "ModeEvaluation"
 
-    Private _modeEvaluation As ModeEvaluation.m
+    Private _modeEvaluation As ModeEvaluation.ModeEval
 
 #End Region 'ModeEvaluation
 
@@ -44,11 +44,11 @@ Public Class ChoixMethodeViewModel
 #Region "Méthodes Base"
 
 #Region "Bindings"
-    Public Property ModeEvaluation As ModeEvaluation.m
+    Public Property ModeEvaluation As ModeEvaluation.ModeEval
         Get
             Return _modeEvaluation
         End Get
-        Set(value As ModeEvaluation.m)
+        Set(value As ModeEvaluation.ModeEval)
             _modeEvaluation = value
             OnPropertyChanged(New PropertyChangedEventArgs("ModeEvaluation"))
         End Set

@@ -52,7 +52,7 @@ Public Class EmploisViewModel
         _nomTitulaire = Nothing
         ' Assigning Nothing to a Decimal gives 0, which the SalaireHoraire rule rejects.
         _salaireHoraire = Nothing
-        _sexe = Enums.Sexe.y.NonDefini
+        _sexe = Enums.Sexe.SexeValeur.NonDefini
     End Sub
 
     ''' <summary>
@@ -68,8 +68,8 @@ Public Class EmploisViewModel
         drEmplois.empl_titulaire = NomTitulaire
         drEmplois.Sous_dossierID = MainContext.SousDossierID
         drEmplois.empl_titre = NomEmploi
-        If Sexe = Enums.Sexe.y.Masculin Then drEmplois.empl_sexe = "M"
-        If Sexe = Enums.Sexe.y.Feminin Then drEmplois.empl_sexe = "F"
+        If Sexe = Enums.Sexe.SexeValeur.Masculin Then drEmplois.empl_sexe = "M"
+        If Sexe = Enums.Sexe.SexeValeur.Feminin Then drEmplois.empl_sexe = "F"
         drEmplois.empl_taux_horaire = SalaireHoraire
 
 
@@ -130,7 +130,7 @@ Public Class EmploisViewModel
 #Region "Variables"
     Private _nomEmploi As String
     Private _nomTitulaire As String
-    Private _sexe As Enums.Sexe.y
+    Private _sexe As Enums.Sexe.SexeValeur
     Private _salaireHoraire As Decimal
     Private _iDemploisSelectionne As Integer
     Private _emplois As Data.Entites.EmploisDataSet.EmploisDataTable
@@ -170,11 +170,11 @@ Public Class EmploisViewModel
         End Set
     End Property
 
-    Public Property Sexe As Enums.Sexe.y
+    Public Property Sexe As Enums.Sexe.SexeValeur
         Get
             Return _sexe
         End Get
-        Set(value As Enums.Sexe.y)
+        Set(value As Enums.Sexe.SexeValeur)
             If _sexe <> value Then
                 _sexe = value
                 OnPropertyChanged(New PropertyChangedEventArgs("Sexe"))

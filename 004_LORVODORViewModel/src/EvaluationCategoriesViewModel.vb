@@ -27,7 +27,7 @@ Partial Public Class EvaluationCategoriesViewModel
                                                                                             Where c.categ_emplo_ID = CategorieSelectionne.categ_empl_ID
                                                                                             Select c)
 
-                Dim critereJustification As SousFacteurCritereJustification.z = SousFacteurCritereJustification.ToSousFacteurCritereJustification(cej.criter_just_ID)
+                Dim critereJustification As SousFacteurCritereJustification.SousFacteurCritereJustificationValeur = SousFacteurCritereJustification.ToSousFacteurCritereJustification(cej.criter_just_ID)
 
                 If Not cej.Isevaluation_just_valeurNull Then
                     SetCritereJustificationValeur(critereJustification, cej.evaluation_just_valeur)
@@ -40,10 +40,10 @@ Partial Public Class EvaluationCategoriesViewModel
 
             ' The level, help flag, justification and titles are loaded only when a sub-factor
             ' is selected.
-            If CriterJustIdSelectionne <> SousFacteurCritereJustification.z.NonDefini AndAlso
-                CriterJustIdSelectionne <> SousFacteurCritereJustification.z.NonDefini Then
+            If CriterJustIdSelectionne <> SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.NonDefini AndAlso
+                CriterJustIdSelectionne <> SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.NonDefini Then
 
-                Dim sousfactuer As SousFacteurCritereJustification.z = SousFacteurCritereJustification.ToSousFacteurCritereJustification(CriterJustIdSelectionne)
+                Dim sousfactuer As SousFacteurCritereJustification.SousFacteurCritereJustificationValeur = SousFacteurCritereJustification.ToSousFacteurCritereJustification(CriterJustIdSelectionne)
                 _idNiveauSousFacteurSelectionne = GetCritereJustificationValeur(sousfactuer)
                 ' This marks the selected sub-factor as the one whose help is shown, and
                 ' clears the help flag of every other sub-factor.
@@ -122,7 +122,7 @@ Partial Public Class EvaluationCategoriesViewModel
     ''' </summary>
     Protected Overrides Function MettreAjour() As Boolean
 
-        If CriterJustIdSelectionne <> SousFacteurCritereJustification.z.NonDefini Then
+        If CriterJustIdSelectionne <> SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.NonDefini Then
 
             Dim categoriePk As Integer = CategorieSelectionne.categ_empl_ID
 
@@ -164,7 +164,7 @@ Partial Public Class EvaluationCategoriesViewModel
 
                     For Each cej As Critere_JustificationDataSet.Critere_JustificationRow In CriteresJustification
 
-                        Dim SousFacteur As SousFacteurCritereJustification.z = SousFacteurCritereJustification.ToSousFacteurCritereJustification(cej.criter_just_ID)
+                        Dim SousFacteur As SousFacteurCritereJustification.SousFacteurCritereJustificationValeur = SousFacteurCritereJustification.ToSousFacteurCritereJustification(cej.criter_just_ID)
                         Dim valeur As Integer = GetCritereJustificationValeur(SousFacteur)
                         Dim justificationSousFacteur As String = GetCritereJustificationJustification(SousFacteur)
 
@@ -277,21 +277,21 @@ Partial Public Class EvaluationCategoriesViewModel
     End Property
 
     'valeur des criteres ET JUSTIFICATIONS selectionnees
-    Private _critereJustificationValeurs As Dictionary(Of SousFacteurCritereJustification.z, Integer)
-    Private ReadOnly Property CritereJustificationValeurs() As Dictionary(Of SousFacteurCritereJustification.z, Integer)
+    Private _critereJustificationValeurs As Dictionary(Of SousFacteurCritereJustification.SousFacteurCritereJustificationValeur, Integer)
+    Private ReadOnly Property CritereJustificationValeurs() As Dictionary(Of SousFacteurCritereJustification.SousFacteurCritereJustificationValeur, Integer)
         Get
             If _critereJustificationValeurs Is Nothing Then
-                _critereJustificationValeurs = New Dictionary(Of SousFacteurCritereJustification.z, Integer)
+                _critereJustificationValeurs = New Dictionary(Of SousFacteurCritereJustification.SousFacteurCritereJustificationValeur, Integer)
             End If
             Return _critereJustificationValeurs
         End Get
     End Property
 
-    Private _critereJustificationJustifications As Dictionary(Of SousFacteurCritereJustification.z, String)
-    Private ReadOnly Property CritereJustificationJustifications() As Dictionary(Of SousFacteurCritereJustification.z, String)
+    Private _critereJustificationJustifications As Dictionary(Of SousFacteurCritereJustification.SousFacteurCritereJustificationValeur, String)
+    Private ReadOnly Property CritereJustificationJustifications() As Dictionary(Of SousFacteurCritereJustification.SousFacteurCritereJustificationValeur, String)
         Get
             If _critereJustificationJustifications Is Nothing Then
-                _critereJustificationJustifications = New Dictionary(Of SousFacteurCritereJustification.z, String)
+                _critereJustificationJustifications = New Dictionary(Of SousFacteurCritereJustification.SousFacteurCritereJustificationValeur, String)
             End If
             Return _critereJustificationJustifications
         End Get
@@ -301,11 +301,11 @@ Partial Public Class EvaluationCategoriesViewModel
     'pour binder la selection
     Public Property Formation() As Integer
         Get
-            Return GetCritereJustificationValeur(SousFacteurCritereJustification.z.Formation)
+            Return GetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Formation)
         End Get
         Set(ByVal value As Integer)
             If Formation <> value Then
-                SetCritereJustificationValeur(SousFacteurCritereJustification.z.Formation, value)
+                SetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Formation, value)
                 EstValeurChangerParUtisaleur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("Formation"))
             End If
@@ -315,11 +315,11 @@ Partial Public Class EvaluationCategoriesViewModel
     'FORMATION JUSTIFICATION
     Public Property FormationJustification As String
         Get
-            Return GetCritereJustificationJustification(SousFacteurCritereJustification.z.Formation)
+            Return GetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Formation)
         End Get
         Set(ByVal Value As String)
             If FormationJustification <> Value Then
-                SetCritereJustificationJustification(SousFacteurCritereJustification.z.Formation, Value)
+                SetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Formation, Value)
                 EstValeurChangerParUtisaleur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("FormationJustification"))
             End If
@@ -330,11 +330,11 @@ Partial Public Class EvaluationCategoriesViewModel
     'pour binder la selection
     Public Property Experience() As Integer
         Get
-            Return GetCritereJustificationValeur(SousFacteurCritereJustification.z.Experience)
+            Return GetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Experience)
         End Get
         Set(ByVal value As Integer)
             If Experience <> value Then
-                SetCritereJustificationValeur(SousFacteurCritereJustification.z.Experience, value)
+                SetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Experience, value)
                 EstValeurChangerParUtisaleur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("Experience"))
             End If
@@ -343,11 +343,11 @@ Partial Public Class EvaluationCategoriesViewModel
 
     Public Property ExperienceJustification As String
         Get
-            Return GetCritereJustificationJustification(SousFacteurCritereJustification.z.Experience)
+            Return GetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Experience)
         End Get
         Set(ByVal Value As String)
             If ExperienceJustification <> Value Then
-                SetCritereJustificationJustification(SousFacteurCritereJustification.z.Experience, Value)
+                SetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Experience, Value)
                 EstValeurChangerParUtisaleur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("ExperienceJustification"))
             End If
@@ -357,11 +357,11 @@ Partial Public Class EvaluationCategoriesViewModel
     'DEXTERITE VALEUR ET JUSTIFICATION
     Public Property Dexterite() As Integer
         Get
-            Return GetCritereJustificationValeur(SousFacteurCritereJustification.z.Dexterite)
+            Return GetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Dexterite)
         End Get
         Set(ByVal value As Integer)
             If Dexterite <> value Then
-                SetCritereJustificationValeur(SousFacteurCritereJustification.z.Dexterite, value)
+                SetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Dexterite, value)
                 EstValeurChangerParUtisaleur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("Dexterite"))
             End If
@@ -370,11 +370,11 @@ Partial Public Class EvaluationCategoriesViewModel
 
     Public Property DexteriteJustification As String
         Get
-            Return GetCritereJustificationJustification(SousFacteurCritereJustification.z.Dexterite)
+            Return GetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Dexterite)
         End Get
         Set(ByVal Value As String)
             If DexteriteJustification <> Value Then
-                SetCritereJustificationJustification(SousFacteurCritereJustification.z.Dexterite, Value)
+                SetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Dexterite, Value)
                 EstValeurChangerParUtisaleur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("DexteriteJustification"))
             End If
@@ -386,11 +386,11 @@ Partial Public Class EvaluationCategoriesViewModel
         Get
             ' Decision is backed by the Imputabilite sub-factor, as are DecisionJustification
             ' and AideDecision.
-            Return GetCritereJustificationValeur(SousFacteurCritereJustification.z.Imputabilite)
+            Return GetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Imputabilite)
         End Get
         Set(ByVal value As Integer)
             If Decision <> value Then
-                SetCritereJustificationValeur(SousFacteurCritereJustification.z.Imputabilite, value)
+                SetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Imputabilite, value)
                 EstValeurChangerParUtisaleur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("Decision"))
             End If
@@ -399,11 +399,11 @@ Partial Public Class EvaluationCategoriesViewModel
 
     Public Property DecisionJustification As String
         Get
-            Return GetCritereJustificationJustification(SousFacteurCritereJustification.z.Imputabilite)
+            Return GetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Imputabilite)
         End Get
         Set(ByVal Value As String)
             If DecisionJustification <> Value Then
-                SetCritereJustificationJustification(SousFacteurCritereJustification.z.Imputabilite, Value)
+                SetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Imputabilite, Value)
                 EstValeurChangerParUtisaleur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("DecisionJustification"))
             End If
@@ -413,11 +413,11 @@ Partial Public Class EvaluationCategoriesViewModel
     'COMMUNICATION VALEUR ET JUSTIFICATION
     Public Property Communication() As Integer
         Get
-            Return GetCritereJustificationValeur(SousFacteurCritereJustification.z.Communication)
+            Return GetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Communication)
         End Get
         Set(ByVal value As Integer)
             If Communication <> value Then
-                SetCritereJustificationValeur(SousFacteurCritereJustification.z.Communication, value)
+                SetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Communication, value)
                 EstValeurChangerParUtisaleur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("Communication"))
             End If
@@ -426,11 +426,11 @@ Partial Public Class EvaluationCategoriesViewModel
 
     Public Property CommunicationJustification As String
         Get
-            Return GetCritereJustificationJustification(SousFacteurCritereJustification.z.Communication)
+            Return GetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Communication)
         End Get
         Set(ByVal Value As String)
             If CommunicationJustification <> Value Then
-                SetCritereJustificationJustification(SousFacteurCritereJustification.z.Communication, Value)
+                SetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Communication, Value)
                 EstValeurChangerParUtisaleur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("CommunicationJustification"))
             End If
@@ -440,11 +440,11 @@ Partial Public Class EvaluationCategoriesViewModel
     'SUPERVISION VALEUR ET JUSTIFICATION
     Public Property Supervision() As Integer
         Get
-            Return GetCritereJustificationValeur(SousFacteurCritereJustification.z.Supervision)
+            Return GetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Supervision)
         End Get
         Set(ByVal value As Integer)
             If Supervision <> value Then
-                SetCritereJustificationValeur(SousFacteurCritereJustification.z.Supervision, value)
+                SetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Supervision, value)
                 EstValeurChangerParUtisaleur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("Supervision"))
             End If
@@ -453,11 +453,11 @@ Partial Public Class EvaluationCategoriesViewModel
 
     Public Property SupervisionJustification As String
         Get
-            Return GetCritereJustificationJustification(SousFacteurCritereJustification.z.Supervision)
+            Return GetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Supervision)
         End Get
         Set(ByVal Value As String)
             If SupervisionJustification <> Value Then
-                SetCritereJustificationJustification(SousFacteurCritereJustification.z.Supervision, Value)
+                SetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Supervision, Value)
                 EstValeurChangerParUtisaleur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("SupervisionJustification"))
             End If
@@ -467,11 +467,11 @@ Partial Public Class EvaluationCategoriesViewModel
     'EFFORT INTELLECTUEL VALEUR ET JUSTIFICATION
     Public Property EffortIntellectuel() As Integer
         Get
-            Return GetCritereJustificationValeur(SousFacteurCritereJustification.z.EffortIntellectuel)
+            Return GetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.EffortIntellectuel)
         End Get
         Set(ByVal value As Integer)
             If EffortIntellectuel <> value Then
-                SetCritereJustificationValeur(SousFacteurCritereJustification.z.EffortIntellectuel, value)
+                SetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.EffortIntellectuel, value)
                 EstValeurChangerParUtisaleur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("EffortIntellectuel"))
             End If
@@ -480,11 +480,11 @@ Partial Public Class EvaluationCategoriesViewModel
 
     Public Property EffortIntellectuelJustification As String
         Get
-            Return GetCritereJustificationJustification(SousFacteurCritereJustification.z.EffortIntellectuel)
+            Return GetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.EffortIntellectuel)
         End Get
         Set(ByVal Value As String)
             If EffortIntellectuelJustification <> Value Then
-                SetCritereJustificationJustification(SousFacteurCritereJustification.z.EffortIntellectuel, Value)
+                SetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.EffortIntellectuel, Value)
                 EstValeurChangerParUtisaleur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("EffortIntellectuelJustification"))
             End If
@@ -494,11 +494,11 @@ Partial Public Class EvaluationCategoriesViewModel
     'CONCENTRATION VALEUR ET JUSTIFICATION
     Public Property Concentration() As Integer
         Get
-            Return GetCritereJustificationValeur(SousFacteurCritereJustification.z.Concentration)
+            Return GetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Concentration)
         End Get
         Set(ByVal value As Integer)
             If Concentration <> value Then
-                SetCritereJustificationValeur(SousFacteurCritereJustification.z.Concentration, value)
+                SetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Concentration, value)
                 EstValeurChangerParUtisaleur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("Concentration"))
             End If
@@ -507,11 +507,11 @@ Partial Public Class EvaluationCategoriesViewModel
 
     Public Property ConcentrationJustification As String
         Get
-            Return GetCritereJustificationJustification(SousFacteurCritereJustification.z.Concentration)
+            Return GetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Concentration)
         End Get
         Set(ByVal Value As String)
             If ConcentrationJustification <> Value Then
-                SetCritereJustificationJustification(SousFacteurCritereJustification.z.Concentration, Value)
+                SetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Concentration, Value)
                 EstValeurChangerParUtisaleur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("ConcentrationJustification"))
             End If
@@ -521,11 +521,11 @@ Partial Public Class EvaluationCategoriesViewModel
     'EFFORT PHYSIQUE VALEURS ET JUSTIFICATION
     Public Property EffortPhysique() As Integer
         Get
-            Return GetCritereJustificationValeur(SousFacteurCritereJustification.z.EffortPhysique)
+            Return GetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.EffortPhysique)
         End Get
         Set(ByVal value As Integer)
             If EffortPhysique <> value Then
-                SetCritereJustificationValeur(SousFacteurCritereJustification.z.EffortPhysique, value)
+                SetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.EffortPhysique, value)
                 EstValeurChangerParUtisaleur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("EffortPhysique"))
             End If
@@ -534,11 +534,11 @@ Partial Public Class EvaluationCategoriesViewModel
 
     Public Property EffortPhysiqueJustification As String
         Get
-            Return GetCritereJustificationJustification(SousFacteurCritereJustification.z.EffortPhysique)
+            Return GetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.EffortPhysique)
         End Get
         Set(ByVal Value As String)
             If EffortPhysiqueJustification <> Value Then
-                SetCritereJustificationJustification(SousFacteurCritereJustification.z.EffortPhysique, Value)
+                SetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.EffortPhysique, Value)
                 EstValeurChangerParUtisaleur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("EffortPhysiqueJustification"))
             End If
@@ -548,11 +548,11 @@ Partial Public Class EvaluationCategoriesViewModel
     'INCONVENIENT VALEUR ET JUSTIFICATION
     Public Property Inconvenient() As Integer
         Get
-            Return GetCritereJustificationValeur(SousFacteurCritereJustification.z.Inconvenient)
+            Return GetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Inconvenient)
         End Get
         Set(ByVal value As Integer)
             If Inconvenient <> value Then
-                SetCritereJustificationValeur(SousFacteurCritereJustification.z.Inconvenient, value)
+                SetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Inconvenient, value)
                 EstValeurChangerParUtisaleur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("Inconvenient"))
             End If
@@ -561,11 +561,11 @@ Partial Public Class EvaluationCategoriesViewModel
 
     Public Property InconvenientJustification As String
         Get
-            Return GetCritereJustificationJustification(SousFacteurCritereJustification.z.Inconvenient)
+            Return GetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Inconvenient)
         End Get
         Set(ByVal Value As String)
             If InconvenientJustification <> Value Then
-                SetCritereJustificationJustification(SousFacteurCritereJustification.z.Inconvenient, Value)
+                SetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Inconvenient, Value)
                 EstValeurChangerParUtisaleur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("InconvenientJustification"))
             End If
@@ -573,11 +573,11 @@ Partial Public Class EvaluationCategoriesViewModel
     End Property
 
     'aide facteur
-    Private _aideSousFacteurs As Dictionary(Of SousFacteurCritereJustification.z, Boolean)
-    Private ReadOnly Property AideSousFacteurs() As Dictionary(Of SousFacteurCritereJustification.z, Boolean)
+    Private _aideSousFacteurs As Dictionary(Of SousFacteurCritereJustification.SousFacteurCritereJustificationValeur, Boolean)
+    Private ReadOnly Property AideSousFacteurs() As Dictionary(Of SousFacteurCritereJustification.SousFacteurCritereJustificationValeur, Boolean)
         Get
             If _aideSousFacteurs Is Nothing Then
-                _aideSousFacteurs = New Dictionary(Of SousFacteurCritereJustification.z, Boolean)
+                _aideSousFacteurs = New Dictionary(Of SousFacteurCritereJustification.SousFacteurCritereJustificationValeur, Boolean)
             End If
             Return _aideSousFacteurs
         End Get
@@ -585,91 +585,91 @@ Partial Public Class EvaluationCategoriesViewModel
 
     Public Property AideFormation() As Boolean
         Get
-            Return GetAideSousFacteur(SousFacteurCritereJustification.z.Formation)
+            Return GetAideSousFacteur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Formation)
         End Get
         Set(ByVal value As Boolean)
-            SetAideSousFacteur(SousFacteurCritereJustification.z.Formation, value)
+            SetAideSousFacteur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Formation, value)
         End Set
     End Property
 
     Public Property AideExperience() As Boolean
         Get
-            Return GetAideSousFacteur(SousFacteurCritereJustification.z.Experience)
+            Return GetAideSousFacteur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Experience)
         End Get
         Set(ByVal value As Boolean)
-            SetAideSousFacteur(SousFacteurCritereJustification.z.Experience, value)
+            SetAideSousFacteur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Experience, value)
         End Set
     End Property
 
     Public Property AideDexterite() As Boolean
         Get
-            Return GetAideSousFacteur(SousFacteurCritereJustification.z.Dexterite)
+            Return GetAideSousFacteur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Dexterite)
         End Get
         Set(ByVal value As Boolean)
-            SetAideSousFacteur(SousFacteurCritereJustification.z.Dexterite, value)
+            SetAideSousFacteur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Dexterite, value)
         End Set
     End Property
 
     Public Property AideDecision() As Boolean
         Get
-            Return GetAideSousFacteur(SousFacteurCritereJustification.z.Imputabilite)
+            Return GetAideSousFacteur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Imputabilite)
         End Get
         Set(ByVal value As Boolean)
-            SetAideSousFacteur(SousFacteurCritereJustification.z.Imputabilite, value)
+            SetAideSousFacteur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Imputabilite, value)
         End Set
     End Property
 
     Public Property AideCommunication() As Boolean
         Get
-            Return GetAideSousFacteur(SousFacteurCritereJustification.z.Communication)
+            Return GetAideSousFacteur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Communication)
         End Get
         Set(ByVal value As Boolean)
-            SetAideSousFacteur(SousFacteurCritereJustification.z.Communication, value)
+            SetAideSousFacteur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Communication, value)
         End Set
     End Property
 
     Public Property AideSupervision() As Boolean
         Get
-            Return GetAideSousFacteur(SousFacteurCritereJustification.z.Supervision)
+            Return GetAideSousFacteur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Supervision)
         End Get
         Set(ByVal value As Boolean)
-            SetAideSousFacteur(SousFacteurCritereJustification.z.Supervision, value)
+            SetAideSousFacteur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Supervision, value)
         End Set
     End Property
 
     Public Property AideEffortIntellectuel() As Boolean
         Get
-            Return GetAideSousFacteur(SousFacteurCritereJustification.z.EffortIntellectuel)
+            Return GetAideSousFacteur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.EffortIntellectuel)
         End Get
         Set(ByVal value As Boolean)
-            SetAideSousFacteur(SousFacteurCritereJustification.z.EffortIntellectuel, value)
+            SetAideSousFacteur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.EffortIntellectuel, value)
         End Set
     End Property
 
     Public Property AideConcentration() As Boolean
         Get
-            Return GetAideSousFacteur(SousFacteurCritereJustification.z.Concentration)
+            Return GetAideSousFacteur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Concentration)
         End Get
         Set(ByVal value As Boolean)
-            SetAideSousFacteur(SousFacteurCritereJustification.z.Concentration, value)
+            SetAideSousFacteur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Concentration, value)
         End Set
     End Property
 
     Public Property AideEffortPhysique() As Boolean
         Get
-            Return GetAideSousFacteur(SousFacteurCritereJustification.z.EffortPhysique)
+            Return GetAideSousFacteur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.EffortPhysique)
         End Get
         Set(ByVal value As Boolean)
-            SetAideSousFacteur(SousFacteurCritereJustification.z.EffortPhysique, value)
+            SetAideSousFacteur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.EffortPhysique, value)
         End Set
     End Property
 
     Public Property AideInconvenient() As Boolean
         Get
-            Return GetAideSousFacteur(SousFacteurCritereJustification.z.Inconvenient)
+            Return GetAideSousFacteur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Inconvenient)
         End Get
         Set(ByVal value As Boolean)
-            SetAideSousFacteur(SousFacteurCritereJustification.z.Inconvenient, value)
+            SetAideSousFacteur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Inconvenient, value)
         End Set
     End Property
 
@@ -974,16 +974,16 @@ Partial Public Class EvaluationCategoriesViewModel
     End Property
 
 
-    Private _criterJustIdSelectionne As SousFacteurCritereJustification.z = SousFacteurCritereJustification.z.NonDefini 'type de relation
+    Private _criterJustIdSelectionne As SousFacteurCritereJustification.SousFacteurCritereJustificationValeur = SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.NonDefini 'type de relation
 
-    Public Property CriterJustIdSelectionne() As SousFacteurCritereJustification.z
+    Public Property CriterJustIdSelectionne() As SousFacteurCritereJustification.SousFacteurCritereJustificationValeur
         Get
 
             ' The sub-factor is chosen lazily, once. The first choice is the first sub-factor
             ' of the selected category whose value is null or 0. Otherwise it is the first
             ' criterion row. After that it changes only through the setter;
             ' SetCriteresJustification and AmorcerProprietes leave it as it is.
-            If _criterJustIdSelectionne = SousFacteurCritereJustification.z.NonDefini Then
+            If _criterJustIdSelectionne = SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.NonDefini Then
 
                 Dim criter_just_ID As Integer = 0
 
@@ -1007,7 +1007,7 @@ Partial Public Class EvaluationCategoriesViewModel
             End If
             Return _criterJustIdSelectionne
         End Get
-        Set(ByVal value As SousFacteurCritereJustification.z)
+        Set(ByVal value As SousFacteurCritereJustification.SousFacteurCritereJustificationValeur)
             _criterJustIdSelectionne = value
         End Set
     End Property
@@ -1140,7 +1140,7 @@ Partial Public Class EvaluationCategoriesViewModel
             'retourner si etape precedante autorise l'etape suivante
             Dim estSuivante As Boolean = (From c As V_CategEvalJustiDataSet.V_CategEvalJustiRow In CategoriesEvaluationJustification
                                           Where (c.Isevaluation_just_valeurNull OrElse c.evaluation_just_valeur = 0) AndAlso
-                                              Not c.categ_decis_predomin.Equals(PredominanceSexuelle.PredominanceSexuelleToString(PredominanceSexuelle.t.Neutre))
+                                              Not c.categ_decis_predomin.Equals(PredominanceSexuelle.PredominanceSexuelleToString(PredominanceSexuelle.PredominanceSexuelleValeur.Neutre))
                                           Select c.Isevaluation_just_valeurNull OrElse c.evaluation_just_valeur = 0).FirstOrDefault
 
             If Not MyBase.EstEtapeSuivanteDisponible OrElse estSuivante Then
@@ -1172,7 +1172,7 @@ Partial Public Class EvaluationCategoriesViewModel
 #Region " CRITERE JUSTIFICATIONS "
 
     'retourne la valeur du sous facteur
-    Private Function GetCritereJustificationValeur(ByVal sousFacteur As SousFacteurCritereJustification.z) As Integer
+    Private Function GetCritereJustificationValeur(ByVal sousFacteur As SousFacteurCritereJustification.SousFacteurCritereJustificationValeur) As Integer
         Dim val As Integer = 0
         ' A sub-factor with no entry reads as 0, meaning no level.
         If CritereJustificationValeurs.ContainsKey(sousFacteur) Then
@@ -1183,7 +1183,7 @@ Partial Public Class EvaluationCategoriesViewModel
     End Function
 
     'modifier ou ajouter la nouvelle valeur
-    Private Sub SetCritereJustificationValeur(ByVal sousFacteur As SousFacteurCritereJustification.z, ByVal valeur As Integer)
+    Private Sub SetCritereJustificationValeur(ByVal sousFacteur As SousFacteurCritereJustification.SousFacteurCritereJustificationValeur, ByVal valeur As Integer)
         ' This replaces any earlier value, so each sub-factor holds one value at most.
         If CritereJustificationValeurs.ContainsKey(sousFacteur) Then
             CritereJustificationValeurs.Remove(sousFacteur)
@@ -1193,7 +1193,7 @@ Partial Public Class EvaluationCategoriesViewModel
     End Sub
 
     'retourne la valeur du sous facteur
-    Private Function GetCritereJustificationJustification(ByVal sousFacteur As SousFacteurCritereJustification.z) As String
+    Private Function GetCritereJustificationJustification(ByVal sousFacteur As SousFacteurCritereJustification.SousFacteurCritereJustificationValeur) As String
         Dim val As String = Nothing
         ' A sub-factor with no entry reads as Nothing.
         If CritereJustificationJustifications.ContainsKey(sousFacteur) Then
@@ -1204,7 +1204,7 @@ Partial Public Class EvaluationCategoriesViewModel
     End Function
 
     'modifier ou ajouter la nouvelle valeur
-    Private Sub SetCritereJustificationJustification(ByVal sousFacteur As SousFacteurCritereJustification.z, ByVal valeur As String)
+    Private Sub SetCritereJustificationJustification(ByVal sousFacteur As SousFacteurCritereJustification.SousFacteurCritereJustificationValeur, ByVal valeur As String)
         If CritereJustificationJustifications.ContainsKey(sousFacteur) Then
             CritereJustificationJustifications.Remove(sousFacteur)
         End If
@@ -1213,7 +1213,7 @@ Partial Public Class EvaluationCategoriesViewModel
     End Sub
 
     'retourne la valeur du sous facteur
-    Private Function GetAideSousFacteur(ByVal sousFacteur As SousFacteurCritereJustification.z) As Boolean
+    Private Function GetAideSousFacteur(ByVal sousFacteur As SousFacteurCritereJustification.SousFacteurCritereJustificationValeur) As Boolean
         Dim val As Boolean = False
         If AideSousFacteurs.ContainsKey(sousFacteur) Then
             val = AideSousFacteurs(sousFacteur)
@@ -1223,7 +1223,7 @@ Partial Public Class EvaluationCategoriesViewModel
     End Function
 
     'modifier ou ajouter la nouvelle valeur
-    Private Sub SetAideSousFacteur(ByVal sousFacteur As SousFacteurCritereJustification.z, ByVal valeur As Boolean)
+    Private Sub SetAideSousFacteur(ByVal sousFacteur As SousFacteurCritereJustification.SousFacteurCritereJustificationValeur, ByVal valeur As Boolean)
         ' Help is shown for one sub-factor at a time, because all other entries are cleared
         ' first. Passing False still clears the others. All ten Aide properties are raised
         ' because any of them may have changed.

@@ -246,24 +246,24 @@ Partial Public Class HistoriqueViewModel
     End Function
 
     Private Function ObtenirRapportsCourants() As List(Of RapportHistorique)
-        Dim scenarios As New List(Of LORVODOR.ViewModel.Enums.Scenario.Scenario)
+        Dim scenarios As New List(Of LORVODOR.ViewModel.Enums.Scenario.ScenarioValeur)
         scenarios.AddRange(MainContext.Scenarios)
-        scenarios.Add(Enums.Scenario.Scenario.ecartAcessible)
+        scenarios.Add(Enums.Scenario.ScenarioValeur.ecartAcessible)
 
         ' sdoss_type is checked for null first because EstNouvelAffichage calls Contains on
         ' it.
         If Not ContexteHistorique.SousDossier.Issdoss_typeNull Then
             Select Case ContexteHistorique.EtatApplication
                 Case EnumEtatApplication.AU
-                    scenarios.Add(Enums.Scenario.Scenario.ecartEtalement)
-                    scenarios.Add(Enums.Scenario.Scenario.ajustementsRequis)
+                    scenarios.Add(Enums.Scenario.ScenarioValeur.ecartEtalement)
+                    scenarios.Add(Enums.Scenario.ScenarioValeur.ajustementsRequis)
 
                     AfficherRapportsOutilCalculSommeForfaitaire = False
 
                 Case EnumEtatApplication.CD, EnumEtatApplication.CA
-                    scenarios.Add(Enums.Scenario.Scenario.modaliteVersementMaintien)
-                    scenarios.Add(Enums.Scenario.Scenario.evolutionEcartsSalariaux)
-                    scenarios.Add(Enums.Scenario.Scenario.outilDeCalculSommeForfaitaireSommaire)
+                    scenarios.Add(Enums.Scenario.ScenarioValeur.modaliteVersementMaintien)
+                    scenarios.Add(Enums.Scenario.ScenarioValeur.evolutionEcartsSalariaux)
+                    scenarios.Add(Enums.Scenario.ScenarioValeur.outilDeCalculSommeForfaitaireSommaire)
 
                     ' The detailed reports are rebuilt before the flag is raised, so bindings
                     ' see the new array when the flag changes.
@@ -271,12 +271,12 @@ Partial Public Class HistoriqueViewModel
                     AfficherRapportsOutilCalculSommeForfaitaire = True
 
                     If EstNouvelAffichage(ContexteHistorique.SousDossier) Then
-                        scenarios.Add(Enums.Scenario.Scenario.evolutionEcartsSalariauxNouvelAffichage)
+                        scenarios.Add(Enums.Scenario.ScenarioValeur.evolutionEcartsSalariauxNouvelAffichage)
                     End If
 
                 Case EnumEtatApplication.CB
-                    scenarios.Add(Enums.Scenario.Scenario.journalisation)
-                    scenarios.Add(Enums.Scenario.Scenario.modaliteVersementExerciceInitial)
+                    scenarios.Add(Enums.Scenario.ScenarioValeur.journalisation)
+                    scenarios.Add(Enums.Scenario.ScenarioValeur.modaliteVersementExerciceInitial)
 
                     AfficherRapportsOutilCalculSommeForfaitaire = False
 
@@ -353,7 +353,7 @@ Partial Public Class HistoriqueViewModel
     End Function
 
     Public Sub ObtenirRapportsDetaillesOutilsDeCalculSommeForfaitaire(sousDossierId As Integer)
-        Dim scenario = Enums.Scenario.Scenario.outilDeCalculSommeForfaitaireDetaille
+        Dim scenario = Enums.Scenario.ScenarioValeur.outilDeCalculSommeForfaitaireDetaille
 
         'Recuperer les rapports de la configuration
         Dim requete = New Text.StringBuilder()

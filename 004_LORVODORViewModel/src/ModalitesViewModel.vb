@@ -116,7 +116,7 @@ Public Class ModalitesViewModel
                 If Me.MainContext.SousDossier.Issdoss_mode_versementNull = False Then
                     Me._modeVersement = Me.MainContext.SousDossier.sdoss_mode_versement
                 Else
-                    Me._modeVersement = LORVODOR.ViewModel.Enums.ModeVersement.ModeVersementToChar(LORVODOR.ViewModel.Enums.ModeVersement.q.Dollar)
+                    Me._modeVersement = LORVODOR.ViewModel.Enums.ModeVersement.ModeVersementToChar(LORVODOR.ViewModel.Enums.ModeVersement.ModeVersementValeur.Dollar)
                 End If
             End If
             Return Me._modeVersement
@@ -150,7 +150,7 @@ Public Class ModalitesViewModel
         Get
             Dim valeurRetour As Boolean = False
             If Me.ModeVersement IsNot Nothing Then
-                valeurRetour = Me.ModeVersement.Equals(LORVODOR.ViewModel.Enums.ModeVersement.ModeVersementToChar(LORVODOR.ViewModel.Enums.ModeVersement.q.Dollar))
+                valeurRetour = Me.ModeVersement.Equals(LORVODOR.ViewModel.Enums.ModeVersement.ModeVersementToChar(LORVODOR.ViewModel.Enums.ModeVersement.ModeVersementValeur.Dollar))
             End If
             Return valeurRetour
         End Get
@@ -163,7 +163,7 @@ Public Class ModalitesViewModel
         Get
             Dim valeurRetour As Boolean = False
             If Me.ModeVersement IsNot Nothing Then
-                valeurRetour = Me.ModeVersement.Equals(LORVODOR.ViewModel.Enums.ModeVersement.ModeVersementToChar(LORVODOR.ViewModel.Enums.ModeVersement.q.Pourcentage))
+                valeurRetour = Me.ModeVersement.Equals(LORVODOR.ViewModel.Enums.ModeVersement.ModeVersementToChar(LORVODOR.ViewModel.Enums.ModeVersement.ModeVersementValeur.Pourcentage))
             End If
             Return valeurRetour
         End Get
@@ -242,7 +242,7 @@ Public Class ModalitesViewModel
         If Me.ModeVersement IsNot Nothing Then
             Me.MainContext.SousDossier.sdoss_mode_versement = Me.ModeVersement
         Else
-            Me.MainContext.SousDossier.sdoss_mode_versement = LORVODOR.ViewModel.Enums.ModeVersement.ModeVersementToChar(LORVODOR.ViewModel.Enums.ModeVersement.q.Dollar) 'Valeur par defaut
+            Me.MainContext.SousDossier.sdoss_mode_versement = LORVODOR.ViewModel.Enums.ModeVersement.ModeVersementToChar(LORVODOR.ViewModel.Enums.ModeVersement.ModeVersementValeur.Dollar) 'Valeur par defaut
         End If
         ' The sub-file is updated first. The validation input below is then built from these same
         ' written values, so it matches what was saved.

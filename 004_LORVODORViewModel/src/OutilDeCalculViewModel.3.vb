@@ -43,9 +43,9 @@ Partial Public Class OutilDeCalculViewModel
             If _maladie Is Nothing AndAlso GroupAvantageSelectionne IsNot Nothing Then
                 Dim srv As New Autre_conge(MainContext.DossiersID, GroupAvantageSelectionne.Groupe_avantage_id, MainContext.SousDossierID)
                 ' Autre_conge rows hold several sub-types, so the filter on
-                ' SousTypeAvantage.Maladie picks the Maladie row only.
+                ' SousTypeAvantage.SousTypeAvantageValeur.Maladie picks the Maladie row only.
                 _maladie = srv.GetData(New Autre_congeCritere() With {.Groupe_avantage_id = GroupAvantageSelectionne.Groupe_avantage_id,
-                                                                      .Sous_type_avntg_id = SousTypeAvantage.Maladie}).FirstOrDefault()
+                                                                      .Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.Maladie}).FirstOrDefault()
             End If
             Return _maladie
         End Get
@@ -523,7 +523,7 @@ Partial Public Class OutilDeCalculViewModel
             Dim estVacances As Boolean = False
 
             If SousTypeAvantageCPSelectionne IsNot Nothing Then
-                estVacances = SousTypeAvantageCPSelectionne.Sous_type_avntg_id = SousTypeAvantage.Vacance
+                estVacances = SousTypeAvantageCPSelectionne.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.Vacances
             End If
 
             Return estVacances
@@ -535,7 +535,7 @@ Partial Public Class OutilDeCalculViewModel
             Dim estConges As Boolean = False
 
             If SousTypeAvantageCPSelectionne IsNot Nothing Then
-                estConges = SousTypeAvantageCPSelectionne.Sous_type_avntg_id = SousTypeAvantage.Conge
+                estConges = SousTypeAvantageCPSelectionne.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.Conges
             End If
 
             Return estConges
@@ -546,7 +546,7 @@ Partial Public Class OutilDeCalculViewModel
             Dim estMaladie As Boolean = False
 
             If SousTypeAvantageCPSelectionne IsNot Nothing Then
-                estMaladie = SousTypeAvantageCPSelectionne.Sous_type_avntg_id = SousTypeAvantage.Maladie
+                estMaladie = SousTypeAvantageCPSelectionne.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.Maladie
             End If
 
             Return estMaladie
@@ -558,7 +558,7 @@ Partial Public Class OutilDeCalculViewModel
             Dim estPause As Boolean = False
 
             If SousTypeAvantageCPSelectionne IsNot Nothing Then
-                estPause = SousTypeAvantageCPSelectionne.Sous_type_avntg_id = SousTypeAvantage.Pause
+                estPause = SousTypeAvantageCPSelectionne.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.Pauses
             End If
 
             Return estPause

@@ -184,7 +184,7 @@ Partial Public Class OutilDeCalculViewModel
                 ' AjouterRemunFlexPeriode is called on it. The other types are returned as
                 ' loaded, even when empty.
                 If _remunFlexPeriodeBonis.Count = 0 Then
-                    AjouterRemunFlexPeriode(_remunFlexPeriodeBonis, SousTypeAvantage.Valeurs.Bonis)
+                    AjouterRemunFlexPeriode(_remunFlexPeriodeBonis, SousTypeAvantage.SousTypeAvantageValeur.Bonis)
                 End If
             End If
             Return _remunFlexPeriodeBonis
@@ -223,7 +223,7 @@ Partial Public Class OutilDeCalculViewModel
             ' field is passed rather than the property, so a table that was never read is not
             ' loaded here. The table and both totals are raised afterwards, so the view
             ' refreshes after the rows change.
-            InitializeRemunFlexPeriod(_remunNbrPeriodCommissions, TypesPeriodesCommissionsSelectionne, _remunFlexPeriodeCommissions, SousTypeAvantage.Valeurs.Commissions, RemunFlexibleCommissionId)
+            InitializeRemunFlexPeriod(_remunNbrPeriodCommissions, TypesPeriodesCommissionsSelectionne, _remunFlexPeriodeCommissions, SousTypeAvantage.SousTypeAvantageValeur.Commissions, RemunFlexibleCommissionId)
             OnPropertyChanged(New PropertyChangedEventArgs("RemunNbrPeriodCommissions"))
             OnPropertyChanged(New PropertyChangedEventArgs("RemunFlexPeriodeCommissions"))
             OnPropertyChanged(New PropertyChangedEventArgs("TotalPeriodeCommissions"))
@@ -238,7 +238,7 @@ Partial Public Class OutilDeCalculViewModel
         Set(value As Integer?)
             _remunNbrPeriodPourboires = value
             ' Same rebuild as for commissions, applied to tips.
-            InitializeRemunFlexPeriod(_remunNbrPeriodPourboires, TypesPeriodesPourboiresSelectionne, _remunFlexPeriodePourboires, SousTypeAvantage.Valeurs.Pourboires, RemunFlexiblePourboiresId)
+            InitializeRemunFlexPeriod(_remunNbrPeriodPourboires, TypesPeriodesPourboiresSelectionne, _remunFlexPeriodePourboires, SousTypeAvantage.SousTypeAvantageValeur.Pourboires, RemunFlexiblePourboiresId)
             OnPropertyChanged(New PropertyChangedEventArgs("RemunNbrPeriodPourboires"))
             OnPropertyChanged(New PropertyChangedEventArgs("RemunFlexPeriodePourboires"))
             OnPropertyChanged(New PropertyChangedEventArgs("TotalPeriodePourboires"))
@@ -253,7 +253,7 @@ Partial Public Class OutilDeCalculViewModel
         Set(value As Integer?)
             _remunNbrPeriodALaPiece = value
             ' Same rebuild as for commissions, applied to piecework.
-            InitializeRemunFlexPeriod(_remunNbrPeriodALaPiece, TypesPeriodesALaPieceSelectionne, _remunFlexPeriodeALaPiece, SousTypeAvantage.Valeurs.ALaPiece, RemunFlexibleALaPieceId)
+            InitializeRemunFlexPeriod(_remunNbrPeriodALaPiece, TypesPeriodesALaPieceSelectionne, _remunFlexPeriodeALaPiece, SousTypeAvantage.SousTypeAvantageValeur.ALaPiece, RemunFlexibleALaPieceId)
             OnPropertyChanged(New PropertyChangedEventArgs("RemunNbrPeriodALaPiece"))
             OnPropertyChanged(New PropertyChangedEventArgs("RemunFlexPeriodeALaPiece"))
             OnPropertyChanged(New PropertyChangedEventArgs("TotalPeriodeALaPiece"))
@@ -314,7 +314,7 @@ Partial Public Class OutilDeCalculViewModel
     ''' </summary>
     Private Sub MettreAjourRemunerationFlexible()
         If SousTypeAvantageRFSelectionne IsNot Nothing Then
-            InitializerCategorieEmploiAvantage(TypeAvantage.Valeurs.RemunerationFlexible, SousTypeAvantageRFSelectionne)
+            InitializerCategorieEmploiAvantage(TypeAvantage.TypeAvantageValeur.RemunerationFlexible, SousTypeAvantageRFSelectionne)
         End If
         If IsSousTypeAvantageRFCommissionsSelectionne Then
             EnregistreRemunerationFlexible(RemunFlexPeriodeCommissions)

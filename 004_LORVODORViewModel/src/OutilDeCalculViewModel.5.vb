@@ -24,7 +24,7 @@ Partial Public Class OutilDeCalculViewModel
     ''' </summary>
     Private Sub InitializeRemunFlexPeriod(nbrPeriod As Integer?, _
                                       typePeriodSelectionne As V_type_periode_renumRow,
-                                      ByRef remunFlexPeriod As V_remun_flex_periodeDataTable, typeAvtg As SousTypeAvantage.aa, remunerationFlexibleId As Integer)
+                                      ByRef remunFlexPeriod As V_remun_flex_periodeDataTable, typeAvtg As SousTypeAvantage.SousTypeAvantageValeur, remunerationFlexibleId As Integer)
         If nbrPeriod IsNot Nothing AndAlso typePeriodSelectionne IsNot Nothing Then
             remunFlexPeriod = New V_remun_flex_periodeDataTable
             Dim remunFlexPeriodRow As V_remun_flex_periodeRow
@@ -73,7 +73,7 @@ Partial Public Class OutilDeCalculViewModel
             _typesPeriodesCommissionsSelectionne = value
             ' The backing field is passed ByRef so the rebuilt table replaces it. The table and
             ' both totals are then raised so bindings pick up the new instance.
-            InitializeRemunFlexPeriod(RemunNbrPeriodCommissions, _typesPeriodesCommissionsSelectionne, _remunFlexPeriodeCommissions, SousTypeAvantage.aa.Commissions, RemunFlexibleCommissionId)
+            InitializeRemunFlexPeriod(RemunNbrPeriodCommissions, _typesPeriodesCommissionsSelectionne, _remunFlexPeriodeCommissions, SousTypeAvantage.SousTypeAvantageValeur.Commissions, RemunFlexibleCommissionId)
             OnPropertyChanged(New PropertyChangedEventArgs("TypesPeriodesCommissionsSelectionne"))
             OnPropertyChanged(New PropertyChangedEventArgs("RemunFlexPeriodeCommissions"))
             OnPropertyChanged(New PropertyChangedEventArgs("TotalPeriodeCommissions"))
@@ -91,7 +91,7 @@ Partial Public Class OutilDeCalculViewModel
         End Get
         Set(ByVal value As V_type_periode_renumRow)
             _typesPeriodesPourboiresSelectionne = value
-            InitializeRemunFlexPeriod(RemunNbrPeriodPourboires, _typesPeriodesPourboiresSelectionne, _remunFlexPeriodePourboires, SousTypeAvantage.aa.Pourboires, RemunFlexiblePourboiresId)
+            InitializeRemunFlexPeriod(RemunNbrPeriodPourboires, _typesPeriodesPourboiresSelectionne, _remunFlexPeriodePourboires, SousTypeAvantage.SousTypeAvantageValeur.Pourboires, RemunFlexiblePourboiresId)
             OnPropertyChanged(New PropertyChangedEventArgs("TypesPeriodesPourboiresSelectionne"))
             OnPropertyChanged(New PropertyChangedEventArgs("RemunFlexPeriodePourboires"))
             OnPropertyChanged(New PropertyChangedEventArgs("TotalPeriodePourboires"))
@@ -110,7 +110,7 @@ Partial Public Class OutilDeCalculViewModel
         End Get
         Set(ByVal value As V_type_periode_renumRow)
             _typesPeriodesALaPieceSelectionne = value
-            InitializeRemunFlexPeriod(RemunNbrPeriodALaPiece, _typesPeriodesALaPieceSelectionne, _remunFlexPeriodeALaPiece, SousTypeAvantage.aa.ALaPiece, RemunFlexibleALaPieceId)
+            InitializeRemunFlexPeriod(RemunNbrPeriodALaPiece, _typesPeriodesALaPieceSelectionne, _remunFlexPeriodeALaPiece, SousTypeAvantage.SousTypeAvantageValeur.ALaPiece, RemunFlexibleALaPieceId)
             OnPropertyChanged(New PropertyChangedEventArgs("TypesPeriodesALaPieceSelectionne"))
             OnPropertyChanged(New PropertyChangedEventArgs("RemunFlexPeriodeALaPiece"))
             OnPropertyChanged(New PropertyChangedEventArgs("TotalPeriodeALaPiece"))
@@ -265,11 +265,11 @@ Partial Public Class OutilDeCalculViewModel
     ''' GroupAvantageSelectionne must not be Nothing. The added row is a single period of type Nulle
     ''' with number 0.
     ''' </summary>
-    Public Sub AjouterRemunFlexPeriode(ByRef remunFlexPeriodDT As V_remun_flex_periodeDataTable, Optional ByVal sousTypeAvantage As SousTypeAvantage.aa = Nothing)
+    Public Sub AjouterRemunFlexPeriode(ByRef remunFlexPeriodDT As V_remun_flex_periodeDataTable, Optional ByVal sousTypeAvantage As SousTypeAvantage.SousTypeAvantageValeur = Nothing)
         Dim remunFlexPeriodRow As V_remun_flex_periodeRow = remunFlexPeriodDT.NewV_remun_flex_periodeRow
         remunFlexPeriodRow.remun_nbr_period = 1
-        remunFlexPeriodRow.renum_type_period = Enums.TypePeriod.Nulle
-        remunFlexPeriodRow.type_period_desc = TypePeriodToString(Enums.TypePeriod.Nulle)
+        remunFlexPeriodRow.renum_type_period = Enums.TypePeriod.TypePeriodValeur.Nulle
+        remunFlexPeriodRow.type_period_desc = TypePeriodToString(Enums.TypePeriod.TypePeriodValeur.Nulle)
         remunFlexPeriodRow.remun_typeDonnees = 0
         remunFlexPeriodRow.Groupe_avantage_id = GroupAvantageSelectionne.Groupe_avantage_id
 

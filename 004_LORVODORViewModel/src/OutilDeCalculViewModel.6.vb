@@ -369,7 +369,7 @@ Partial Public Class OutilDeCalculViewModel
         If SousTypeAvantageRTSelectionne Is Nothing Then
             Return
         End If
-        InitializerCategorieEmploiAvantage(TypeAvantage.Retraite, SousTypeAvantageRTSelectionne)
+        InitializerCategorieEmploiAvantage(TypeAvantage.TypeAvantageValeur.Retraite, SousTypeAvantageRTSelectionne)
         Dim avantageValeurPecuniaireModel As New LORVODOR.Model.Avantage_val_pecuniaire(MainContext.DossiersID,
                                                                                     GroupAvantageSelectionne.Groupe_avantage_id, MainContext.SousDossierID)
 

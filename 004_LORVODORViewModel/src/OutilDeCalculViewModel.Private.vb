@@ -178,7 +178,7 @@ Partial Public Class OutilDeCalculViewModel
 
         ' Visite un avantage de la catégorie d'emploi.
         If (SousTypeAvantageCPSelectionne IsNot Nothing) Then
-            InitializerCategorieEmploiAvantage(TypeAvantage.HeuresChomeesEtPayees, SousTypeAvantageCPSelectionne)
+            InitializerCategorieEmploiAvantage(TypeAvantage.TypeAvantageValeur.HeuresChomeesEtPayees, SousTypeAvantageCPSelectionne)
         End If
 
         ' Sauvegarder les vaconces services.

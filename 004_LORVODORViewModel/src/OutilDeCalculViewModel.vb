@@ -1,7 +1,7 @@
 Imports LORVODOR.Utilitaires.ListExtensions
 Imports LORVODOR.ViewModel.Base
 Imports LORVODOR.ViewModel.Enums
-Imports LORVODOR.ViewModel.Constantes
+Imports LORVODOR.ViewModel.Enums.Constantes
 Imports LORVODOR.Data.Entites
 Imports LORVODOR.Utilitaires
 

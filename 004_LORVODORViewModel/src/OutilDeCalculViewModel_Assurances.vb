@@ -1,5 +1,5 @@
 Imports LORVODOR.ViewModel.Enums
-Imports LORVODOR.ViewModel.Constantes
+Imports LORVODOR.ViewModel.Enums.Constantes
 Imports LORVODOR.Data.Entites
 
 Partial Public Class OutilDeCalculViewModel
@@ -27,7 +27,7 @@ Partial Public Class OutilDeCalculViewModel
     Private Sub MettreAjourAssurances()
         If SousTypeAvantageAssSelectionne IsNot Nothing Then
             ' initialiser la categ et le sous type de l'avantage évalué
-            InitializerCategorieEmploiAvantage(TypeAvantage.ad.Assurances, SousTypeAvantageAssSelectionne)
+            InitializerCategorieEmploiAvantage(TypeAvantage.TypeAvantageValeur.Assurances, SousTypeAvantageAssSelectionne)
 
             Dim dossier As New Model.Avantage_val_pecuniaire(MainContext.DossiersID, GroupAvantageSelectionne.Groupe_avantage_id, MainContext.SousDossierID)
             ' Global pay is recomputed once, explicitly, after all rows below are written.
@@ -143,7 +143,7 @@ Partial Public Class OutilDeCalculViewModel
 
             ' Keeps insurance sub-types and the AutresID row. The synthetic AutresID row is
             ' then appended.
-            For Each sousTypesAvantage In SousTypesAvantages.Where(Function(sta As V_sous_type_avantageDataSet.V_sous_type_avantageRow) sta.Type_avantage_id = TypeAvantage.ad.Assurances Or sta.Sous_type_avntg_id = AutresID)
+            For Each sousTypesAvantage In SousTypesAvantages.Where(Function(sta As V_sous_type_avantageDataSet.V_sous_type_avantageRow) sta.Type_avantage_id = TypeAvantage.TypeAvantageValeur.Assurances Or sta.Sous_type_avntg_id = AutresID)
                 sousTypesAvantagesAss.ImportRow(sousTypesAvantage)
             Next
             Dim sousTypeAvantage = sousTypesAvantagesAss.NewV_sous_type_avantageRow()
@@ -204,14 +204,14 @@ Partial Public Class OutilDeCalculViewModel
             ' setter, this keeps the detail table.
             If value IsNot Nothing Then
                 ' Master rows 23 to 27 all map to the single sub-type
-                ' TypeAvantage.ad.PrestationDeSante. 23 is also the first id given to a new
+                ' SousTypeAvantage.SousTypeAvantageValeur.AssAutre01. 23 is also the first id given to a new
                 ' "other" row.
                 If value.Sous_type_avntg_id = 23 OrElse _
                    value.Sous_type_avntg_id = 24 OrElse _
                    value.Sous_type_avntg_id = 25 OrElse _
                    value.Sous_type_avntg_id = 26 OrElse _
                    value.Sous_type_avntg_id = 27 Then
-                    _sousTypeAvantageAssSelectionne = SousTypesAvantagesAssurances.Where(Function(sta As V_sous_type_avantageDataSet.V_sous_type_avantageRow) sta.Sous_type_avntg_id = TypeAvantage.ad.PrestationDeSante).FirstOrDefault
+                    _sousTypeAvantageAssSelectionne = SousTypesAvantagesAssurances.Where(Function(sta As V_sous_type_avantageDataSet.V_sous_type_avantageRow) sta.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.AssAutre01).FirstOrDefault
                 Else
                     _sousTypeAvantageAssSelectionne = SousTypesAvantagesAssurances.Where(Function(sta As V_sous_type_avantageDataSet.V_sous_type_avantageRow) sta.Sous_type_avntg_id = value.Sous_type_avntg_id).FirstOrDefault
                 End If

@@ -24,7 +24,7 @@ Partial Public Class OutilDeCalculViewModel
     ''' </summary>
     Private Sub MettreAjourAutresAvantagesHorsSalaire()
         ' remettre à zéro la catégorie d'emploi (avec 0 séparement)
-        InitializerCategorieEmploiAvantage(TypeAvantage.ad.AutresAvantagesHorsSalaire, Nothing)
+        InitializerCategorieEmploiAvantage(TypeAvantage.TypeAvantageValeur.AutresAvantagesHorsSalaire, Nothing)
 
         ' Unlike the insurance save, this leaves EstCalculRemunGlobalAutomatique as the
         ' service sets it and does not call CalculerRemunGlobale.

@@ -79,8 +79,8 @@ Public Class PredominanceSexuelleViewModel
     ''' more of the total, e.g. 6 women and 4 men gives 6 / 10 = 0.6, so Feminin. With 5 and 5
     ''' neither share reaches 0.6, so Neutre.
     ''' </summary>
-    Private Function Determiner60Pourcent(nbFemmes As Integer?, nbHomme As Integer?) As PredominanceSexuelle.t
-        Dim retour = PredominanceSexuelle.t.NonDefini
+    Private Function Determiner60Pourcent(nbFemmes As Integer?, nbHomme As Integer?) As PredominanceSexuelle.PredominanceSexuelleValeur
+        Dim retour = PredominanceSexuelle.PredominanceSexuelleValeur.NonDefini
         If nbFemmes.HasValue AndAlso nbHomme.HasValue Then
             Dim nbFemme = nbFemmes.Value
             Dim nbMale = nbHomme.Value
@@ -88,12 +88,12 @@ Public Class PredominanceSexuelleViewModel
             ' "/" on two Integers yields a Double. With 0 women and 0 men both tests see 0 / 0 =
             ' NaN, which is never >= 0.6, so the result is Neutre.
             If nbFemme / nbTotal >= 0.6 Then
-                retour = PredominanceSexuelle.t.Feminin
+                retour = PredominanceSexuelle.PredominanceSexuelleValeur.Feminin
             ElseIf nbMale / nbTotal >= 0.6 Then
-                retour = PredominanceSexuelle.t.Masculin
+                retour = PredominanceSexuelle.PredominanceSexuelleValeur.Masculin
 
             Else
-                retour = PredominanceSexuelle.t.Neutre
+                retour = PredominanceSexuelle.PredominanceSexuelleValeur.Neutre
             End If
         End If
         Return retour
@@ -165,19 +165,19 @@ Public Class PredominanceSexuelleViewModel
         End Set
     End Property
 
-    Public ReadOnly Property SoixantePerc() As PredominanceSexuelle.t
+    Public ReadOnly Property SoixantePerc() As PredominanceSexuelle.PredominanceSexuelleValeur
         Get
             ' Computed on every read and never stored in this view model.
             Return Determiner60Pourcent(Me.NombreDFemmes, Me.NombreDHommes)
         End Get
     End Property
 
-    Private _stereotype As PredominanceSexuelle.t
-    Public Property Stereotype() As PredominanceSexuelle.t
+    Private _stereotype As PredominanceSexuelle.PredominanceSexuelleValeur
+    Public Property Stereotype() As PredominanceSexuelle.PredominanceSexuelleValeur
         Get
             Return _stereotype
         End Get
-        Set(value As PredominanceSexuelle.t)
+        Set(value As PredominanceSexuelle.PredominanceSexuelleValeur)
             If _stereotype <> value Then
                 _stereotype = value
                 OnPropertyChanged(New PropertyChangedEventArgs("Stereotype"))
@@ -185,12 +185,12 @@ Public Class PredominanceSexuelleViewModel
         End Set
     End Property
 
-    Private _historique As PredominanceSexuelle.t
-    Public Property Historique() As PredominanceSexuelle.t
+    Private _historique As PredominanceSexuelle.PredominanceSexuelleValeur
+    Public Property Historique() As PredominanceSexuelle.PredominanceSexuelleValeur
         Get
             Return _historique
         End Get
-        Set(value As PredominanceSexuelle.t)
+        Set(value As PredominanceSexuelle.PredominanceSexuelleValeur)
             If _historique <> value Then
                 _historique = value
                 OnPropertyChanged(New PropertyChangedEventArgs("Historique"))
@@ -198,12 +198,12 @@ Public Class PredominanceSexuelleViewModel
         End Set
     End Property
 
-    Private _pourcentageEffectif As PredominanceSexuelle.t
-    Public Property PourcentageEffectif() As PredominanceSexuelle.t
+    Private _pourcentageEffectif As PredominanceSexuelle.PredominanceSexuelleValeur
+    Public Property PourcentageEffectif() As PredominanceSexuelle.PredominanceSexuelleValeur
         Get
             Return _pourcentageEffectif
         End Get
-        Set(value As PredominanceSexuelle.t)
+        Set(value As PredominanceSexuelle.PredominanceSexuelleValeur)
             If _pourcentageEffectif <> value Then
                 _pourcentageEffectif = value
                 OnPropertyChanged(New PropertyChangedEventArgs("PourcentageEffectif"))
@@ -211,12 +211,12 @@ Public Class PredominanceSexuelleViewModel
         End Set
     End Property
 
-    Private _decision As PredominanceSexuelle.t
-    Public Property Decision() As PredominanceSexuelle.t
+    Private _decision As PredominanceSexuelle.PredominanceSexuelleValeur
+    Public Property Decision() As PredominanceSexuelle.PredominanceSexuelleValeur
         Get
             Return _decision
         End Get
-        Set(value As PredominanceSexuelle.t)
+        Set(value As PredominanceSexuelle.PredominanceSexuelleValeur)
             If _decision <> value Then
                 _decision = value
                 OnPropertyChanged(New PropertyChangedEventArgs("Decision"))
@@ -293,7 +293,7 @@ Public Class PredominanceSexuelleViewModel
             Dim firstItem As Categorie_EmploiDataSet.Categorie_EmploiRow = (From c As Categorie_EmploiDataSet.Categorie_EmploiRow In CategoriesEmplois
                  Where c.Iscateg_decis_predominNull OrElse
                      c.categ_decis_predomin Is DBNull.Value OrElse
-                     c.categ_decis_predomin = Enums.PredominanceSexuelle.PredominanceSexuelleToString(Enums.PredominanceSexuelle.t.NonDefini)
+                     c.categ_decis_predomin = Enums.PredominanceSexuelle.PredominanceSexuelleToString(Enums.PredominanceSexuelle.PredominanceSexuelleValeur.NonDefini)
                  Select c).FirstOrDefault()
             ' The base class must also allow the next step.
             If Not MyBase.EstEtapeSuivanteDisponible OrElse firstItem IsNot Nothing Then
@@ -338,10 +338,10 @@ Public Class PredominanceSexuelleViewModel
         _nomCategorie = Nothing
         _nombreDHommes = Nothing
         _nombreDFemmes = Nothing
-        _stereotype = PredominanceSexuelle.t.NonDefini
-        _historique = PredominanceSexuelle.t.NonDefini
-        _pourcentageEffectif = PredominanceSexuelle.t.NonDefini
-        _decision = PredominanceSexuelle.t.NonDefini
+        _stereotype = PredominanceSexuelle.PredominanceSexuelleValeur.NonDefini
+        _historique = PredominanceSexuelle.PredominanceSexuelleValeur.NonDefini
+        _pourcentageEffectif = PredominanceSexuelle.PredominanceSexuelleValeur.NonDefini
+        _decision = PredominanceSexuelle.PredominanceSexuelleValeur.NonDefini
         _justification = Nothing
     End Sub
 

@@ -9,7 +9,7 @@ Public Class PropertyExceptionArgs
 
     Private _Message As String
     Private _ColumnName As String
-    Private _Type As Enums.ResultatOperation.v
+    Private _Type As Enums.ResultatOperation.ResultatEnum
 
     Public Sub New(ByVal message As String, ByVal columnName As String)
         Me.New(message)
@@ -18,7 +18,7 @@ Public Class PropertyExceptionArgs
     Public Sub New(ByVal message As String)
         MyBase.New()
         Me.Message = message
-        Me.Type = Enums.ResultatOperation.v.NonDefini
+        Me.Type = Enums.ResultatOperation.ResultatEnum.NonDefini
     End Sub
 
     Public Property Message() As String
@@ -37,11 +37,11 @@ Public Class PropertyExceptionArgs
             _ColumnName = value
         End Set
     End Property
-    Public Property Type() As Enums.ResultatOperation.v
+    Public Property Type() As Enums.ResultatOperation.ResultatEnum
         Get
             Return _Type
         End Get
-        Set(ByVal value As Enums.ResultatOperation.v)
+        Set(ByVal value As Enums.ResultatOperation.ResultatEnum)
             _Type = value
         End Set
     End Property

@@ -86,17 +86,17 @@ Public Class RapportViewModel
         Dim sql As StringBuilder = Nothing
 
         'trier les rapports selon l'état de l'application ainsi le rapport des taux horaires par rapport à ceux des maximums monétaires est affiché en premier dans la liste de disponibilité par exemple
-        Dim list As New List(Of Enums.Scenario.w)()
+        Dim list As New List(Of Enums.Scenario.ScenarioValeur)()
         ' The final order comes from the @ordre sort below, not from the order of this list.
         ' The list only decides which scenarios are included.
         list.AddRange(Me.MainContext.Scenarios)
-        list.Add(LORVODOR.ViewModel.Enums.Scenario.w.rapportSeulement)
+        list.Add(LORVODOR.ViewModel.Enums.Scenario.ScenarioValeur.rapportSeulement)
 
         ' The extra scenarios need the RMU_13 validation to return no error, or the evaluation
         ' mode to be MethodeAutre.
-        If Me.RMU_13_ValiderPonderationSousDossier(Nothing) Is Nothing OrElse Enums.ModeEvaluation.ToModeEvaluation(Me.MainContext.SousDossier.sdoss_mode_evaluation) = Enums.ModeEvaluation.m.MethodeAutre Then
+        If Me.RMU_13_ValiderPonderationSousDossier(Nothing) Is Nothing OrElse Enums.ModeEvaluation.ToModeEvaluation(Me.MainContext.SousDossier.sdoss_mode_evaluation) = Enums.ModeEvaluation.ModeEval.MethodeAutre Then
 
-            list.Add(LORVODOR.ViewModel.Enums.Scenario.w.ecartAcessible)
+            list.Add(LORVODOR.ViewModel.Enums.Scenario.ScenarioValeur.ecartAcessible)
 
             ' With a null sdoss_type, only ecartAcessible is added here and no state-specific
             ' report appears.
@@ -104,13 +104,13 @@ Public Class RapportViewModel
                 Select Case Me.MainContext.EtatApplication
 
                     Case EnumEtatApplication.Harmonisation
-                        list.Add(LORVODOR.ViewModel.Enums.Scenario.w.ecartEtalement)
-                        list.Add(LORVODOR.ViewModel.Enums.Scenario.w.ajustementsRequis)
+                        list.Add(LORVODOR.ViewModel.Enums.Scenario.ScenarioValeur.ecartEtalement)
+                        list.Add(LORVODOR.ViewModel.Enums.Scenario.ScenarioValeur.ajustementsRequis)
 
                     Case EnumEtatApplication.Equite, EnumEtatApplication.RMU
-                        list.Add(LORVODOR.ViewModel.Enums.Scenario.w.modaliteVersementMaintien)
-                        list.Add(LORVODOR.ViewModel.Enums.Scenario.w.evolutionEcartsSalariaux)
-                        list.Add(LORVODOR.ViewModel.Enums.Scenario.w.outilDeCalculSommeForfaitaireSommaire)
+                        list.Add(LORVODOR.ViewModel.Enums.Scenario.ScenarioValeur.modaliteVersementMaintien)
+                        list.Add(LORVODOR.ViewModel.Enums.Scenario.ScenarioValeur.evolutionEcartsSalariaux)
+                        list.Add(LORVODOR.ViewModel.Enums.Scenario.ScenarioValeur.outilDeCalculSommeForfaitaireSommaire)
                         ' The detailed reports are only rebuilt in the Equite and RMU states.
                         ' The flag set next is what tells consumers to include them.
                         ObtenirRapportsDetaillesOutilsDeCalculSommeForfaitaire()
@@ -118,14 +118,14 @@ Public Class RapportViewModel
 
 
                     Case EnumEtatApplication.Implantation
-                        list.Add(LORVODOR.ViewModel.Enums.Scenario.w.modaliteVersementExerciceInitial)
+                        list.Add(LORVODOR.ViewModel.Enums.Scenario.ScenarioValeur.modaliteVersementExerciceInitial)
 
                 End Select
 
             End If
         End If
 
-        For Each scenarioId As Enums.Scenario.w In list
+        For Each scenarioId As Enums.Scenario.ScenarioValeur In list
             ' Scenarios are joined as an XPath union. An enum formats as its member name, so
             ' two scenarios give "//rapport[parent::scenario[@id='rapportSeulement']] |
             ' //rapport[parent::scenario[@id='ecartAcessible']]". A union yields each node
@@ -178,7 +178,7 @@ Public Class RapportViewModel
     ''' single configured node for outilDeCalculSommeForfaitaireDetaille.
     ''' </summary>
     Public Sub ObtenirRapportsDetaillesOutilsDeCalculSommeForfaitaire()
-        Dim scenarioId As ViewModel.Enums.Scenario.w = Scenario.w.outilDeCalculSommeForfaitaireDetaille
+        Dim scenarioId As ViewModel.Enums.Scenario.ScenarioValeur = Scenario.ScenarioValeur.outilDeCalculSommeForfaitaireDetaille
 
         Dim nav As XPathNavigator = Me.MainContext.ConfigXML.CreateNavigator()
         Dim exprRapportsDetaillees As XPathExpression

@@ -16,8 +16,8 @@ Partial Public Class SousDossierViewModel
     Private _sousDossiers As Sous_dossierDataSet.Sous_dossierDataTable
     Private _nomEntreprise As String
     Private _nomGroupe As String
-    Private _tailleEntreprise As ab = ab.NonDefini
-    Private _activiteARealiser As b = b.NonDefini
+    Private _tailleEntreprise As TailleEntrepriseEnum = TailleEntrepriseEnum.NonDefini
+    Private _activiteARealiser As ActiviteARealiserEnum = ActiviteARealiserEnum.NonDefini
     Private _dateExerciceInitial As Date? = Nothing
     Private _dateEvaluationMaintient As Date? = Nothing
     Private _isEnabledDateEvaluationMaintient As Boolean = False
@@ -70,21 +70,21 @@ Partial Public Class SousDossierViewModel
 
                     End If
                 Case "TailleEntreprise"
-                    If TailleEntreprise = ab.NonDefini Then
+                    If TailleEntreprise = TailleEntrepriseEnum.NonDefini Then
                         result = GetDomaineValeurMessage("OUV-000002")
                     End If
                 Case "ActiviteARealiser"
-                    If ActiviteARealiser = b.NonDefini Then
+                    If ActiviteARealiser = ActiviteARealiserEnum.NonDefini Then
                         result = GetDomaineValeurMessage("OUV-000014")
                     End If
                 Case "DateExerciceInitial"
-                    If ActiviteARealiser = b.ExerciceInitial Then
+                    If ActiviteARealiser = ActiviteARealiserEnum.ExerciceInitial Then
                         If Not DateExerciceInitial.HasValue Then
                             result = GetDomaineValeurMessage("OUV-000100")
                         End If
                     End If
                 Case "DateEvaluationMaintient"
-                    If ActiviteARealiser = b.EvaluationMaintient Then
+                    If ActiviteARealiser = ActiviteARealiserEnum.EvaluationMaintient Then
                         If Not DateEvaluationMaintient.HasValue Then
                             result = GetDomaineValeurMessage("OUV-000200")
                         End If
@@ -103,7 +103,7 @@ Partial Public Class SousDossierViewModel
 
     Public ReadOnly Property EstNavigationDisponible As Boolean
         Get
-            Return Not MainContext.Scenarios.Contains(Scenario.w.acceuilSansDossier)
+            Return Not MainContext.Scenarios.Contains(Scenario.ScenarioValeur.acceuilSansDossier)
         End Get
     End Property
 
@@ -165,15 +165,15 @@ Partial Public Class SousDossierViewModel
 
     Public ReadOnly Property IsEnabledNomGroupe As Boolean
         Get
-            Return (TailleEntreprise <> ab.De10A49)
+            Return (TailleEntreprise <> TailleEntrepriseEnum.De10A49)
         End Get
     End Property
 
-    Public Property TailleEntreprise As ab
+    Public Property TailleEntreprise As TailleEntrepriseEnum
         Get
             Return _tailleEntreprise
         End Get
-        Set(ByVal value As ab)
+        Set(ByVal value As TailleEntrepriseEnum)
             If _tailleEntreprise <> value Then
                 Dim estChangementValide = True
                 If SousDossierSelectionne IsNot Nothing Then
@@ -182,7 +182,7 @@ Partial Public Class SousDossierViewModel
                         ' For 10 to 49: EA1 is reset to null, ENA1, EA2 and ENA2 are refused
                         ' with NAV-150000, and any other non-null type is refused with
                         ' NAV-140000. A null type allows the change.
-                        Case ab.De10A49
+                        Case TailleEntrepriseEnum.De10A49
                             If Not SousDossierSelectionne.Issdoss_typeNull Then
                                 If SousDossierSelectionne.sdoss_type = "EA1" Then
                                     SousDossierSelectionne.Setsdoss_typeNull()
@@ -200,7 +200,7 @@ Partial Public Class SousDossierViewModel
                         ' For 50 and more: EA1 and EA are reset to null, ENA, ENA1, EA2 and
                         ' ENA2 are refused with NAV-160000, and any other non-null type is
                         ' refused with NAV-140000.
-                        Case ab.De50A99, ab.CentEtPlus
+                        Case TailleEntrepriseEnum.De50A99, TailleEntrepriseEnum.CentEtPlus
                             If Not SousDossierSelectionne.Issdoss_typeNull Then
                                 If SousDossierSelectionne.sdoss_type = "EA1" OrElse SousDossierSelectionne.sdoss_type = "EA" Then
                                     SousDossierSelectionne.Setsdoss_typeNull()
@@ -218,7 +218,7 @@ Partial Public Class SousDossierViewModel
                 ' On refusal the old size is kept and no change notification is raised.
                 If estChangementValide Then
                     _tailleEntreprise = value
-                    If _tailleEntreprise = ab.De10A49 Then
+                    If _tailleEntreprise = TailleEntrepriseEnum.De10A49 Then
 
                         ' The group name is not used for 10 to 49 employees (see
                         ' IsEnabledNomGroupe), so it is cleared.
@@ -233,20 +233,20 @@ Partial Public Class SousDossierViewModel
         End Set
     End Property
 
-    Public Property ActiviteARealiser As b
+    Public Property ActiviteARealiser As ActiviteARealiserEnum
         Get
             Return _activiteARealiser
         End Get
-        Set(ByVal value As b)
+        Set(ByVal value As ActiviteARealiserEnum)
             If _activiteARealiser <> value Then
                 Dim estChangementValide = True
                 If SousDossierSelectionne IsNot Nothing Then
                     ' Rules apply only when replacing an activity that was already set. The
                     ' first choice from NonDefini is always accepted.
-                    If _activiteARealiser <> b.NonDefini Then
+                    If _activiteARealiser <> ActiviteARealiserEnum.NonDefini Then
 
                         Select Case value
-                            Case b.ExerciceInitial
+                            Case ActiviteARealiserEnum.ExerciceInitial
                                 If Not SousDossierSelectionne.Issdoss_typeNull Then
 
                                     ' Switching to the initial exercise is refused for M1NA.
@@ -277,7 +277,7 @@ Partial Public Class SousDossierViewModel
 
                                 End If
 
-                            Case b.EvaluationMaintient
+                            Case ActiviteARealiserEnum.EvaluationMaintient
                                 If Not SousDossierSelectionne.Issdoss_typeNull Then
                                     ' EA and EA1 are reset to null. Any other non-null type
                                     ' refuses the switch with NAV-130000.
@@ -297,7 +297,7 @@ Partial Public Class SousDossierViewModel
                 ' the evaluation branch, so it clears the initial exercise date.
                 If estChangementValide Then
                     _activiteARealiser = value
-                    If _activiteARealiser = b.ExerciceInitial Then
+                    If _activiteARealiser = ActiviteARealiserEnum.ExerciceInitial Then
 
                         ' This setter raises no notification; the
                         ' IsEnabledDateEvaluationMaintient notification below covers it.
@@ -344,14 +344,14 @@ Partial Public Class SousDossierViewModel
                 ' activity. For example, type "EA" with no date is disabled.
                 If (SDType = "EA1" OrElse SDType = "EA") AndAlso DateExerciceInitial.HasValue Then
                     Return True
-                ElseIf String.IsNullOrEmpty(SDType) AndAlso ActiviteARealiser = b.ExerciceInitial Then
+                ElseIf String.IsNullOrEmpty(SDType) AndAlso ActiviteARealiser = ActiviteARealiserEnum.ExerciceInitial Then
                     Return True
 
                 Else
                     Return False
                 End If
             Else
-                Return (ActiviteARealiser = b.ExerciceInitial)
+                Return (ActiviteARealiser = ActiviteARealiserEnum.ExerciceInitial)
             End If
         End Get
     End Property
@@ -396,7 +396,7 @@ Partial Public Class SousDossierViewModel
             ' With a sub-file selected, the stored flag is ignored and enablement follows the
             ' activity.
             If SousDossierSelectionne IsNot Nothing Then
-                Return (ActiviteARealiser = b.EvaluationMaintient)
+                Return (ActiviteARealiser = ActiviteARealiserEnum.EvaluationMaintient)
             Else
                 Return _isEnabledDateEvaluationMaintient
             End If
@@ -438,8 +438,8 @@ Partial Public Class SousDossierViewModel
     Protected Overrides Sub AmorcerProprietes()
         _nomEntreprise = Nothing
         _nomGroupe = Nothing
-        _tailleEntreprise = ab.NonDefini
-        _activiteARealiser = b.NonDefini
+        _tailleEntreprise = TailleEntrepriseEnum.NonDefini
+        _activiteARealiser = ActiviteARealiserEnum.NonDefini
         _dateExerciceInitial = Nothing
         _dateEvaluationMaintient = Nothing
         _isEnabledDateEvaluationMaintient = False
@@ -458,7 +458,7 @@ Partial Public Class SousDossierViewModel
 
             ' The size is assigned to the field directly, so the type rules in the
             ' TailleEntreprise setter do not run while loading.
-            _tailleEntreprise = CType(sousDossier.sdoss_taille_entreprise, ab)
+            _tailleEntreprise = CType(sousDossier.sdoss_taille_entreprise, TailleEntrepriseEnum)
 
 
             If Not sousDossier.Issdoss_typeNull Then
@@ -473,9 +473,9 @@ Partial Public Class SousDossierViewModel
             If Not sousDossier.Issdoss_date_delai_realNull Then
                 Select Case ActiviteARealiser
 
-                    Case b.ExerciceInitial
+                    Case ActiviteARealiserEnum.ExerciceInitial
                         _dateExerciceInitial = sousDossier.sdoss_date_delai_real
-                    Case b.EvaluationMaintient
+                    Case ActiviteARealiserEnum.EvaluationMaintient
                         _dateEvaluationMaintient = sousDossier.sdoss_date_delai_real
 
                 End Select

@@ -2,7 +2,7 @@
 Imports System.IO
 Imports System.Net.Sockets
 Imports System.Text
-Imports System.Threading
+Imports System.Threading.Tasks
 Imports Npgsql
 
 Partial Friend Class Session
@@ -44,7 +44,7 @@ Partial Friend Class Session
     Private _noTx As Long
     Private _procedure As String = ""
     Private _commande As NpgsqlCommand
-    Private _veille, _attention, _perdu As Boolean
+    Private _attention, _perdu As Boolean
 
     Public Sub New(ByVal client As TcpClient)
         _client = client
@@ -170,7 +170,14 @@ Partial Friend Class Session
                 End Using
             End If
         Catch ex As Exception
-            Console.Error.WriteLine("Réinitialisation : " & ex.Message)
+            ' A PostgreSQL session ended by another one (SINGLE_USER, OFFLINE) is opened again.
+            Try
+                If EstRompue(_cnx) Then
+                    _cnx.Close()
+                    _cnx.Open()
+                End If
+            Catch
+            End Try
         End Try
     End Sub
 
@@ -206,29 +213,11 @@ Partial Friend Class Session
     Private Sub Traiter(ByVal action As Action, ByVal jetonFinal As Byte)
         _attention = False
         _perdu = False
-        _veille = True
-        Dim veilleur As New Thread(AddressOf Veiller) With {.IsBackground = True}
-        veilleur.Start()
         Dim erreur As Boolean = False
+        Dim tache As Task = Task.Run(action)
         Try
-            action()
-        Catch ex As Exception
-            erreur = True
-            Signaler(ex)
-        Finally
-            Volatile.Write(_veille, False)
-            veilleur.Join()
-        End Try
-        If _perdu Then Throw New IOException("Client parti")
-        If _attention Then _r.Vider()
-        _r.Done(jetonFinal, If(_attention, Reponse.DONE_ATTN, If(erreur, Reponse.DONE_ERROR, 0)))
-        Envoyer()
-    End Sub
-
-    Private Sub Veiller()
-        Try
-            While Volatile.Read(_veille)
-                If _client.Client.Poll(100000, SelectMode.SelectRead) Then
+            Do Until tache.Wait(20)
+                If Not (_attention OrElse _perdu) AndAlso _client.Client.Poll(0, SelectMode.SelectRead) Then
                     If _client.Client.Available = 0 Then
                         _perdu = True
                     Else
@@ -236,13 +225,23 @@ Partial Friend Class Session
                         If m Is Nothing Then _perdu = True Else _attention = (m.Type = 6)
                     End If
                     Annuler()
-                    Exit While
                 End If
-            End While
+            Loop
+        Catch ex As AggregateException
+            erreur = True
+            Signaler(ex.InnerException)
         Catch ex As Exception
             _perdu = True
             Annuler()
+            Try
+                tache.Wait()
+            Catch
+            End Try
         End Try
+        If _perdu Then Throw New IOException("Client parti")
+        If _attention Then _r.Vider()
+        _r.Done(jetonFinal, If(_attention, Reponse.DONE_ATTN, If(erreur, Reponse.DONE_ERROR, 0)))
+        Envoyer()
     End Sub
 
     Private Sub Annuler()

@@ -29,7 +29,7 @@ Public Class MethodeIndChoixModaliteConverter
             ' A non-null Paire column wins, so the pair method is shown whatever
             ' categ_choix_mod_ind holds.
             If Not aRow.IsPaireNull Then
-                aResult = ViewModel.Enums.MethodeIndChoixModalite.GetDescription(ViewModel.Enums.MethodeIndChoixModalite.MethodeIndChoixModalite.Paire)
+                aResult = ViewModel.Enums.MethodeIndChoixModalite.GetDescription(ViewModel.Enums.MethodeIndChoixModalite.MethodeChoixModalite.Paire)
             ElseIf Not aRow.Iscateg_choix_mod_indNull Then
                 ' Reached only without Paire. If both columns are null, the result stays Nothing
                 ' and the field is blank.

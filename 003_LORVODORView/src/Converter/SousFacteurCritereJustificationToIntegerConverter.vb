@@ -20,7 +20,7 @@ Public Class SousFacteurCritereJustificationToIntegerConverter
     Public Function Convert(ByVal value As Object, ByVal targetType As System.Type, ByVal parameter As Object, ByVal culture As System.Globalization.CultureInfo) As Object Implements System.Windows.Data.IValueConverter.Convert
         ' The stored number comes from ToInteger, so both directions must use this pair of helpers
         ' for a value to round-trip.
-        Return ViewModel.Enums.SousFacteurCritereJustification.ToInteger(DirectCast(value, ViewModel.Enums.SousFacteurCritereJustification.SousFacteurCritereJustification))
+        Return ViewModel.Enums.SousFacteurCritereJustification.ToInteger(DirectCast(value, ViewModel.Enums.SousFacteurCritereJustification.SousFacteurCritereJustificationValeur))
     End Function
 
     ''' <summary>

@@ -56,7 +56,7 @@ Namespace UserControl
         Private Sub btnEnregistrer_Click(sender As Object, e As RoutedEventArgs) Handles btnEnregistrer.Click
             ' OrElse shows the overwrite confirmation only when a benefit of the selected subtype
             ' already exists. Otherwise the save goes ahead without asking.
-            If Not OutilDeCalculVM.IsExistantAvantageACategorie(ViewModel.Enums.TypeAvantage.TypeAvantage.Assurance, OutilDeCalculVM.SousTypeAvantageAssSelectionne) OrElse MainWindow.AfficherMessage(OutilDeCalculVM.GetDomaineValeurMessage("OCC-000027"), MessageBoxButton.OKCancel) = MessageBoxResult.OK Then
+            If Not OutilDeCalculVM.IsExistantAvantageACategorie(ViewModel.Enums.TypeAvantage.TypeAvantageValeur.Assurances, OutilDeCalculVM.SousTypeAvantageAssSelectionne) OrElse MainWindow.AfficherMessage(OutilDeCalculVM.GetDomaineValeurMessage("OCC-000027"), MessageBoxButton.OKCancel) = MessageBoxResult.OK Then
                 'Sauvegarder
                 OutilDeCalculVM.Sauvegarder()
                 ucErreur.Text = OutilDeCalculVM.Error

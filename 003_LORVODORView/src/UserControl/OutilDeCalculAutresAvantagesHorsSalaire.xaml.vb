@@ -53,7 +53,7 @@ Namespace UserControl
         Private Sub btnEnregistrer_Click(sender As Object, e As RoutedEventArgs) Handles btnEnregistrer.Click
             ' No subtype is passed for this category. The overwrite prompt appears only when
             ' IsExistantAvantageACategorie reports an existing benefit.
-            If Not OutilDeCalculVM.IsExistantAvantageACategorie(ViewModel.Enums.TypeAvantage.TypeAvantage.AutresAvantagesHorsTableauCalcul, Nothing) OrElse MainWindow.AfficherMessage(OutilDeCalculVM.GetDomaineValeurMessage("OCC-000027"), MessageBoxButton.OKCancel) = MessageBoxResult.OK Then
+            If Not OutilDeCalculVM.IsExistantAvantageACategorie(ViewModel.Enums.TypeAvantage.TypeAvantageValeur.AutresAvantagesHorsSalaire, Nothing) OrElse MainWindow.AfficherMessage(OutilDeCalculVM.GetDomaineValeurMessage("OCC-000027"), MessageBoxButton.OKCancel) = MessageBoxResult.OK Then
                 OutilDeCalculVM.Sauvegarder()
                 ucErreur.Text = OutilDeCalculVM.Error
                 'Réinitialiser le dataGrid

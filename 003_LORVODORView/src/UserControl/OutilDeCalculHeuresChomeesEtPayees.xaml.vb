@@ -67,7 +67,7 @@ Public Class OutilDeCalculHeuresChomeesEtPayees
     Private Sub btnEnregistrer_Click(sender As Object, e As RoutedEventArgs) Handles btnEnregistrer.Click
         ' If an entry already exists for the selected subtype under PayeesECH, the user must
         ' confirm; Cancel leaves everything unsaved.
-        If OutilDeCalculVM.IsExistantAvantageACategorie(TypeAvantage.TypeAvantage.PayeesECH, OutilDeCalculVM.SousTypeAvantageCPSelectionne) Then
+        If OutilDeCalculVM.IsExistantAvantageACategorie(TypeAvantage.TypeAvantageValeur.HeuresChomeesEtPayees, OutilDeCalculVM.SousTypeAvantageCPSelectionne) Then
             If MainWindow.AfficherMessage(OutilDeCalculVM.GetDomaineValeurMessage("OCC-000027"), MessageBoxButton.OKCancel) <> MessageBoxResult.OK Then
                 Return
             End If

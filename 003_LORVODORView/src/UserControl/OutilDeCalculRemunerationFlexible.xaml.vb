@@ -60,7 +60,7 @@ Namespace UserControl
 
       ' The user must confirm before overwriting a piece-work benefit already recorded for the
       ' selected subtype. Cancel returns before anything is saved.
-      If OutilDeCalculVM.IsExistantAvantageACategorie(Enums.TypeAvantage.TypeAvantage.ALaPiece, OutilDeCalculVM.SousTypeAvantageRFSelectionne) Then
+      If OutilDeCalculVM.IsExistantAvantageACategorie(Enums.TypeAvantage.TypeAvantageValeur.RemunerationFlexible, OutilDeCalculVM.SousTypeAvantageRFSelectionne) Then
         If Not MainWindow.AfficherMessage(OutilDeCalculVM.GetDomaineValeurMessage("OCC-000027"), MessageBoxButton.OKCancel) = MessageBoxResult.OK Then
           Return
         End If
@@ -97,7 +97,7 @@ Namespace UserControl
     End Sub
 
     Private Sub ucSousTypeAvantageAutre_AjouterAutre(ByVal sender As Object, ByVal e As RoutedEventArgs) Handles ucSousTypeAvantageAutre.AjouterAutre
-      OutilDeCalculVM.AjouterRemunFlexPeriode(OutilDeCalculVM.RemunFlexPeriodeAutre, Enums.SousTypeAvantage.SousTypeAvantage.Autre)
+      OutilDeCalculVM.AjouterRemunFlexPeriode(OutilDeCalculVM.RemunFlexPeriodeAutre, Enums.SousTypeAvantage.SousTypeAvantageValeur.RFAutre01)
     End Sub
 
     Private Sub btnFermer_Click(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs) Handles btnFermer.Click

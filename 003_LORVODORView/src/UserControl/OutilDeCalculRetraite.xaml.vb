@@ -58,7 +58,7 @@ Namespace UserControl
     Private Sub btnEnregistrer_Click(sender As Object, e As RoutedEventArgs) Handles btnEnregistrer.Click
       ' Overwriting an existing retirement benefit for the selected subtype needs OK. Cancel
       ' returns before Sauvegarder.
-      If OutilDeCalculVM.IsExistantAvantageACategorie(Enums.TypeAvantage.TypeAvantage.Retraite, OutilDeCalculVM.SousTypeAvantageRTSelectionne) Then
+      If OutilDeCalculVM.IsExistantAvantageACategorie(Enums.TypeAvantage.TypeAvantageValeur.Retraite, OutilDeCalculVM.SousTypeAvantageRTSelectionne) Then
         If Not MainWindow.AfficherMessage(OutilDeCalculVM.GetDomaineValeurMessage("OCC-000027"), MessageBoxButton.OKCancel) = MessageBoxResult.OK Then
           Return
         End If

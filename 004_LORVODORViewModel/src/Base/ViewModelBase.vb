@@ -254,12 +254,12 @@ Public MustInherit Class ViewModelBase
         Dim messageErreur As PropertyExceptionArgs = Nothing
 
         ' OrElse short-circuits, so the null checks guard the member accesses after them. The size
-        ' must be set and be a defined TailleEntreprise.ab value, and the deadline date must be
+        ' must be set and be a defined TailleEntreprise.TailleEntrepriseEnum value, and the deadline date must be
         ' set.
         If Me.MainContext.Dossier Is Nothing OrElse Me.MainContext.SousDossier Is Nothing _
             OrElse String.IsNullOrEmpty(Me.MainContext.Dossier.doss_nom_entreprise) _
             OrElse Me.MainContext.SousDossier.Issdoss_taille_entrepriseNull() _
-            OrElse Not [Enum].IsDefined(GetType(TailleEntreprise.ab), Me.MainContext.SousDossier.sdoss_taille_entreprise) _
+            OrElse Not [Enum].IsDefined(GetType(TailleEntreprise.TailleEntrepriseEnum), Me.MainContext.SousDossier.sdoss_taille_entreprise) _
             OrElse Me.MainContext.SousDossier.Issdoss_date_delai_realNull() Then
             estValide = False
 
@@ -311,7 +311,7 @@ Public MustInherit Class ViewModelBase
 
         prORet = RMU_02_ValiderEmploisEtCategorie()
         If prORet Is Nothing Then
-            Dim typeResultat As ResultatOperation.v = ResultatOperation.v.NonDefini
+            Dim typeResultat As ResultatOperation.ResultatEnum = ResultatOperation.ResultatEnum.NonDefini
             'On vérifie s'il y a des catégories sans aucune prédominance
             Dim categorieEmploiBO As New LORVODOR.Model.Categorie_Emploi(Me.MainContext.DossiersID)
             Dim nbCatSansDecisions As Integer = categorieEmploiBO.GetNombreCategorieSansDecision(New LORVODOR.Data.Entites.Categorie_EmploiCritere() With {.Sous_dossierID = Me.MainContext.SousDossierID})
@@ -322,24 +322,24 @@ Public MustInherit Class ViewModelBase
                 messageErreur.AppendLine(Me.GetDomaineValeurMessage("NAV-210000"))
 
                 'On vérifie s'il y a des catégories sans aucune prédominance masculine
-            ElseIf categorieEmploiBO.GetNombreCategoriePredominance(New LORVODOR.Data.Entites.Categorie_EmploiCritere() With {.Categ_decis_predomin = LORVODOR.ViewModel.Enums.Sexe.SexeToString(LORVODOR.ViewModel.Enums.Sexe.y.Masculin), .Sous_dossierID = Me.MainContext.SousDossierID}) = 0 Then
+            ElseIf categorieEmploiBO.GetNombreCategoriePredominance(New LORVODOR.Data.Entites.Categorie_EmploiCritere() With {.Categ_decis_predomin = LORVODOR.ViewModel.Enums.Sexe.SexeToString(LORVODOR.ViewModel.Enums.Sexe.SexeValeur.Masculin), .Sous_dossierID = Me.MainContext.SousDossierID}) = 0 Then
                 ' Both branches show NAV-220000. Only Type differs, which lets the caller tell a
                 ' maintenance sub-case apart.
                 If TypeSousDossier.EstDossierMaintient(Me.MainContext.SousDossier.sdoss_type) Then
                     messageErreur.AppendLine(Me.GetDomaineValeurMessage("NAV-220000"))
-                    typeResultat = ResultatOperation.v.ErreurAucuneCategoriePredomM_Maintient
+                    typeResultat = ResultatOperation.ResultatEnum.ErreurAucuneCategoriePredomM_Maintient
                 Else
                     messageErreur.AppendLine(Me.GetDomaineValeurMessage("NAV-220000"))
-                    typeResultat = ResultatOperation.v.ErreurConversionOutilDeCalcul
+                    typeResultat = ResultatOperation.ResultatEnum.ErreurConversionOutilDeCalcul
                 End If
-            ElseIf categorieEmploiBO.GetNombreCategoriePredominance(New LORVODOR.Data.Entites.Categorie_EmploiCritere() With {.Categ_decis_predomin = LORVODOR.ViewModel.Enums.Sexe.SexeToString(LORVODOR.ViewModel.Enums.Sexe.y.Feminin), .Sous_dossierID = Me.MainContext.SousDossierID}) = 0 Then
+            ElseIf categorieEmploiBO.GetNombreCategoriePredominance(New LORVODOR.Data.Entites.Categorie_EmploiCritere() With {.Categ_decis_predomin = LORVODOR.ViewModel.Enums.Sexe.SexeToString(LORVODOR.ViewModel.Enums.Sexe.SexeValeur.Feminin), .Sous_dossierID = Me.MainContext.SousDossierID}) = 0 Then
                 ' While an event is in progress, a different message replaces NAV-230000.
                 If Not IsNothing(Me.MainContext.EvenementEnCours) Then
                     messageErreur.AppendLine(Me.GetDomaineValeurMessage("NAV-000099"))
                 Else
                     messageErreur.AppendLine(Me.GetDomaineValeurMessage("NAV-230000"))
                 End If
-                typeResultat = ResultatOperation.v.AffichageResultatOuCategorie
+                typeResultat = ResultatOperation.ResultatEnum.AffichageResultatOuCategorie
             End If
 
             If messageErreur.Length > 0 Then
@@ -361,7 +361,7 @@ Public MustInherit Class ViewModelBase
         Dim prORet As PropertyExceptionArgs = RMU_03_ValiderPredominance(args)
 
         ' A null evaluation mode passes this check; only MethodeAutre blocks.
-        If prORet Is Nothing AndAlso Me.MainContext.SousDossier.Issdoss_mode_evaluationNull = False AndAlso ModeEvaluation.ToModeEvaluation(Me.MainContext.SousDossier.sdoss_mode_evaluation) = ModeEvaluation.m.MethodeAutre Then
+        If prORet Is Nothing AndAlso Me.MainContext.SousDossier.Issdoss_mode_evaluationNull = False AndAlso ModeEvaluation.ToModeEvaluation(Me.MainContext.SousDossier.sdoss_mode_evaluation) = ModeEvaluation.ModeEval.MethodeAutre Then
             prORet = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-240000"))
         End If
 
@@ -419,7 +419,7 @@ Public MustInherit Class ViewModelBase
     ''' <remarks>Appel RMU 6</remarks>
     Protected Function RMU_15_ValiderMethodeEvaluation(ByVal args As String) As PropertyExceptionArgs
         Dim prORet As PropertyExceptionArgs = Nothing
-        Dim modeEval As ModeEvaluation.m = ModeEvaluation.m.NonDefini
+        Dim modeEval As ModeEvaluation.ModeEval = ModeEvaluation.ModeEval.NonDefini
 
         If Me.MainContext.SousDossier.Issdoss_mode_evaluationNull = False Then
             modeEval = ModeEvaluation.ToModeEvaluation(Me.MainContext.SousDossier.sdoss_mode_evaluation)
@@ -429,9 +429,9 @@ Public MustInherit Class ViewModelBase
         ' and weighting. MethodeAutre skips both and instead requires a weighting on every
         ' category.
         Select Case modeEval
-            Case ModeEvaluation.m.NonDefini, ModeEvaluation.m.MethodeLORVODOR
+            Case ModeEvaluation.ModeEval.NonDefini, ModeEvaluation.ModeEval.MethodeLORVODOR
                 prORet = RMU_13_ValiderPonderationSousDossier(args)
-            Case ModeEvaluation.m.MethodeAutre
+            Case ModeEvaluation.ModeEval.MethodeAutre
                 'S'il n'y a pas toutes les prédominances d'inscrites
                 prORet = RMU_03_ValiderPredominance(args)
                 If prORet Is Nothing Then
@@ -446,8 +446,8 @@ Public MustInherit Class ViewModelBase
         ' The company-size check runs only when the evaluation checks above passed.
         If prORet Is Nothing AndAlso Me.MainContext.SousDossier.Issdoss_taille_entrepriseNull = False Then
 
-            Dim taille As TailleEntreprise.ab = TailleEntreprise.ToTailleEntreprise(Me.MainContext.SousDossier.sdoss_taille_entreprise)
-            If taille = TailleEntreprise.ab.De50A99 OrElse taille = TailleEntreprise.ab.CentEtPlus Then
+            Dim taille As TailleEntreprise.TailleEntrepriseEnum = TailleEntreprise.ToTailleEntreprise(Me.MainContext.SousDossier.sdoss_taille_entreprise)
+            If taille = TailleEntreprise.TailleEntrepriseEnum.De50A99 OrElse taille = TailleEntreprise.TailleEntrepriseEnum.CentEtPlus Then
                 ' AndAlso binds tighter than OrElse. A null type blocks in any application state,
                 ' while a type other than EA2 or ENA2 blocks only in ResultatDeuxiemeCalcul_08.
                 If Me.MainContext.SousDossier.Issdoss_typeNull OrElse (Me.MainContext.SousDossier.sdoss_type <> "EA2" AndAlso Me.MainContext.SousDossier.sdoss_type <> "ENA2") _
@@ -469,7 +469,7 @@ Public MustInherit Class ViewModelBase
         Dim prORet As PropertyExceptionArgs = RMU_15_ValiderMethodeEvaluation(args)
 
         If prORet Is Nothing Then
-            Dim modeEstimation As MethodeEstimationEcart.k = MethodeEstimationEcart.k.NonDefini
+            Dim modeEstimation As MethodeEstimationEcart.MethodeEstimationEcartEnum = MethodeEstimationEcart.MethodeEstimationEcartEnum.NonDefini
             ' The row is re-read from the database rather than taken from MainContext, so the
             ' saved estimation method is used. A row must exist for SousDossierID.
             Dim sdossRow As LORVODOR.Data.Entites.Sous_dossierDataSet.Sous_dossierRow = (New LORVODOR.Model.Sous_dossier(Me.MainContext.DossiersID)).GetData(New LORVODOR.Data.Entites.Sous_dossierCritere() With {.Sous_dossierID = Me.MainContext.SousDossierID}).FirstOrDefault
@@ -478,7 +478,7 @@ Public MustInherit Class ViewModelBase
 
                 ' Only the individual method needs a modality chosen per category; other methods
                 ' pass.
-                If modeEstimation = MethodeEstimationEcart.k.Individuelle Then
+                If modeEstimation = MethodeEstimationEcart.MethodeEstimationEcartEnum.Individuelle Then
                     Dim categorieEmploiBO As New LORVODOR.Model.Categorie_Emploi(Me.MainContext.DossiersID)
                     Dim nb As Integer = categorieEmploiBO.GetNbCategorieChoixModaliteNulle(Me.MainContext.SousDossierID)
                     If nb > 0 Then
@@ -504,7 +504,7 @@ Public MustInherit Class ViewModelBase
     ''' <returns>Retourne null si la validation ne comporte aucune erreur sinon retourne le message d'erreur correspondant</returns>
     Protected Function RMU_21_ValiderEcartSalariaux(ByVal args As String) As PropertyExceptionArgs
         Dim prORet As PropertyExceptionArgs = Nothing
-        Dim modeEval As ModeEvaluation.m = ModeEvaluation.m.NonDefini
+        Dim modeEval As ModeEvaluation.ModeEval = ModeEvaluation.ModeEval.NonDefini
         If Me.MainContext.SousDossier.Issdoss_mode_evaluationNull = False Then
             modeEval = ModeEvaluation.ToModeEvaluation(Me.MainContext.SousDossier.sdoss_mode_evaluation)
         End If
@@ -513,7 +513,7 @@ Public MustInherit Class ViewModelBase
         Dim categorieEmploiBO As New LORVODOR.Model.Categorie_Emploi(Me.MainContext.DossiersID)
         Dim nbPonderationNulle As Integer
         Select Case modeEval
-            Case ModeEvaluation.m.MethodeAutre
+            Case ModeEvaluation.ModeEval.MethodeAutre
                 prORet = RMU_03_ValiderPredominance(args)
                 If prORet Is Nothing Then
                     nbPonderationNulle = categorieEmploiBO.GetNbPonderationNullMethodeAutreSousDossier(Me.MainContext.SousDossierID)
@@ -544,8 +544,8 @@ Public MustInherit Class ViewModelBase
             Else
                 'Vérifie si le sous dossier est un dossier 2
                 If Me.MainContext.SousDossier.Issdoss_taille_entrepriseNull() = False Then
-                    Dim taille As TailleEntreprise.ab = TailleEntreprise.ToTailleEntreprise(Me.MainContext.SousDossier.sdoss_taille_entreprise)
-                    If taille = TailleEntreprise.ab.De50A99 OrElse taille = TailleEntreprise.ab.CentEtPlus Then
+                    Dim taille As TailleEntreprise.TailleEntrepriseEnum = TailleEntreprise.ToTailleEntreprise(Me.MainContext.SousDossier.sdoss_taille_entreprise)
+                    If taille = TailleEntreprise.TailleEntrepriseEnum.De50A99 OrElse taille = TailleEntreprise.TailleEntrepriseEnum.CentEtPlus Then
                         ' For 50 to 99 and 100 or more employees, the type must be EA2, ENA2 or a
                         ' maintenance type. A null type always blocks.
                         If Me.MainContext.SousDossier.Issdoss_typeNull OrElse (Me.MainContext.SousDossier.sdoss_type <> "EA2" AndAlso Me.MainContext.SousDossier.sdoss_type <> "ENA2" AndAlso TypeSousDossier.EstDossierMaintient(Me.MainContext.SousDossier.sdoss_type) = False) Then
@@ -559,8 +559,8 @@ Public MustInherit Class ViewModelBase
         'Vérifie si le sous dossier est un dossier 2
         If prORet Is Nothing AndAlso Me.MainContext.SousDossier.Issdoss_taille_entrepriseNull() = False Then
 
-            Dim taille As TailleEntreprise.ab = TailleEntreprise.ToTailleEntreprise(Me.MainContext.SousDossier.sdoss_taille_entreprise)
-            If taille = TailleEntreprise.ab.De50A99 OrElse taille = TailleEntreprise.ab.CentEtPlus Then
+            Dim taille As TailleEntreprise.TailleEntrepriseEnum = TailleEntreprise.ToTailleEntreprise(Me.MainContext.SousDossier.sdoss_taille_entreprise)
+            If taille = TailleEntreprise.TailleEntrepriseEnum.De50A99 OrElse taille = TailleEntreprise.TailleEntrepriseEnum.CentEtPlus Then
                 If Me.MainContext.SousDossier.Issdoss_typeNull OrElse (Me.MainContext.SousDossier.sdoss_type <> "EA2" AndAlso Me.MainContext.SousDossier.sdoss_type <> "ENA2" AndAlso TypeSousDossier.EstDossierMaintient(Me.MainContext.SousDossier.sdoss_type) = False) Then
                     prORet = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-270000"))
                 End If
@@ -584,7 +584,7 @@ Public MustInherit Class ViewModelBase
 
             If nbCatSansDecisions > 0 Then
                 prORet = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-210000"))
-            ElseIf categorieEmploiBO.GetNombreCategoriePredominance(New LORVODOR.Data.Entites.Categorie_EmploiCritere() With {.Categ_decis_predomin = LORVODOR.ViewModel.Enums.Sexe.SexeToString(LORVODOR.ViewModel.Enums.Sexe.y.Masculin), .Sous_dossierID = Me.MainContext.SousDossierID}) = 0 Then
+            ElseIf categorieEmploiBO.GetNombreCategoriePredominance(New LORVODOR.Data.Entites.Categorie_EmploiCritere() With {.Categ_decis_predomin = LORVODOR.ViewModel.Enums.Sexe.SexeToString(LORVODOR.ViewModel.Enums.Sexe.SexeValeur.Masculin), .Sous_dossierID = Me.MainContext.SousDossierID}) = 0 Then
                 prORet = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-220000"))
             End If
         End If

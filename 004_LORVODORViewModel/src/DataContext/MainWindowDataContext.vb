@@ -87,11 +87,11 @@ Namespace DataContext
             OnPropertyChanged(New PropertyChangedEventArgs("Scenarios2"))
         End Sub
 
-        Public Sub AjouterScenarioDynamique(IdScenario As Scenario.w)
+        Public Sub AjouterScenarioDynamique(IdScenario As Scenario.ScenarioValeur)
             AjouterScenario(IdScenario)
             OnPropertyChanged(New PropertyChangedEventArgs("Scenarios2"))
         End Sub
-        Public Sub RetirerScenarioDynamique(IdScenario As Scenario.w)
+        Public Sub RetirerScenarioDynamique(IdScenario As Scenario.ScenarioValeur)
             If (Scenarios.Contains(IdScenario)) Then
                 ArrayModule.RemoveAt(_scenarios, Array.IndexOf(_scenarios, IdScenario))
                 ' The current step ID is kept here, unlike in AjouterScenario.
@@ -108,16 +108,16 @@ Namespace DataContext
         Private Sub AfficherScenarioMethodeEvaluation(methode As Integer)
             If methode = 2 Then
 
-                If (Scenarios.Contains(Scenario.w.methodeEvaluationLORVODOR)) Then
-                    ArrayModule.RemoveAt(_scenarios, Array.IndexOf(_scenarios, Scenario.w.methodeEvaluationLORVODOR))
+                If (Scenarios.Contains(Scenario.ScenarioValeur.methodeEvaluationLORVODOR)) Then
+                    ArrayModule.RemoveAt(_scenarios, Array.IndexOf(_scenarios, Scenario.ScenarioValeur.methodeEvaluationLORVODOR))
                 End If
-                AjouterScenario(Scenario.w.methodeEvaluationAutre)
+                AjouterScenario(Scenario.ScenarioValeur.methodeEvaluationAutre)
             Else
-                If (Scenarios.Contains(Scenario.w.methodeEvaluationAutre)) Then
-                    ArrayModule.RemoveAt(_scenarios, Array.IndexOf(_scenarios, Scenario.w.methodeEvaluationAutre))
+                If (Scenarios.Contains(Scenario.ScenarioValeur.methodeEvaluationAutre)) Then
+                    ArrayModule.RemoveAt(_scenarios, Array.IndexOf(_scenarios, Scenario.ScenarioValeur.methodeEvaluationAutre))
                 End If
 
-                AjouterScenario(Scenario.w.methodeEvaluationLORVODOR)
+                AjouterScenario(Scenario.ScenarioValeur.methodeEvaluationLORVODOR)
 
             End If
         End Sub
@@ -321,10 +321,10 @@ Namespace DataContext
         End Property
 
 
-        Public ReadOnly Property MethodeEvaluation As ModeEvaluation.m
+        Public ReadOnly Property MethodeEvaluation As ModeEvaluation.ModeEval
             Get
 
-                Dim mode As ModeEvaluation.m = ModeEvaluation.m.MethodeLORVODOR
+                Dim mode As ModeEvaluation.ModeEval = ModeEvaluation.ModeEval.MethodeLORVODOR
                 ' This reads the field directly, so the sub-file must already be loaded. A null
                 ' column gives MethodeLORVODOR.
                 If Not _sousDossier.Issdoss_mode_evaluationNull Then
@@ -346,7 +346,7 @@ Namespace DataContext
 
                     If Me._sousDossier IsNot Nothing Then
                         'ON figure que ce scénario commun est present dans tout les type de dossiers
-                        AjouterScenario(Scenario.w.commun)
+                        AjouterScenario(Scenario.ScenarioValeur.commun)
 
                         ' On cherche les scénarios liés au type du sous-dossier
                         ' ------------------------------------------------------
@@ -354,31 +354,31 @@ Namespace DataContext
                             ' ModeEdition and EtapeDemarrage pick the event scenarios. Other
                             ' states pick scenarios by the activity derived from the type.
                             If EtatApplication = EnumEtatApplication.ModeEdition OrElse EtatApplication = EnumEtatApplication.EtapeDemarrage Then
-                                AjouterScenario(Scenario.w.evenement)
+                                AjouterScenario(Scenario.ScenarioValeur.evenement)
 
                                 ' evenementApresPremierMaintient is added in every case. The
                                 ' first-maintenance scenario is added only when the check passes.
                                 If AfficherScenarioPremierMaintient() Then
-                                    AjouterScenario(Scenario.w.evenementPremierMaintient)
+                                    AjouterScenario(Scenario.ScenarioValeur.evenementPremierMaintient)
                                 End If
-                                AjouterScenario(Scenario.w.evenementApresPremierMaintient)
+                                AjouterScenario(Scenario.ScenarioValeur.evenementApresPremierMaintient)
 
                             Else
                                 Select Case TypeSousDossierToActiviteARealiser(Me._sousDossier.sdoss_type)
-                                    Case b.EvaluationMaintient
-                                        AjouterScenario(Scenario.w.maintient)
-                                        AjouterScenario(Scenario.w.entreprise_De10A49Maintient)
+                                    Case ActiviteARealiserEnum.EvaluationMaintient
+                                        AjouterScenario(Scenario.ScenarioValeur.maintient)
+                                        AjouterScenario(Scenario.ScenarioValeur.entreprise_De10A49Maintient)
 
-                                    Case b.ExerciceInitial
-                                        AjouterScenario(Scenario.w.evaluationInitiale)
+                                    Case ActiviteARealiserEnum.ExerciceInitial
+                                        AjouterScenario(Scenario.ScenarioValeur.evaluationInitiale)
 
                                         ' De50A99 and CentEtPlus share one scenario. Other sizes
                                         ' add none.
                                         Select Case TailleEntreprise.ToTailleEntreprise(Me._sousDossier.sdoss_taille_entreprise)
-                                            Case TailleEntreprise.ab.De10A49
-                                                AjouterScenario(Scenario.w.entreprise_De10A49)
-                                            Case TailleEntreprise.ab.De50A99, TailleEntreprise.ab.CentEtPlus
-                                                AjouterScenario(Scenario.w.entreprise_De50A99)
+                                            Case TailleEntreprise.TailleEntrepriseEnum.De10A49
+                                                AjouterScenario(Scenario.ScenarioValeur.entreprise_De10A49)
+                                            Case TailleEntreprise.TailleEntrepriseEnum.De50A99, TailleEntreprise.TailleEntrepriseEnum.CentEtPlus
+                                                AjouterScenario(Scenario.ScenarioValeur.entreprise_De50A99)
 
                                         End Select
 
@@ -392,10 +392,10 @@ Namespace DataContext
                         ' ------------------------------------------------------
 
                         Select Case MethodeEvaluation
-                            Case ModeEvaluation.m.MethodeLORVODOR
-                                AjouterScenario(Scenario.w.methodeEvaluationLORVODOR)
-                            Case ModeEvaluation.m.MethodeAutre
-                                AjouterScenario(Scenario.w.methodeEvaluationAutre)
+                            Case ModeEvaluation.ModeEval.MethodeLORVODOR
+                                AjouterScenario(Scenario.ScenarioValeur.methodeEvaluationLORVODOR)
+                            Case ModeEvaluation.ModeEval.MethodeAutre
+                                AjouterScenario(Scenario.ScenarioValeur.methodeEvaluationAutre)
                         End Select
 
                         ' This raises "Scenarios", while the other scenario changes raise
@@ -408,17 +408,17 @@ Namespace DataContext
             End Get
         End Property
 
-        Private _scenarios As Scenario.w()
-        Public ReadOnly Property Scenarios As Scenario.w()
+        Private _scenarios As Scenario.ScenarioValeur()
+        Public ReadOnly Property Scenarios As Scenario.ScenarioValeur()
             Get
                 ' The seed list always holds acceuil, plus acceuilSansDossier only when no file is
                 ' open. Later scenarios are appended to it.
                 If _scenarios Is Nothing Then
 
                     If EstDossierCharge Then
-                        Me._scenarios = {Enums.Scenario.w.acceuil}
+                        Me._scenarios = {Enums.Scenario.ScenarioValeur.acceuil}
                     Else
-                        Me._scenarios = {Enums.Scenario.w.acceuil, Enums.Scenario.w.acceuilSansDossier}
+                        Me._scenarios = {Enums.Scenario.ScenarioValeur.acceuil, Enums.Scenario.ScenarioValeur.acceuilSansDossier}
                     End If
 
 
@@ -623,8 +623,8 @@ Namespace DataContext
 #End Region
 
 #Region "navigation privée"
-        Private Sub AjouterScenario(nouveauScenario As Scenario.w)
-            Dim tmpListQuery As New List(Of Scenario.w)()
+        Private Sub AjouterScenario(nouveauScenario As Scenario.ScenarioValeur)
+            Dim tmpListQuery As New List(Of Scenario.ScenarioValeur)()
             ' On cherche les scénarios liés au type du sous-dossier
             tmpListQuery.AddRange(Me.Scenarios)
 
@@ -661,9 +661,9 @@ Namespace DataContext
 
 
                         ' A step is kept only if every enclosing scenario element is active.
-                        ' Enum.Parse throws if an id attribute is not a Scenario.w name.
+                        ' Enum.Parse throws if an id attribute is not a Scenario.ScenarioValeur name.
                         For Each scenarioNode As XmlNode In etapeNode.SelectNodes("ancestor::scenario")
-                            If Not Scenarios.Contains(CType(System.Enum.Parse(GetType(Scenario.w), scenarioNode.Attributes("id").InnerText), Scenario.w)) Then
+                            If Not Scenarios.Contains(CType(System.Enum.Parse(GetType(Scenario.ScenarioValeur), scenarioNode.Attributes("id").InnerText), Scenario.ScenarioValeur)) Then
                                 ajouterEtape = False
                                 Exit For
                             End If
@@ -693,7 +693,7 @@ Namespace DataContext
                                     Dim ajouterSousEtape As Boolean = True
 
                                     If sousEtapeNode.ParentNode.Name = "scenario" Then
-                                        ajouterSousEtape = Scenarios.Contains(CType(System.Enum.Parse(GetType(Scenario.w), sousEtapeNode.ParentNode.Attributes("id").InnerText), Scenario.w))
+                                        ajouterSousEtape = Scenarios.Contains(CType(System.Enum.Parse(GetType(Scenario.ScenarioValeur), sousEtapeNode.ParentNode.Attributes("id").InnerText), Scenario.ScenarioValeur))
                                     End If
 
 
@@ -806,7 +806,7 @@ Namespace DataContext
         Private Function GetQueryAllEtapeNodes() As String
             Dim queryEtapes As StringBuilder = Nothing
 
-            For Each id As Scenario.w In Me.Scenarios
+            For Each id As Scenario.ScenarioValeur In Me.Scenarios
 
                 If Not queryEtapes Is Nothing Then
                     queryEtapes.Append(" | ")

@@ -6,6 +6,7 @@ Namespace Enums
 Public NotInheritable Class TypePeriod
 
     Public Enum TypePeriodValeur
+        Nulle = 0
         Semaines = 1
         DeuxSemaines = 2
         Mois = 3

@@ -364,7 +364,7 @@ Namespace Routine
                             Else
                                 type = String.Format("M{0}NA", NbJournalisationMaintient)
                             End If
-                        ElseIf TailleEntreprise.ToTailleEntreprise(sousDossier.sdoss_taille_entreprise) = TailleEntreprise.Taille.De10A49 Then
+                        ElseIf TailleEntreprise.ToTailleEntreprise(sousDossier.sdoss_taille_entreprise) = TailleEntreprise.TailleEntrepriseEnum.De10A49 Then
                             If NbJournalisationA > 0 Then
                                 If SousDossierMaintient Then
                                     type = String.Format("M{0}A", NbJournalisationMaintient)
@@ -952,9 +952,9 @@ Namespace Routine
             Dim typeSousDossiers As List(Of String)
             If Not TypeSousDossier.EstDossierMaintient(sousDossier.sdoss_type) Then
                 Select Case TailleEntreprise.ToTailleEntreprise(sousDossier.sdoss_taille_entreprise)
-                    Case TailleEntreprise.Taille.De10A49
+                    Case TailleEntreprise.TailleEntrepriseEnum.De10A49
                         typeSousDossiers = New List(Of String) From {"EA", "ENA"}
-                    Case TailleEntreprise.Taille.De50A99, TailleEntreprise.Taille.CentEtPlus
+                    Case TailleEntreprise.TailleEntrepriseEnum.De50A99, TailleEntreprise.TailleEntrepriseEnum.CentEtPlus
                         typeSousDossiers = New List(Of String) From {"EA1", "ENA1", "EA2", "ENA2"}
                     Case Else
                         ' A company size outside the handled ranges throws.

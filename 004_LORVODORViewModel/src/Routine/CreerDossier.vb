@@ -62,7 +62,7 @@ Public Class CreerDossier
         MiseAJourBD = New MiseAJourBDDossier(MainWindowDataContext, Dossier.DossiersID)
         MiseAJourBD.Executer()
 
-        SetResultat(ResultatOperation.v.Success)
+        SetResultat(ResultatOperation.ResultatEnum.Success)
     End Sub
 
     Public Overrides Sub Finaliser()

@@ -59,7 +59,7 @@ Public Class ExporterDossier
         File.Delete(fichierversion)
         File.Delete(fichierXML)
 
-        SetResultat(ResultatOperation.v.SuccesAvecNavigationDossier)
+        SetResultat(ResultatOperation.ResultatEnum.SuccesAvecNavigationDossier)
     End Sub
 
     Public Overrides Sub Finaliser()

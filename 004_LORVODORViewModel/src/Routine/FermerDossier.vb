@@ -86,7 +86,7 @@ Public Class FermerDossier
             exportdossier.Executer()
         End Using
 
-        SetResultat(ResultatOperation.v.SuccesAvecNavigationOuverture)
+        SetResultat(ResultatOperation.ResultatEnum.SuccesAvecNavigationOuverture)
     End Sub
 
     Public Overrides Sub Finaliser()

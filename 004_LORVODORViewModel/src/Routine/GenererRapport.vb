@@ -232,9 +232,9 @@ Namespace Routine
                     ' This only chooses between the print and open outcomes; generation is the
                     ' same in both cases.
                     If Me.ExecuterImpression Then
-                        Me.SetResultat(ResultatOperation.v.SuccesAvecImpresionDocument)
+                        Me.SetResultat(ResultatOperation.ResultatEnum.SuccesAvecImpresionDocument)
                     Else
-                        Me.SetResultat(ResultatOperation.v.SuccesAvecOuvertureDocument)
+                        Me.SetResultat(ResultatOperation.ResultatEnum.SuccesAvecOuvertureDocument)
                     End If
                 End With
 
@@ -465,25 +465,25 @@ Namespace Routine
                             graphique.DataSource = donneesGraphique
                         End If
                     Case "NiveauxCategoriesFormation"
-                        parametresSql.Add(New SqlParameter("@criter_just_ID", SqlDbType.Int) With {.Value = SousFacteurCritereJustification.z.Formation})
+                        parametresSql.Add(New SqlParameter("@criter_just_ID", SqlDbType.Int) With {.Value = SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Formation})
                     Case "NiveauxCategoriesExperience"
-                        parametresSql.Add(New SqlParameter("@criter_just_ID", SqlDbType.Int) With {.Value = SousFacteurCritereJustification.z.Experience})
+                        parametresSql.Add(New SqlParameter("@criter_just_ID", SqlDbType.Int) With {.Value = SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Experience})
                     Case "NiveauxCategoriesDexterite"
-                        parametresSql.Add(New SqlParameter("@criter_just_ID", SqlDbType.Int) With {.Value = SousFacteurCritereJustification.z.Dexterite})
+                        parametresSql.Add(New SqlParameter("@criter_just_ID", SqlDbType.Int) With {.Value = SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Dexterite})
                     Case "NiveauxCategoriesImputabilite"
-                        parametresSql.Add(New SqlParameter("@criter_just_ID", SqlDbType.Int) With {.Value = SousFacteurCritereJustification.z.Imputabilite})
+                        parametresSql.Add(New SqlParameter("@criter_just_ID", SqlDbType.Int) With {.Value = SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Imputabilite})
                     Case "NiveauxCategoriesCommunication"
-                        parametresSql.Add(New SqlParameter("@criter_just_ID", SqlDbType.Int) With {.Value = SousFacteurCritereJustification.z.Communication})
+                        parametresSql.Add(New SqlParameter("@criter_just_ID", SqlDbType.Int) With {.Value = SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Communication})
                     Case "NiveauxCategoriesSupervision"
-                        parametresSql.Add(New SqlParameter("@criter_just_ID", SqlDbType.Int) With {.Value = SousFacteurCritereJustification.z.Supervision})
+                        parametresSql.Add(New SqlParameter("@criter_just_ID", SqlDbType.Int) With {.Value = SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Supervision})
                     Case "NiveauxCategoriesEffortIntellectuel"
-                        parametresSql.Add(New SqlParameter("@criter_just_ID", SqlDbType.Int) With {.Value = SousFacteurCritereJustification.z.EffortIntellectuel})
+                        parametresSql.Add(New SqlParameter("@criter_just_ID", SqlDbType.Int) With {.Value = SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.EffortIntellectuel})
                     Case "NiveauxCategoriesConcentration"
-                        parametresSql.Add(New SqlParameter("@criter_just_ID", SqlDbType.Int) With {.Value = SousFacteurCritereJustification.z.Concentration})
+                        parametresSql.Add(New SqlParameter("@criter_just_ID", SqlDbType.Int) With {.Value = SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Concentration})
                     Case "NiveauxCategoriesEffortPhysique"
-                        parametresSql.Add(New SqlParameter("@criter_just_ID", SqlDbType.Int) With {.Value = SousFacteurCritereJustification.z.EffortPhysique})
+                        parametresSql.Add(New SqlParameter("@criter_just_ID", SqlDbType.Int) With {.Value = SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.EffortPhysique})
                     Case "NiveauxCategoriesInconvenient"
-                        parametresSql.Add(New SqlParameter("@criter_just_ID", SqlDbType.Int) With {.Value = SousFacteurCritereJustification.z.Inconvenient})
+                        parametresSql.Add(New SqlParameter("@criter_just_ID", SqlDbType.Int) With {.Value = SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Inconvenient})
                     Case "Categories"
                         ' Passes NULL here; the next case passes "F" instead.
                         parametresSql.Add(New SqlParameter("@categ_decis_predomin", SqlDbType.Char, 1) With {.Value = DBNull.Value})

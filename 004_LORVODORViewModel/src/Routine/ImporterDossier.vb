@@ -33,7 +33,7 @@ Public Class ImporterDossier
     Private Property AfficherMessageSpecial As Boolean = False
 
     Public Overrides Sub Executer()
-        Dim etape As Enums.ResultatOperation.v = Enums.ResultatOperation.v.NonDefini
+        Dim etape As Enums.ResultatOperation.ResultatEnum = Enums.ResultatOperation.ResultatEnum.NonDefini
 
         Zip.ExtraireFichiers(System.IO.Path.Combine(Me.Chemin, NomFichier), RepertoiresLORVODOR.Tempo, FileAccess.Read)
 
@@ -100,15 +100,15 @@ Public Class ImporterDossier
                             End If
                         End If
                     Next
-                    etape = Enums.ResultatOperation.v.SuccesAvecNavigationDossier
+                    etape = Enums.ResultatOperation.ResultatEnum.SuccesAvecNavigationDossier
                 Else
-                    etape = Enums.ResultatOperation.v.DossierExistant
+                    etape = Enums.ResultatOperation.ResultatEnum.DossierExistant
                 End If
             Else
-                etape = Enums.ResultatOperation.v.ErreurMetaDonnees
+                etape = Enums.ResultatOperation.ResultatEnum.ErreurMetaDonnees
             End If
         Else
-            etape = Enums.ResultatOperation.v.ErreurImportVersionIncompatible
+            etape = Enums.ResultatOperation.ResultatEnum.ErreurImportVersionIncompatible
         End If
 
         SetResultat(etape)

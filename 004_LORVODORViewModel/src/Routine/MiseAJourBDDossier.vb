@@ -51,7 +51,7 @@ Public Class MiseAJourBDDossier
 
         AfficherDialogueFin = AfficherMessageSpecial
 
-        SetResultat(Enums.ResultatOperation.v.Success)
+        SetResultat(Enums.ResultatOperation.ResultatEnum.Success)
     End Sub
 
     Public Overrides Sub Finaliser()

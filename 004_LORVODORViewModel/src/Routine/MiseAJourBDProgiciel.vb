@@ -44,7 +44,7 @@ Public Class MiseAJourBDProgiciel
             End While
         End If
 
-        SetResultat(Enums.ResultatOperation.v.SuccesAvecNavigationOuverture)
+        SetResultat(Enums.ResultatOperation.ResultatEnum.SuccesAvecNavigationOuverture)
     End Sub
 
     Public Overrides Sub Finaliser()

@@ -30,7 +30,7 @@ Public Class OuvrirDossier
             AfficherDialogueFin = miseAJourBDDossier.AfficherDialogueFin
             _traitementCompletDescription = miseAJourBDDossier.TraitementCompleteDescription
         End If
-        SetResultat(Enums.ResultatOperation.v.SuccesAvecNavigationOuverture)
+        SetResultat(Enums.ResultatOperation.ResultatEnum.SuccesAvecNavigationOuverture)
     End Sub
 
     Public Overrides Sub Finaliser()

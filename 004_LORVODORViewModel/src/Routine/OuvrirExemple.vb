@@ -43,7 +43,7 @@ Public Class OuvrirExemple
         importerDossier.Executer()
         Me.DossierExemple = importerDossier.DossierImporte
 
-        If importerDossier.Resultat = Enums.ResultatOperation.v.SuccesAvecNavigationDossier Then
+        If importerDossier.Resultat = Enums.ResultatOperation.ResultatEnum.SuccesAvecNavigationDossier Then
             Me.DossierExemple.doss_estDossierExemple = True
 
             Dim m As New Dossiers()
@@ -52,9 +52,9 @@ Public Class OuvrirExemple
             Dim ouvrirDossier As New OuvrirDossier(Me.MainWindowDataContext, importerDossier.DossierImporte.DossiersID)
             ouvrirDossier.Executer()
 
-            SetResultat(Enums.ResultatOperation.v.SuccesAvecNavigationOuverture)
+            SetResultat(Enums.ResultatOperation.ResultatEnum.SuccesAvecNavigationOuverture)
 
-        Else : SetResultat(Enums.ResultatOperation.v.ErreurConversionDossierExistant)
+        Else : SetResultat(Enums.ResultatOperation.ResultatEnum.ErreurConversionDossierExistant)
 
         End If
 

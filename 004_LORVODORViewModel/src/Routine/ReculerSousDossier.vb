@@ -100,7 +100,7 @@ Public Class ReculerSousDossier
 
             'Mise à jour du sous-dossier en cours
             m.Update(MainWindowDataContext.SousDossier)
-            SetResultat(Enums.ResultatOperation.v.Success)
+            SetResultat(Enums.ResultatOperation.ResultatEnum.Success)
 
         Catch ex As Exception
             Throw ex

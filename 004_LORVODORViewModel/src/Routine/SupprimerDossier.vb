@@ -32,7 +32,7 @@ Public Class SupprimerDossier
         Dim m As New Dossiers()
         m.Delete(Me.Dossier.DossiersID)
 
-        SetResultat(Enums.ResultatOperation.v.SuccesAvecNavigationDossier)
+        SetResultat(Enums.ResultatOperation.ResultatEnum.SuccesAvecNavigationDossier)
     End Sub
 
     Public Overrides Sub Finaliser()
