@@ -718,6 +718,13 @@ Public Class V_grp_avntg_ss_t_avntgDataSet
             End Set
         End Property
         
+        '''<summary>Type d'avantage du sous-type : colonne type_avantage_id que la procédure renvoie et que Fill ajoute (lue par l'outil de calcul).</summary>
+        Public ReadOnly Property Type_avantage_id() As Integer
+            Get
+                Return CType(Me("Type_avantage_id"), Integer)
+            End Get
+        End Property
+        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function Isgrp_avntg_ss_t_avntg_TypeDonneeNull() As Boolean

@@ -368,7 +368,7 @@ Public Class MainWindow
                             'Peut mettre à jour la réponse avec les dialogues customisés
                             Dim reponse As MessageBoxResult = MessageBoxResult.None
                             Select Case exc.Type
-                                Case ResultatOperation.Avertissement
+                                Case ResultatEnum.AffichageResultatOuCategorie
                                     messageBoutons = MessageBoxButton.YesNo
 
                                     'La valeur "Yes" par défaut est utile seulement lorsque la navigation est effectuée automatiquement
@@ -378,12 +378,12 @@ Public Class MainWindow
                                         reponse = MessageBoxResult.Yes
                                     End If
 
-                                Case ResultatOperation.Information
+                                Case ResultatEnum.ErreurAucuneCategoriePredomM
 
                                     'Si la case à cocher vaut vrai, le bouton Oui est sélectionné
                                     reponse = If(AfficherPopup(New PredominanceMasc).Value = True, MessageBoxResult.Yes, MessageBoxResult.No)
 
-                                Case ResultatOperation.AvertissementPredominance
+                                Case ResultatEnum.ErreurAucuneCategoriePredomM_Maintient
 
                                     'Afin de ne pas bloquer le processus lors de la navigation automatique vers une autre étape,
                                     'la valeur Yes par défaut est utilisée.
@@ -419,7 +419,7 @@ Public Class MainWindow
                             Select Case exc.Type
                                 'Action après le message d'avertissement
 
-                                Case ResultatOperation.Avertissement
+                                Case ResultatEnum.AffichageResultatOuCategorie
 
                                     'Si l'utilisateur souhaite poursuivre le processus avec les erreurs présentes
                                     If reponse = MessageBoxResult.Yes Then
@@ -1004,7 +1004,7 @@ Public Class MainWindow
         ' ErreuravecIssue comes from ImporterDossier. Another routine returning it would throw
         ' InvalidCastException.
         Select Case e.Instigateur.Resultat
-            Case ResultatOperation.ErreuravecIssue
+            Case ResultatEnum.DossierExistant
                 If AfficherMessage(MainWindowDataContext.GetDomaineValeurMessageCommun("NAV-080000"), MessageBoxButton.YesNo) = MessageBoxResult.Yes Then
                     ' The user agreed to overwrite, so the same dialog runs the routine again with
                     ' the flag set.
@@ -1016,16 +1016,16 @@ Public Class MainWindow
                     dialogue.Text = MainWindowDataContext.GetDomaineValeurMessageCommun("NAV-900000")
                     dialogue.AfficherFermer()
                 End If
-            Case ResultatOperation.ErreurBloquante
+            Case ResultatEnum.ErreurMetaDonnees
                 dialogue.Text = MainWindowDataContext.GetDomaineValeurMessageCommun("NAV-910000")
                 dialogue.AfficherFermer()
-            Case ResultatOperation.OK
+            Case ResultatEnum.SuccesAvecRafraichissement
                 Me.frmPrincipal.Refresh()
-            Case ResultatOperation.OKBis
+            Case ResultatEnum.SuccesAvecNavigationDossier
                 Me.frmPrincipal.Navigate(New Dossier)
-            Case ResultatOperation.OK_Export
+            Case ResultatEnum.SuccesAvecNavigationOuverture
                 MainWindowDataContext.NaviguerAEtapeOuverture()
-            Case ResultatOperation.OKTer
+            Case ResultatEnum.SuccesAvecImpresionDocument
                 Dim dialog As New System.Windows.Controls.PrintDialog()
                 If dialog.ShowDialog().GetValueOrDefault() Then
 
@@ -1058,14 +1058,14 @@ Public Class MainWindow
                         varProcess.Start()
                     Next
                 End If
-            Case ResultatOperation.OK4
+            Case ResultatEnum.SuccesAvecOuvertureDocument
                 For Each chemin In CType(e.Instigateur, GenererRapport).RapportGeneres.Values
                     Process.Start(chemin)
                 Next
 
-            Case ResultatOperation.ErreurSansAvertissement, _
-                 ResultatOperation.AvertissementBloquant, _
-                 ResultatOperation.ErreurAvecOutils
+            Case ResultatEnum.ErreurConversionCategorieSansNom, _
+                 ResultatEnum.ErreurConversionCategorieSansTaux, _
+                 ResultatEnum.ErreurConversionVersionFichier
                 ' Conversion errors are shown, and then the routine dialog and the overlay are
                 ' closed right away.
                 AfficherMessage(DirectCast(e.Instigateur, ConvertirDossier).Erreurs, MessageBoxButton.OK)
@@ -1074,7 +1074,7 @@ Public Class MainWindow
 
                 FermerDialogue()
 
-            Case ResultatOperation.ErreuravecIssuePlus
+            Case ResultatEnum.ErreurConversionFichierExistant
                 If AfficherMessage(MainWindowDataContext.GetDomaineValeurMessageCommun("NAV-080000"), MessageBoxButton.YesNo) = MessageBoxResult.Yes Then
                     DirectCast(e.Instigateur, ConvertirDossier).EcraserFichierConversion = True
                     dialogue.Executer()
@@ -1083,7 +1083,7 @@ Public Class MainWindow
                     dialogue.AfficherFermer()
                 End If
 
-            Case ResultatOperation.ErreuravecIssuePlusPlus
+            Case ResultatEnum.ErreurConversionDossierExistant
                 If AfficherMessage(MainWindowDataContext.GetDomaineValeurMessageCommun("CONV-0003"), MessageBoxButton.YesNo) = MessageBoxResult.Yes Then
                     If TypeOf (e.Instigateur) Is ConvertirDossier Then
                         DirectCast(e.Instigateur, ConvertirDossier).EcraserDossierEntreprise = True
@@ -1096,14 +1096,14 @@ Public Class MainWindow
                     dialogue.AfficherFermer()
                 End If
 
-            Case ResultatOperation.Information
+            Case ResultatEnum.ErreurConversionOutilDeCalcul
                 AfficherMessage(MainWindowDataContext.GetDomaineValeurMessageCommun("CONV-0005"), MessageBoxButton.OK)
                 ' After the notice, the tool is treated as confirmed and the conversion is run
                 ' again.
                 DirectCast(e.Instigateur, ConvertirDossier).PresenceOutilCalculConfirmee = True
                 dialogue.Executer()
 
-            Case ResultatOperation.Interrogation
+            Case ResultatEnum.ErreurConversionDossierPDF
                 Dim conv As ConvertirDossier = CType(e.Instigateur, ConvertirDossier)
                 Dim reponseMessage As MessageBoxResult = AfficherMessage(String.Format(MainWindowDataContext.GetDomaineValeurMessageCommun("CONV-0006"), conv.CheminPDF, Environment.NewLine), MessageBoxButton.YesNoCancel)
 
@@ -1136,7 +1136,7 @@ Public Class MainWindow
                         dialogue.AfficherFermer()
                 End Select
 
-            Case ResultatOperation.Erreur_Anglais
+            Case ResultatEnum.ErreurImportVersionIncompatible
                 AfficherMessage(MainWindowDataContext.GetDomaineValeurMessageCommun("NAV-999996"), MessageBoxButton.OK)
 
                 dialogue.Close()

@@ -78,11 +78,11 @@ Public Class Patienter
             ' For any other result, Finaliser is skipped and the window is left as it is.
             ' TraitementComplete is still raised.
             If Me.Instigateur.Resultat = ResultatOperation.ResultatEnum.NonDefini OrElse _
-                Me.Instigateur.Resultat = ResultatOperation.ResultatEnum.Succes OrElse _
-                Me.Instigateur.Resultat = ResultatOperation.ResultatEnum.TraitementIncomplet OrElse _
-                Me.Instigateur.Resultat = ResultatOperation.ResultatEnum.SuccesAvecAvertissement OrElse _
-                Me.Instigateur.Resultat = ResultatOperation.ResultatEnum.EchecAnnule OrElse _
-                Me.Instigateur.Resultat = ResultatOperation.ResultatEnum.SuccesUCS Then
+                Me.Instigateur.Resultat = ResultatOperation.ResultatEnum.Success OrElse _
+                Me.Instigateur.Resultat = ResultatOperation.ResultatEnum.SuccesAvecNavigationDossier OrElse _
+                Me.Instigateur.Resultat = ResultatOperation.ResultatEnum.SuccesAvecNavigationOuverture OrElse _
+                Me.Instigateur.Resultat = ResultatOperation.ResultatEnum.SuccesAvecImpresionDocument OrElse _
+                Me.Instigateur.Resultat = ResultatOperation.ResultatEnum.SuccesAvecOuvertureDocument Then
 
                 Me.Instigateur.Finaliser()
 

@@ -18,6 +18,9 @@ Partial Public Class AffichageViewModel
     ''' </summary>
     Public Delegate Sub FermerSousDossier(ByRef sousDossier As Sous_dossierDataSet.Sous_dossierRow, ByVal description As String)
 
+    Private _sousDossier As Sous_dossierDataSet.Sous_dossierRow
+    Private _SousDossierRow As Sous_dossierDataSet.Sous_dossierRow
+
     Public Sub New(ByVal mainContext As MainWindowDataContext)
         MyBase.New(mainContext)
         AssignerProprietes()

@@ -119,6 +119,47 @@ Partial Public Class CalculDesVersementsViewModel
         End Get
     End Property
 
+    ''' <summary>
+    ''' Writes the first payment date and the payment mode on the sub-file (dbo.UpdateSous_dossier),
+    ''' and, for an exercise, the number of payments of the selected category
+    ''' (dbo.UpdateCategorie_Emploi). Indemnity calculations depending on the date are marked invalid,
+    ''' as on the Modalites step. The grid is then reloaded and the same category reselected.
+    ''' </summary>
+    Protected Overrides Function MettreAjour() As Boolean
+        MainContext.SousDossier.sdoss_date_premier_versement = DatePremierVersement.Value
+        MainContext.SousDossier.sdoss_mode_versement = ModeVersement
+        Dim modeleSousDossier As New Model.Sous_dossier(MainContext.DossiersID)
+        modeleSousDossier.Update(MainContext.SousDossier)
+
+        Dim idCategorie As Integer? = Nothing
+        If CategorieSelectionne IsNot Nothing Then
+            idCategorie = CategorieSelectionne.categ_empl_ID
+            If IsTypeSousDossierExercice AndAlso NbrVersement.HasValue Then
+                Dim modeleCategorie As New Categorie_Emploi(MainContext.DossiersID)
+                Dim categorie = modeleCategorie.GetData(New Categorie_EmploiCritere With {.Categ_empl_ID = idCategorie}).FirstOrDefault
+                If categorie IsNot Nothing Then
+                    categorie.categ_nbr_versement = NbrVersement.Value
+                    modeleCategorie.Update(categorie)
+                End If
+            End If
+        End If
+
+        Dim serviceCalcul As IServiceCalculIndemnite = New ServiceCalculIndemnite(MainContext.DossiersID)
+        Dim extrant = serviceCalcul.ValiderCalculIndemnite(New IntrantValiderCalculIndemnite With {
+            .DatePremierVersement = MainContext.SousDossier.sdoss_date_premier_versement,
+            .IdSousDossier = MainContext.SousDossierID,
+            .MettreAJourInvalide = True,
+            .SupprimeInactive = True,
+            .ModeVersement = MainContext.SousDossier.sdoss_mode_versement})
+        If extrant.NombreCalculInvalide > 0 Then
+            AfficherMessageView(GetDomaineValeurMessage("COM-000011"), System.Windows.MessageBoxButton.OK)
+        End If
+
+        Categories = Nothing
+        CategorieSelectionne = Categories.Where(Function(c) idCategorie.HasValue AndAlso c.categ_empl_ID = idCategorie.Value).FirstOrDefault
+        Return True
+    End Function
+
     Protected Overrides Function SupprimerElement() As Boolean
         ' This step never deletes anything, so it always reports False.
         Return False

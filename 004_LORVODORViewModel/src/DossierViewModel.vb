@@ -5,6 +5,8 @@ Imports LORVODOR.Data.Entites
 Partial Public Class DossierViewModel
     Inherits ViewModelBase
 
+    Private _dossiers As DossiersDataSet.DossiersDataTable
+
     Sub New(ByVal mainContext As MainWindowDataContext)
         MyBase.New(mainContext)
     End Sub
@@ -45,6 +47,13 @@ Partial Public Class DossierViewModel
     ''' There is nothing to save, so this always reports success.
     ''' </summary>
     Protected Overrides Function MettreAjour() As Boolean
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' A dossier is deleted by the SupprimerDossier routine, not from this page, so this only reports success.
+    ''' </summary>
+    Protected Overrides Function SupprimerElement() As Boolean
         Return True
     End Function
 

@@ -44,6 +44,12 @@ Public Class EcartEtalementViewModel
     Private _versement4eAnneeVisible As Boolean
     Private _versement5eAnneeVisible As Boolean
 
+    ''' <summary>
+    ''' First payment date and event date of the spreading gaps, read with them.
+    ''' </summary>
+    Public Property DatePremierVersement As Date?
+    Public Property DateEvenement As Date
+
 #End Region
 
 #Region "Constructeur"

@@ -92,6 +92,19 @@ Public Class EmploisViewModel
     End Function
 
     ''' <summary>
+    ''' Deletes the selected job (dbo.DeleteEmplois), then reloads the list and clears the selection.
+    ''' </summary>
+    Protected Overrides Function SupprimerElement() As Boolean
+        If EmploisSelectionne Is Nothing Then Return False
+
+        Dim modeleEmplois As New Model.Emplois(MainContext.DossiersID)
+        modeleEmplois.Delete(EmploisSelectionne.empl_id)
+        Emplois = Nothing
+        IDemploisSelectionne = 0
+        Return True
+    End Function
+
+    ''' <summary>
     ''' Each name must match a public property and a case in Validation.
     ''' </summary>
     Protected Overrides ReadOnly Property ProprietesListe As List(Of String)

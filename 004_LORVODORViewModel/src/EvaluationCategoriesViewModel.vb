@@ -759,6 +759,18 @@ Partial Public Class EvaluationCategoriesViewModel
     'VUE BASÉ SUR CATEGORIES EMPLOI AVEC LA DERNIÈRE ÉVALUATION SAUVEGARDÉE
 
     Private WithEvents _categoriesEvaluationJustification As V_CategEvalJustiDataSet.V_CategEvalJustiDataTable
+    ''' <summary>
+    ''' Each category's value and justification per sub-factor for the current sub-file
+    ''' (dbo.GetV_CategEvalJusti), read once and kept until a save or a step change drops it.
+    ''' </summary>
+    Public ReadOnly Property CategoriesEvaluationJustification As V_CategEvalJustiDataSet.V_CategEvalJustiDataTable
+        Get
+            If _categoriesEvaluationJustification Is Nothing Then
+                _categoriesEvaluationJustification = New V_CategEvalJusti(MainContext.DossiersID).GetData(New V_CategEvalJustiCritere With {.Sous_dossierID = MainContext.SousDossierID})
+            End If
+            Return _categoriesEvaluationJustification
+        End Get
+    End Property
     Private _triCategorieSousFacteur As ComponentModel.SortDescription
     Public Property TriCategorieSousFacteur() As System.ComponentModel.SortDescription
         Get

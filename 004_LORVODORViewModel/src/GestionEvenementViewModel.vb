@@ -102,18 +102,65 @@ Partial Public Class GestionEvenementViewModel
         ' The list shown becomes the one returned by the service after the deletion. Requires
         ' SousDossierMaintienCourantID to have a value.
         Evenements = New ObservableCollection(Of Evenement)(evenementService.SupprimerEvenement(New IntrantSupprimerEvenement With {.IdSousDossier = MainContext.SousDossierID, .SousDossierMaintienID = MainContext.SousDossierMaintienCourantID.Value}).ListeEvenements)
-        If _evenementSelectionne = Nothing Then
+        If _evenementSelectionne Is Nothing Then
             RemplirChampsEvenement(Nothing)
         End If
 
         If MainContext.AfficherScenarioPremierMaintient Then
-            MainContext.AjouterScenarioDynamique(Scenario.evenementPremierMaintient)
+            MainContext.AjouterScenarioDynamique(Scenario.ScenarioValeur.evenementPremierMaintient)
         End If
 
         ' A completed deletion leaves no pending change.
         SetEstEtatChange(False)
         Return True
     End Function
+
+    ''' <summary>
+    ''' Enregistre l'événement affiché. Un nouvel événement (IdEvnt = 0) est inscrit sous le
+    ''' sous-dossier que ValiderContexte retient (copie du sous-dossier, V2_AjoutEvenement); un
+    ''' événement existant est mis à jour (V2_MAJEvenement). L'événement enregistré devient
+    ''' l'événement en cours.
+    ''' </summary>
+    Protected Overrides Function MettreAjour() As Boolean
+        Dim idSousDossierSource As Integer = 0
+        If IdEvnt = 0 Then
+            idSousDossierSource = ValiderContexte(True)
+            If idSousDossierSource = -1 Then Return False
+        End If
+
+        Dim evenement As New Evenement With {.ID = IdEvnt, .TitreEvenement = TitreEvnt, .Description = DescriptionEvnt,
+                                             .DateEvenement = CDate(DateEvnt), .DateFinEvenement = DateFinEvnt,
+                                             .SousDossierMaintienID = MainContext.SousDossierMaintienCourantID.Value}
+        Dim evenementService As IServiceGestionEvenement = New ServiceGestionEvenement(MainContext.DossiersID)
+        Evenements = New ObservableCollection(Of Evenement)(evenementService.EnregistrerEvenement(New IntrantEnregistrerEvenement With {.Evenement = evenement, .IdSousDossierSource = idSousDossierSource}).ListeEvenements.OrderBy(Function(ev) ev.DateEvenement))
+
+        If Not MainContext.AfficherScenarioPremierMaintient Then
+            MainContext.RetirerScenarioDynamique(Scenario.ScenarioValeur.evenementPremierMaintient)
+        End If
+
+        Dim evenementEnregistre As Evenement = Evenements.FirstOrDefault(Function(ev) If(evenement.ID = 0, ev.DateEvenement = evenement.DateEvenement, ev.ID = evenement.ID))
+        ModifierEvenementEnCours(evenementEnregistre)
+        RemplirChampsEvenement(evenementEnregistre)
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Relit la liste des événements du maintien courant, triée par date. Une relecture n'est pas
+    ''' une modification.
+    ''' </summary>
+    Private Sub RafraichirEvenements()
+        Dim evenementService As IServiceGestionEvenement = New ServiceGestionEvenement(MainContext.DossiersID)
+        Evenements = New ObservableCollection(Of Evenement)(evenementService.ObtenirListeEvenement(New IntrantObtenirListeEvenement With {.SousDossierMaintienID = RecupererSousDossierEffectif()}).ListeEvenements.OrderBy(Function(ev) ev.DateEvenement))
+        SetEstEtatChange(False)
+    End Sub
+
+    ''' <summary>
+    ''' Retient le numéro de l'événement fermé choisi (EvntNum).
+    ''' </summary>
+    Private Sub SelectionnerEvntFerme(ByVal ev As Evenement)
+        _evntNum = ev.NumeroEvenement
+        OnPropertyChanged(New PropertyChangedEventArgs("EvntNum"))
+    End Sub
 
     ''' <summary>
     ''' Determine s'il existe un evenement ouvert dans la liste
@@ -286,7 +333,7 @@ Partial Public Class GestionEvenementViewModel
             ' In historical consultation a non-null value is never stored, so the selection only
             ' changes through the Nothing branch above.
             If MainContext.EtatApplication <> EnumEtatApplication.ConsultationHistorique Then
-                If _evenementSelectionne <> value Then
+                If _evenementSelectionne IsNot value Then
                     If Not IsNothing(value) Then
 
                         Select Case value.StatutEvenement

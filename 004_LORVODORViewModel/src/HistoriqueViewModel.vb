@@ -32,6 +32,43 @@ Partial Public Class HistoriqueViewModel
 #Region "Proprietes"
     Private Property ContexteHistorique As ContexteHistorique = Nothing
 
+    Private _categoriesMasculine As V_categ_reslt_renmr_globlDataSet.V_categ_reslt_renmr_globlDataTable
+    Private _rapports As HistoriqueViewModel.RapportHistorique()
+    Private _rapportsDetaillesOutilCalculSommeForfaitaire As HistoriqueViewModel.RapportHistorique() = New HistoriqueViewModel.RapportHistorique() {}
+    Private _afficherRapportsOutilCalculSommeForfaitaire As Boolean
+    Private _historiques As Historique_AffichageDataSet.Historique_AffichageDataTable
+    Private _sousDossiers As V_historiqueDataSet.V_historiqueDataTable
+    Private _sousDossierSelectionne As V_historiqueDataSet.V_historiqueRow
+
+    ''' <summary>
+    ''' Origine d'un rapport de la liste : Autre vient de la configuration et sera produit,
+    ''' DeHistorique est un PDF archivé (Historique_Affichage). La page nomme ce dernier Standard
+    ''' quand elle vérifie que le fichier existe encore.
+    ''' </summary>
+    Public Enum TypeRapport
+        Autre
+        DeHistorique
+        Standard = DeHistorique
+    End Enum
+
+    ''' <summary>
+    ''' The report list is shown once a sub-file is selected.
+    ''' </summary>
+    Public ReadOnly Property PanelListeRapportVisibility As System.Windows.Visibility
+        Get
+            Return If(EstSousDossierSelectionne, System.Windows.Visibility.Visible, System.Windows.Visibility.Collapsed)
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The lump-sum reports are shown only for the sub-files that have them.
+    ''' </summary>
+    Public ReadOnly Property PanelListeRapportSommeForfaitaireVisibility As System.Windows.Visibility
+        Get
+            Return If(AfficherRapportsOutilCalculSommeForfaitaire, System.Windows.Visibility.Visible, System.Windows.Visibility.Collapsed)
+        End Get
+    End Property
+
     Public ReadOnly Property CategoriesMasculine As V_categ_reslt_renmr_globlDataSet.V_categ_reslt_renmr_globlDataTable
         Get
             ' Loaded once from the context current at first read, then cached.
@@ -64,6 +101,7 @@ Partial Public Class HistoriqueViewModel
             If value <> _afficherRapportsOutilCalculSommeForfaitaire Then
                 _afficherRapportsOutilCalculSommeForfaitaire = value
                 OnPropertyChanged(New PropertyChangedEventArgs("AfficherRapportsOutilCalculSommeForfaitaire"))
+                OnPropertyChanged(New PropertyChangedEventArgs("PanelListeRapportSommeForfaitaireVisibility"))
             End If
         End Set
     End Property
@@ -201,6 +239,7 @@ Partial Public Class HistoriqueViewModel
                 OnPropertyChanged(New PropertyChangedEventArgs("RapportsDetaillesOutilCalculSommeForfaitaire"))
                 OnPropertyChanged(New PropertyChangedEventArgs("SousDossierSelectionne"))
                 OnPropertyChanged(New PropertyChangedEventArgs("EstSousDossierSelectionne"))
+                OnPropertyChanged(New PropertyChangedEventArgs("PanelListeRapportVisibility"))
                 SetEstEtatChange(False)
             End If
         End Set
@@ -285,7 +324,7 @@ Partial Public Class HistoriqueViewModel
 
         Dim requete As Text.StringBuilder = Nothing
 
-        For Each item In scenarios
+        For Each item As Enums.Scenario.ScenarioValeur In scenarios
             If requete IsNot Nothing Then
                 requete.Append(" | ")
             Else
@@ -439,6 +478,9 @@ Partial Public Class HistoriqueViewModel
 
     Partial Public Class RapportHistorique
         Inherits LORVODOR.Data.Entites.LORVODOR3.x.xml.Rapport
+
+        Private _estSelectionne As Boolean
+        Private _estActif As Boolean = True
 
         Sub New()
         End Sub

@@ -81,7 +81,7 @@ Public Class ListeEvenementsPopupViewModel
         End Get
     End Property
 
-    Public Overrides Function ValiderEtape(args As String) As Base.PropertyExceptionArgs
+    Public Overrides Function ValiderEtape(args As String) As PropertyExceptionArgs
         Return Nothing
     End Function
 

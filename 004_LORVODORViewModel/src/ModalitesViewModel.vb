@@ -143,6 +143,32 @@ Public Class ModalitesViewModel
         End Set
     End Property
     ''' <summary>
+    ''' Radio-button forms of ModeVersement bound by the page: Mensuel stands for the dollar mode
+    ''' ("$"), Annuel for the percentage mode ("%").
+    ''' </summary>
+    Public Property ModeMensuel As Boolean
+        Get
+            Return IsModeVersementDollarSelectionne
+        End Get
+        Set(ByVal value As Boolean)
+            If value Then Me.ModeVersement = LORVODOR.ViewModel.Enums.ModeVersement.ModeVersementToChar(LORVODOR.ViewModel.Enums.ModeVersement.ModeVersementValeur.Dollar)
+            OnPropertyChanged(New PropertyChangedEventArgs("ModeMensuel"))
+            OnPropertyChanged(New PropertyChangedEventArgs("ModeAnnuel"))
+        End Set
+    End Property
+
+    Public Property ModeAnnuel As Boolean
+        Get
+            Return IsSelectionModeVersementEnPourcentage
+        End Get
+        Set(ByVal value As Boolean)
+            If value Then Me.ModeVersement = LORVODOR.ViewModel.Enums.ModeVersement.ModeVersementToChar(LORVODOR.ViewModel.Enums.ModeVersement.ModeVersementValeur.Pourcentage)
+            OnPropertyChanged(New PropertyChangedEventArgs("ModeMensuel"))
+            OnPropertyChanged(New PropertyChangedEventArgs("ModeAnnuel"))
+        End Set
+    End Property
+
+    ''' <summary>
     ''' Indique si le mode de versement est le montant d'argent
     ''' </summary>
     ''' <returns>TRUE ou FALSE</returns>
@@ -279,7 +305,7 @@ Public Class ModalitesViewModel
     ''' </summary>
     ''' <param name="args">Arguments facultatif</param>
     ''' <returns>Exception si trouvée</returns>
-    Public Overrides Function ValiderEtape(ByVal args As String) As Base.PropertyExceptionArgs
+    Public Overrides Function ValiderEtape(ByVal args As String) As PropertyExceptionArgs
         Dim renvoie As PropertyExceptionArgs = Nothing
         ' The RMU_16 estimation-method check is skipped in Simulation. Any error it returns stops
         ' validation before the page-access check.

@@ -130,7 +130,7 @@ Partial Public Class OutilDeCalculViewModel
             For Each catOriginal As Categorie_EmploiDataSet.Categorie_EmploiRow In _categoriesAssignesOriginaux
                 ' The loop row is copied to a local variable because the lambda below captures it.
                 Dim catRetiree = catOriginal
-                Dim estRetiree As Boolean = CategoriesAssignes.Where(Function(cat) cat.Categorie_emploi_id = catRetiree.Categorie_emploi_id).Count = 0
+                Dim estRetiree As Boolean = CategoriesAssignes.Where(Function(cat) cat.categ_empl_ID = catRetiree.categ_empl_ID).Count = 0
                 If estRetiree Then
                     catRetiree.Setgroupe_avantage_idNull()
                     catRetiree.Setcateg_remun_flexibleNull()
@@ -365,7 +365,7 @@ Partial Public Class OutilDeCalculViewModel
     ''' <remarks></remarks>
     Private Function GetCategorie(ByVal categorieID As Integer) As Categorie_EmploiDataSet.Categorie_EmploiRow
         ' First throws an InvalidOperationException when no category has this id.
-        Return Categories.Where(Function(cat) cat.Categorie_emploi_id = categorieID).First
+        Return Categories.Where(Function(cat) cat.categ_empl_ID = categorieID).First
     End Function
 
     ''' <summary>

@@ -5,7 +5,7 @@ Imports System.Text
 Imports LORVODOR.Utilitaires
 
 Partial Public Class OutilDeCalculViewModel
-    Inherits ViewModelBase
+    Inherits Base.ViewModelBase
 
     ''' <summary>
     ''' Represente le Conge du groupe d'avantage
@@ -110,6 +110,16 @@ Partial Public Class OutilDeCalculViewModel
             _hresChomeesPayees = value
             OnPropertyChanged("HresChomeesPayees")
         End Set
+    End Property
+
+    ''' <summary>
+    ''' Paid non-worked hours of the group: the sum of Nb_hres. 0 when no group is selected.
+    ''' </summary>
+    Public ReadOnly Property TotalNb_hres As Decimal
+        Get
+            If HresChomeesPayees Is Nothing Then Return 0D
+            Return HresChomeesPayees.Sum(Function(row) row.Nb_hres)
+        End Get
     End Property
 
     Private WithEvents _vacancesAnnuelles As Vacances_annuellesDataSet.vacances_annuellesRow
@@ -433,8 +443,8 @@ Partial Public Class OutilDeCalculViewModel
             ' leaving SousTypesAvantages unchanged.
             Dim sousTypesAvantagesList = New V_sous_type_avantageDataSet.V_sous_type_avantageDataTable
             ' The ChargesSociales and BanqueHeures sub-types are left out of this list.
-            For Each sousTypesAvantagesRow As V_sous_type_avantageDataSet.V_sous_type_avantageRow In SousTypesAvantages.Where(Function(x) x.Sous_type_avntg_id <> SousTypeAvantage.ChargesSociales And
-                                                                                                                   x.Sous_type_avntg_id <> SousTypeAvantage.BanqueHeures)
+            For Each sousTypesAvantagesRow As V_sous_type_avantageDataSet.V_sous_type_avantageRow In SousTypesAvantages.Where(Function(x) x.Sous_type_avntg_id <> SousTypeAvantage.SousTypeAvantageValeur.ChargesSociales And
+                                                                                                                   x.Sous_type_avntg_id <> SousTypeAvantage.SousTypeAvantageValeur.BanqueHeures)
                 sousTypesAvantagesList.ImportRow(sousTypesAvantagesRow)
             Next
             'Ajout de l'autre logique

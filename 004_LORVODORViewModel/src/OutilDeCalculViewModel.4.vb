@@ -196,11 +196,21 @@ Partial Public Class OutilDeCalculViewModel
     End Property
 
     ''' <summary>
-    ''' Write-only, with no loading on read. The table holds whatever was last assigned, and
-    ''' MettreAjourRemunerationFlexible reads the field directly.
+    ''' Loaded on first read for the selected group (sub-types RFAutre01 to RFAutre05); otherwise it holds
+    ''' whatever was last assigned. MettreAjourRemunerationFlexible reads the field directly.
     ''' IsAjouterAutresRemunFlexibleEnabled depends on this table, so it is raised as well.
     ''' </summary>
-    Public WriteOnly Property RemunFlexPeriodeAutre As V_remun_flex_periodeDataSet.V_remun_flex_periodeDataTable
+    Public Property RemunFlexPeriodeAutre As V_remun_flex_periodeDataSet.V_remun_flex_periodeDataTable
+        Get
+            If _remunFlexPeriodeAutre Is Nothing AndAlso GroupAvantageSelectionne IsNot Nothing Then
+                Dim autres As New V_remun_flex_periodeDataSet.V_remun_flex_periodeDataTable
+                For sousType As Integer = SousTypeAvantage.SousTypeAvantageValeur.RFAutre01 To SousTypeAvantage.SousTypeAvantageValeur.RFAutre05
+                    autres.Merge((New V_remun_flex_periode(MainContext.DossiersID)).GetData(New V_remun_flex_periodeCritere With {.Groupe_avantage_id = GroupAvantageSelectionne.Groupe_avantage_id, .Sous_type_avntg_id = sousType}))
+                Next
+                _remunFlexPeriodeAutre = autres
+            End If
+            Return _remunFlexPeriodeAutre
+        End Get
         Set(value As V_remun_flex_periodeDataSet.V_remun_flex_periodeDataTable)
             _remunFlexPeriodeAutre = value
             OnPropertyChanged(New PropertyChangedEventArgs("RemunFlexPeriodeAutre"))

@@ -269,7 +269,7 @@ Partial Public Class OutilDeCalculViewModel
         Dim remunFlexPeriodRow As V_remun_flex_periodeRow = remunFlexPeriodDT.NewV_remun_flex_periodeRow
         remunFlexPeriodRow.remun_nbr_period = 1
         remunFlexPeriodRow.renum_type_period = Enums.TypePeriod.TypePeriodValeur.Nulle
-        remunFlexPeriodRow.type_period_desc = TypePeriodToString(Enums.TypePeriod.TypePeriodValeur.Nulle)
+        remunFlexPeriodRow.type_period_desc = Enums.TypePeriod.TypePeriodToString(Enums.TypePeriod.TypePeriodValeur.Nulle)
         remunFlexPeriodRow.remun_typeDonnees = 0
         remunFlexPeriodRow.Groupe_avantage_id = GroupAvantageSelectionne.Groupe_avantage_id
 

@@ -130,7 +130,7 @@ Partial Public Class OutilDeCalculViewModel
                 Else
                     'On supprimer d'abord à partir de remun_flex_periode
                     Dim v_remunFlexPeriodeRow = (From rfpRow As V_remun_flex_periodeDataSet.V_remun_flex_periodeRow In RemunFlexPeriodeAutre
-                                                 Where rfpRow.Remun_flex_periode_int IsNot Nothing Select rfpRow).FirstOrDefault()
+                                                 Where rfpRow.Remun_flex_periode_int <> Nothing Select rfpRow).FirstOrDefault()
                     ' The period row is fetched again by Remun_flex_id, and that stored id is
                     ' deleted instead of the one in the view row.
                     Dim remunFlexPeriode = remunerationFlexiblePeriodeModel.GetData(New LORVODOR.Data.Entites.Remun_flex_periodeCritere With {.Remun_flex_id = v_remunFlexPeriodeRow.Remun_flex_id}).FirstOrDefault()
@@ -255,7 +255,7 @@ Partial Public Class OutilDeCalculViewModel
     ''' Any cell edit changes the sums, so both totals are re-raised and the bound views recompute
     ''' them.
     ''' </summary>
-    Private Sub _remunFlexPeriodeCommissions_ColumnChanged(sender As Object, e As DataColumnChangeEventArgs)
+    Private Sub _remunFlexPeriodeCommissions_ColumnChanged(sender As Object, e As DataColumnChangeEventArgs) Handles _remunFlexPeriodeCommissions.ColumnChanged
         OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs("TotalPeriodeCommissions"))
         OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs("TotalAnnuelCommissions"))
     End Sub
@@ -275,7 +275,7 @@ Partial Public Class OutilDeCalculViewModel
         End Get
     End Property
 
-    Private Sub _remunFlexPeriodePourboires_ColumnChanged(sender As Object, e As DataColumnChangeEventArgs)
+    Private Sub _remunFlexPeriodePourboires_ColumnChanged(sender As Object, e As DataColumnChangeEventArgs) Handles _remunFlexPeriodePourboires.ColumnChanged
         OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs("TotalPeriodePourboires"))
         OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs("TotalAnnuelPourboires"))
     End Sub
@@ -294,7 +294,7 @@ Partial Public Class OutilDeCalculViewModel
         End Get
     End Property
 
-    Private Sub _remunFlexPeriodeALaPiece_ColumnChanged(sender As Object, e As DataColumnChangeEventArgs)
+    Private Sub _remunFlexPeriodeALaPiece_ColumnChanged(sender As Object, e As DataColumnChangeEventArgs) Handles _remunFlexPeriodeALaPiece.ColumnChanged
         OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs("TotalPeriodeALaPiece"))
         OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs("TotalAnnuelALaPiece"))
     End Sub
@@ -339,13 +339,13 @@ Partial Public Class OutilDeCalculViewModel
     ''' The column name is raised as a property name, so only bindings named after the column are
     ''' refreshed.
     ''' </summary>
-    Private Sub _remunFlexPeriodeBonis_ColumnChanged(sender As Object, e As DataColumnChangeEventArgs)
+    Private Sub _remunFlexPeriodeBonis_ColumnChanged(sender As Object, e As DataColumnChangeEventArgs) Handles _remunFlexPeriodeBonis.ColumnChanged
         OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs(e.Column.ColumnName))
     End Sub
 #End Region
 
 #Region "RemunerationFlexible: Autre Calculs"
-    Private Sub _remunFlexPeriodeAutre_ColumnChanged(sender As Object, e As DataColumnChangeEventArgs)
+    Private Sub _remunFlexPeriodeAutre_ColumnChanged(sender As Object, e As DataColumnChangeEventArgs) Handles _remunFlexPeriodeAutre.ColumnChanged
         OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs(e.Column.ColumnName))
     End Sub
 #End Region
@@ -417,7 +417,7 @@ Partial Public Class OutilDeCalculViewModel
             ' Without a group, only the first shown row that has an id is deleted. The query
             ' returns Nothing if no row has one.
             Dim v_avantageRow = (From avantageRowTemp As V_avantage_val_pecuniaireDataSet.V_avantage_val_pecuniaireRow In AvantagesValPecuniairesRTUserControl
-                                 Where avantageRowTemp.avp_id IsNot Nothing Select avantageRowTemp).FirstOrDefault()
+                                 Where avantageRowTemp.avp_id <> Nothing Select avantageRowTemp).FirstOrDefault()
             avantageValeurPecuniaireModel.Delete(v_avantageRow.avp_id)
         End If
         _avantagesValPecuniairesRT = Nothing
@@ -431,10 +431,13 @@ Partial Public Class OutilDeCalculViewModel
 
     Private _avantagesValPecuniairesRT As V_grp_avntg_ss_t_avntgDataSet.V_grp_avntg_ss_t_avntgDataTable
     ''' <summary>
-    ''' This property is write-only. It stores the table and notifies the bindings, and other
-    ''' members read the backing field.
+    ''' Setting it stores the table and notifies the bindings; reading returns the backing field, as
+    ''' AvantagesValPecuniairesAss does.
     ''' </summary>
-    Public WriteOnly Property AvantagesValPecuniairesRT As V_grp_avntg_ss_t_avntgDataSet.V_grp_avntg_ss_t_avntgDataTable
+    Public Property AvantagesValPecuniairesRT As V_grp_avntg_ss_t_avntgDataSet.V_grp_avntg_ss_t_avntgDataTable
+        Get
+            Return _avantagesValPecuniairesRT
+        End Get
         Set(ByVal value As V_grp_avntg_ss_t_avntgDataSet.V_grp_avntg_ss_t_avntgDataTable)
             _avantagesValPecuniairesRT = value
             OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs("AvantagesValPecuniairesRT"))

@@ -15,8 +15,11 @@ Partial Public Class OutilDeCalculViewModel
     ''' The view pushes its table in through this setter; AjouterRetraite and ValidationRetraite
     ''' read the backing field.
     ''' </summary>
-    Public WriteOnly Property AvantagesValPecuniairesRTUserControl As V_avantage_val_pecuniaireDataSet.V_avantage_val_pecuniaireDataTable
+    Public Property AvantagesValPecuniairesRTUserControl As V_avantage_val_pecuniaireDataSet.V_avantage_val_pecuniaireDataTable
 
+        Get
+            Return _avantagesValPecuniairesRTUserControl
+        End Get
         Set(ByVal value As V_avantage_val_pecuniaireDataSet.V_avantage_val_pecuniaireDataTable)
 
             _avantagesValPecuniairesRTUserControl = value
@@ -728,7 +731,7 @@ Partial Public Class OutilDeCalculViewModel
         End Get
     End Property
 
-    Private _sommaire As ListCollectionView
+    Private _sommaire As System.ComponentModel.ICollectionView
     Public ReadOnly Property Sommaire As ListCollectionView
         Get
             If Not SommaireRemunAVP Is Nothing AndAlso _sommaire Is Nothing Then

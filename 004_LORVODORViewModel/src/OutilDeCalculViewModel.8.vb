@@ -13,7 +13,7 @@ Partial Public Class OutilDeCalculViewModel
   ''' <param name="typeAvantageId">Id du type d'avantage tel que décrit dans Enums.TypeAvantage</param>
   ''' <param name="sousTypeAvantageDR">Datarow du sous-type d'avantage</param>
   ''' <returns>Vrai si existant</returns>
-  Public Function IsExistantAvantageACategorie(ByVal typeAvantageId As TypeAvantage, Optional ByVal sousTypeAvantageDR As V_sous_type_avantageDataSet.V_sous_type_avantageRow = Nothing) As Boolean
+  Public Function IsExistantAvantageACategorie(ByVal typeAvantageId As TypeAvantage.TypeAvantageValeur, Optional ByVal sousTypeAvantageDR As V_sous_type_avantageDataSet.V_sous_type_avantageRow = Nothing) As Boolean
 
     Dim vueCategorieEmploiAvantageSousTypeAvantageModel As New VueCategorie_Emploi_Avantage_Sous_type_avantage(MainContext.DossiersID)
     Dim vueCategorieEmploiAvantageSousTypeAvantageDT As VueCategorie_Emploi_Avantage_Sous_type_avantageDataSet.vueCategorie_Emploi_Avantage_Sous_type_avantageDataTable
@@ -62,7 +62,7 @@ Partial Public Class OutilDeCalculViewModel
   ''' </summary>
   ''' <param name="typeAvantageId">Id du type d'avantage tel que décrit dans Enums.TypeAvantage</param>
   ''' <param name="sousTypeAvantageDR">Datarow du sous-type d'avantage</param>
-  Protected Sub InitializerCategorieEmploiAvantage(ByVal typeAvantageId As TypeAvantage, Optional ByVal sousTypeAvantageDR As V_sous_type_avantageDataSet.V_sous_type_avantageRow = Nothing)
+  Protected Sub InitializerCategorieEmploiAvantage(ByVal typeAvantageId As TypeAvantage.TypeAvantageValeur, Optional ByVal sousTypeAvantageDR As V_sous_type_avantageDataSet.V_sous_type_avantageRow = Nothing)
 
     'Récupérer toutes les catégories d'emploi
     Dim categorieEmploiModel As New Categorie_Emploi(MainContext.DossiersID)

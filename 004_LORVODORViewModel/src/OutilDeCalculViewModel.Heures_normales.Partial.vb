@@ -373,6 +373,17 @@ Partial Public Class OutilDeCalculViewModel
     End Property
 
     ''' <summary>
+    ''' Annual normal hours of the group's periods: the sum of hours a day × days a week × weeks a
+    ''' year. Example: one period of 7.5 × 5 × 52 gives 1950. 0 when no group is selected.
+    ''' </summary>
+    Public ReadOnly Property TotalNombrHrsAn() As Decimal
+        Get
+            If PeriodesHrsNormRenum Is Nothing Then Return 0D
+            Return PeriodesHrsNormRenum.Sum(Function(row) row.nombr_hrs_jour * row.nombr_jrs_semaine * row.nombr_sem_an)
+        End Get
+    End Property
+
+    ''' <summary>
     ''' Reads the field and not the property, so it never triggers a load. It stays False until the
     ''' list has been loaded.
     ''' </summary>

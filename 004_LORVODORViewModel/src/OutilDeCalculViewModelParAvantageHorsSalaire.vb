@@ -33,9 +33,12 @@ Partial Public Class OutilDeCalculViewModel
     ''' <value></value>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public WriteOnly Property AvantagesValPecuniairesHSUserControl() As V_avantage_val_pecuniaireDataSet.V_avantage_val_pecuniaireDataTable
+    Public Property AvantagesValPecuniairesHSUserControl() As V_avantage_val_pecuniaireDataSet.V_avantage_val_pecuniaireDataTable
+        Get
+            Return _avantagesValPecuniairesHSUserControl
+        End Get
         Set(ByVal value As V_avantage_val_pecuniaireDataSet.V_avantage_val_pecuniaireDataTable)
-            ' There is no getter, so the view-model only works through this field. Replacing the
+            ' The getter returns this field, and the view-model works through it. Replacing the
             ' table also replaces what ValidationAutresAvantagesHorsSalaire and
             ' IsTousAvantageHSAutreAssignee read.
             _avantagesValPecuniairesHSUserControl = value

@@ -389,6 +389,13 @@ Public Class PredominanceSexuelleViewModel
         Return True
     End Function
 
+    ''' <summary>
+    ''' Categories are deleted on the CategorieEmplois page; this page deletes nothing.
+    ''' </summary>
+    Protected Overrides Function SupprimerElement() As Boolean
+        Return False
+    End Function
+
     Protected Overrides ReadOnly Property ProprietesListe() As List(Of String)
         Get
             Dim elementsListe As New List(Of String)

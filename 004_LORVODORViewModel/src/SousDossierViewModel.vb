@@ -28,6 +28,12 @@ Partial Public Class SousDossierViewModel
     Private _iDSousDossierSelectionne As Integer = -1
 
     ''' <summary>
+    ''' Fournie par la page : lance la routine qui crée ou modifie le dossier et son sous-dossier.
+    ''' </summary>
+    Public Delegate Sub AfficherRoutineCreerDossier(ByRef dossier As DossiersDataSet.DossiersRow, ByRef sousDossier As Sous_dossierDataSet.Sous_dossierRow)
+    Private AfficherRoutineCreerDossierHandler As AfficherRoutineCreerDossier
+
+    ''' <summary>
     ''' String de domaine associé à cette classe
     ''' </summary>
     Protected Overrides ReadOnly Property Domaine() As String
@@ -493,6 +499,58 @@ Partial Public Class SousDossierViewModel
         OnPropertyChanged(New PropertyChangedEventArgs("IsEnabledDateExerciceInitial"))
         OnPropertyChanged(New PropertyChangedEventArgs("DateEvaluationMaintient"))
         OnPropertyChanged(New PropertyChangedEventArgs("IsEnabledDateEvaluationMaintient"))
+    End Sub
+
+    ''' <summary>
+    ''' Copies the entries into the dossier row (the loaded one, or a new one with a negative ID)
+    ''' and into the selected sub-file row (or a new one). A sub-file without a type gets the type of
+    ''' its activity and size (EA, EA1 or M1A). The page's handler then runs the CreerDossier routine,
+    ''' which inserts or updates both.
+    ''' </summary>
+    Protected Overrides Function MettreAjour() As Boolean
+        Dim dossier As DossiersDataSet.DossiersRow = MainContext.Dossier
+        If dossier Is Nothing Then
+            dossier = New DossiersDataSet.DossiersDataTable().NewDossiersRow()
+        End If
+        dossier.doss_nom_entreprise = NomEntreprise
+        If String.IsNullOrEmpty(NomGroupe) Then dossier.Setdoss_nom_groupeNull() Else dossier.doss_nom_groupe = NomGroupe
+
+        Dim sousDossier As Sous_dossierDataSet.Sous_dossierRow = SousDossierSelectionne
+        If sousDossier Is Nothing Then
+            sousDossier = New Sous_dossierDataSet.Sous_dossierDataTable().NewSous_dossierRow()
+        End If
+        sousDossier.sdoss_taille_entreprise = TailleEntreprise
+        If sousDossier.Issdoss_typeNull Then
+            sousDossier.sdoss_type = ActiviteARealiserToTypeSousDossier(ActiviteARealiser, TailleEntreprise)
+        End If
+        sousDossier.sdoss_date_delai_real = If(ActiviteARealiser = ActiviteARealiserEnum.ExerciceInitial, DateExerciceInitial, DateEvaluationMaintient).Value
+
+        If AfficherRoutineCreerDossierHandler IsNot Nothing Then
+            AfficherRoutineCreerDossierHandler(dossier, sousDossier)
+        End If
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' A sub-file is removed by the SupprimerSousDossier routine, not from this page.
+    ''' </summary>
+    Protected Overrides Function SupprimerElement() As Boolean
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' In a maintenance with no event in progress, the open event (status "Ouvert"), if there is
+    ''' one, becomes the event in progress.
+    ''' </summary>
+    Public Sub ActiverEvenementOuvert()
+        If MainContext.SousDossierMaintienCourantID.HasValue AndAlso MainContext.EvenementEnCours Is Nothing _
+            AndAlso MainContext.EtatApplication <> EnumEtatApplication.ConsultationHistorique Then
+            Dim serviceEvenement As IServiceGestionEvenement = New ServiceGestionEvenement(MainContext.DossiersID)
+            Dim evenementOuvert As Evenement = serviceEvenement.ObtenirListeEvenement(New IntrantObtenirListeEvenement With {.SousDossierMaintienID = MainContext.SousDossierMaintienCourantID}).ListeEvenements.FirstOrDefault(Function(e) e.StatutEvenement = "Ouvert")
+            If evenementOuvert IsNot Nothing Then
+                MainContext.EvenementEnCours = evenementOuvert
+            End If
+        End If
     End Sub
 
     Protected Overrides Sub EtapeIDChanged()

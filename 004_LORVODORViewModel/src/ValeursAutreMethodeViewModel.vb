@@ -67,6 +67,20 @@ Partial Public Class ValeursAutreMethodeViewModel
         End Get
     End Property
 
+    ''' <summary>
+    ''' Copies the name and the points of the selected category into the fields. With no matching
+    ''' category (ID 0), the fields stay empty as AmorcerProprietes left them.
+    ''' </summary>
+    Protected Overrides Sub AssignerProprietesSpecifique()
+        Dim categorie = Categories.Where(Function(c) c.categ_empl_ID = IDcategorieSelectionne).FirstOrDefault
+        If categorie IsNot Nothing Then
+            _nomCategorie = categorie.categ_nom
+            If Not categorie.Iscateg_valeur_pontgNull Then _valeurPontg = categorie.categ_valeur_pontg
+        End If
+        OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs("NomCategorie"))
+        OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs("ValeurPontg"))
+    End Sub
+
     Protected Overrides Function SupprimerElement() As Boolean
         Return False
     End Function
@@ -98,6 +112,10 @@ Partial Public Class ValeursAutreMethodeViewModel
     Private _categories As Categorie_EmploiDataSet.Categorie_EmploiDataTable
     Public Property Categories() As Categorie_EmploiDataSet.Categorie_EmploiDataTable
         Get
+            ' Loaded for the current sub-file on first read and after MettreAjour drops the cache.
+            If _categories Is Nothing Then
+                _categories = New Categorie_Emploi(MainContext.DossiersID).GetData(New Categorie_EmploiCritere With {.Sous_dossierID = MainContext.SousDossierID})
+            End If
             Return _categories
         End Get
         Set(ByVal value As Categorie_EmploiDataSet.Categorie_EmploiDataTable)

@@ -53,12 +53,40 @@ Public NotInheritable Class SousTypeAvantage
         HSAutre03 = 37
         HSAutre04 = 38
         HSAutre05 = 39
+
+        ''' <summary>
+        ''' Absents du domaine de valeurs (sous_type_avantage 1 à 39) : la liste des heures chômées et payées
+        ''' qui les écarte n'en retire rien.
+        ''' </summary>
+        ChargesSociales = 40
+        BanqueHeures = 41
     End Enum
 
     Public Shared Function ToSousTypeAvantage(ByVal value As Integer) As SousTypeAvantageValeur
         ' CType does no range check. For example, 0 or 40 comes back as an unnamed value instead
         ' of throwing.
         Return CType(value, SousTypeAvantageValeur)
+    End Function
+
+    ''' <summary>
+    ''' Type d'avantage d'un sous-type, selon les plages du domaine de valeurs : 1 Heures normales, 2 à 10 Heures
+    ''' chômées et payées, 11 à 19 Rémunération flexible, 20 à 27 Assurances, 28 à 34 Retraite, 35 à 39 Autres.
+    ''' </summary>
+    Public Shared Function ToTypeAvantage(ByVal sousTypeAvantage As Integer) As TypeAvantage.TypeAvantageValeur
+        Select Case sousTypeAvantage
+            Case 1
+                Return TypeAvantage.TypeAvantageValeur.HeuresNormalesRemunerees
+            Case 2 To 10
+                Return TypeAvantage.TypeAvantageValeur.HeuresChomeesEtPayees
+            Case 11 To 19
+                Return TypeAvantage.TypeAvantageValeur.RemunerationFlexible
+            Case 20 To 27
+                Return TypeAvantage.TypeAvantageValeur.Assurances
+            Case 28 To 34
+                Return TypeAvantage.TypeAvantageValeur.Retraite
+            Case Else
+                Return TypeAvantage.TypeAvantageValeur.AutresAvantagesHorsSalaire
+        End Select
     End Function
 
 

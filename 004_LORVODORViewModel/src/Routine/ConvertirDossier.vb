@@ -1024,6 +1024,153 @@ Namespace Routine
 
 #End Region
 
+        Public Sub New(ByVal mainWindowDataContext As DataContext.MainWindowDataContext)
+            MyBase.New(mainWindowDataContext)
+            ValiderCheminPDF = True
+        End Sub
+
+        ''' <summary>
+        ''' Convertit le fichier d'une version 2.x (base Access lue par OLE DB) en un nouveau dossier. Chaque validation
+        ''' qui échoue donne son résultat (la fenêtre principale pose la question, change l'indicateur et relance) :
+        ''' copie de travail déjà présente, version, catégories sans nom ou sans taux, PDF introuvables, outil de calcul,
+        ''' dossier existant. Sinon le dossier, ses sous-dossiers et leurs données sont créés, la séquence d'affichage
+        ''' est reconstruite et les PDF des rapports sont copiés.
+        ''' </summary>
+        Public Overrides Sub Executer()
+            Erreurs = Nothing
+            ' Date « nulle » de l'ancienne version : la date zéro d'Access (1899-12-30).
+            DATE_NULL = DateTime.FromOADate(0)
+            ' Colonnes de l'ancienne base vers SousFacteurCritereJustificationValeur (Formation = 1 ... Inconvenient = 10).
+            Dim criteres As String() = {"formation", "experience", "dexterite", "decision", "communication", "supervision", "effort_intel", "concentration", "effort_physique", "inconvenient"}
+            CRITERES_PONDERATION = New Dictionary(Of String, Integer)(StringComparer.OrdinalIgnoreCase)
+            CRITERES_EVALUATION = New Dictionary(Of String, Integer)(StringComparer.OrdinalIgnoreCase)
+            For i As Integer = 0 To criteres.Length - 1
+                CRITERES_PONDERATION.Add("pond_" & criteres(i), i + 1)
+                CRITERES_EVALUATION.Add("eval_" & criteres(i), i + 1)
+            Next
+
+            ' Jet écrit un fichier de verrou à côté de la base : on travaille sur une copie dans Tempo.
+            ' Une copie déjà présente signale une conversion récente du même fichier.
+            Dim copieTravail As String = Path.Combine(RepertoiresLORVODOR.Tempo, NomFichier)
+            If File.Exists(copieTravail) AndAlso Not EcraserFichierConversion Then
+                SetResultat(ResultatOperation.ResultatEnum.ErreurConversionFichierExistant)
+                Return
+            End If
+            File.Copy(FichierSource, copieTravail, True)
+            Dim nomEntreprise As String = Path.GetFileNameWithoutExtension(NomFichier)
+
+            Using connection As New OleDbConnection(String.Format(CONNEXION_STRING, copieTravail))
+                connection.Open()
+
+                If ValiderVersionFichierLORVODOR(connection) Is Nothing Then
+                    Erreurs = MainWindowDataContext.GetDomaineValeurMessageCommun("CONV-0001")
+                    SetResultat(ResultatOperation.ResultatEnum.ErreurConversionVersionFichier)
+                    Return
+                End If
+                If Not ValiderCategorieNom(connection) Then
+                    Erreurs = MainWindowDataContext.GetDomaineValeurMessageCommun("CONV-0002")
+                    SetResultat(ResultatOperation.ResultatEnum.ErreurConversionCategorieSansNom)
+                    Return
+                End If
+                If Not ValiderCategorieTaux(connection) Then
+                    Erreurs = MainWindowDataContext.GetDomaineValeurMessageCommun("CONV-0004")
+                    SetResultat(ResultatOperation.ResultatEnum.ErreurConversionCategorieSansTaux)
+                    Return
+                End If
+                If Not ValiderCheminDossierPDF(connection) Then
+                    SetResultat(ResultatOperation.ResultatEnum.ErreurConversionDossierPDF)
+                    Return
+                End If
+                If ValiderPresenceOutilCalcul() Then
+                    SetResultat(ResultatOperation.ResultatEnum.ErreurConversionOutilDeCalcul)
+                    Return
+                End If
+                Dim existeID As Integer = ValiderExistenceDossier(connection, nomEntreprise)
+                If existeID > 0 AndAlso Not EcraserDossierEntreprise Then
+                    SetResultat(ResultatOperation.ResultatEnum.ErreurConversionDossierExistant)
+                    Return
+                End If
+
+                ' Lecture : un DataSet dont les relations donnent aux lignes enfants la clé de leur parent
+                ' (SetParentRow) et la font suivre quand l'insertion attribue l'identifiant définitif.
+                Dim conversion As New DataSet()
+                Dim sousDossiers As New Sous_dossierDataSet.Sous_dossierDataTable()
+                Dim categories As New Categorie_EmploiDataSet.Categorie_EmploiDataTable()
+                Dim emplois As New EmploisDataSet.EmploisDataTable()
+                Dim evaluations As New Evaluation_JustificationDataSet.Evaluation_JustificationDataTable()
+                Dim ponderations As New Ponderation_JustificationDataSet.Ponderation_JustificationDataTable()
+                Dim journaux As New JournalisationDataSet.JournalisationDataTable()
+                Dim historique As New Historique_AffichageDataSet.Historique_AffichageDataTable()
+                conversion.Tables.AddRange({sousDossiers, categories, emplois, evaluations, ponderations, journaux, historique})
+                conversion.Relations.Add(sousDossiers.Columns("Sous_dossierID"), categories.Columns("Sous_dossierID"))
+                conversion.Relations.Add(sousDossiers.Columns("Sous_dossierID"), emplois.Columns("Sous_dossierID"))
+                conversion.Relations.Add(New DataColumn() {categories.Columns("Sous_dossierID"), categories.Columns("categ_empl_ID")}, New DataColumn() {emplois.Columns("Sous_dossierID"), emplois.Columns("categ_empl_ID")})
+                conversion.Relations.Add(categories.Columns("categ_empl_ID"), evaluations.Columns("categ_emplo_ID"))
+                conversion.Relations.Add(sousDossiers.Columns("Sous_dossierID"), ponderations.Columns("sous_dossier_ID"))
+                conversion.Relations.Add(sousDossiers.Columns("Sous_dossierID"), journaux.Columns("Sous_dossier_ID"))
+                conversion.Relations.Add(sousDossiers.Columns("Sous_dossierID"), historique.Columns("sous_dossier_ID"))
+
+                ConvertirSousDossier(connection, sousDossiers)
+                For Each sousDossier As Sous_dossierDataSet.Sous_dossierRow In sousDossiers
+                    ConvertirPonderation(connection, sousDossier, ponderations)
+                    ConvertirCategories(connection, sousDossier, conversion)
+                    ConvertirEmploisOrphelins(connection, sousDossier, emplois)
+                    ConvertirJournaux(connection, journaux, sousDossier, sousDossiers)
+                    ConvertirHistorique(connection, historique, sousDossier, sousDossiers)
+                Next
+
+                ' Création : le dossier remplacé est d'abord supprimé, comme à l'importation.
+                Dim modeleDossier As New Dossiers()
+                If existeID > 0 Then
+                    Dim ancien As DossiersDataSet.DossiersRow = modeleDossier.GetData(New DossiersCritere With {.DossiersID = existeID}).First()
+                    modeleDossier.Delete(existeID)
+                    Dim gestionBD As New Utilitaires.BD()
+                    gestionBD.DeleteDB(ancien.doss_Nom_BD)
+                End If
+                Dim dossier As DossiersDataSet.DossiersRow = New DossiersDataSet.DossiersDataTable().NewDossiersRow()
+                dossier.doss_nom_entreprise = nomEntreprise
+                modeleDossier.Insert(dossier)
+                DossierID = dossier.DossiersID
+
+                Dim modeleSousDossier As New Sous_dossier(DossierID)
+                For Each sousDossier As Sous_dossierDataSet.Sous_dossierRow In sousDossiers
+                    sousDossier.DossierID = DossierID
+                    modeleSousDossier.Insert(sousDossier)
+                Next
+                Dim modeleCategorie As New Categorie_Emploi(DossierID)
+                For Each categorie As Categorie_EmploiDataSet.Categorie_EmploiRow In categories
+                    modeleCategorie.InsertConversion(categorie)
+                Next
+                Dim modeleEmplois As New Emplois(DossierID)
+                For Each emploi As EmploisDataSet.EmploisRow In emplois
+                    modeleEmplois.Insert(emploi)
+                Next
+                Dim modeleEvaluation As New Evaluation_Justification(DossierID)
+                For Each evaluation As Evaluation_JustificationDataSet.Evaluation_JustificationRow In evaluations
+                    modeleEvaluation.Insert(evaluation)
+                Next
+                Dim modelePonderation As New Ponderation_Justification(DossierID)
+                For Each ponderation As Ponderation_JustificationDataSet.Ponderation_JustificationRow In ponderations
+                    modelePonderation.Insert(ponderation)
+                Next
+                Dim modeleJournalisation As New Journalisation(DossierID)
+                For Each journal As JournalisationDataSet.JournalisationRow In journaux
+                    modeleJournalisation.Insert(journal)
+                Next
+                Dim modeleHistorique As New Historique_Affichage(DossierID)
+                For Each affichage As Historique_AffichageDataSet.Historique_AffichageRow In historique
+                    modeleHistorique.Insert(affichage)
+                Next
+
+                For Each sousDossier As Sous_dossierDataSet.Sous_dossierRow In sousDossiers.ToList()
+                    ReconstruireSequenceAffichage(sousDossier, sousDossiers)
+                Next
+                RapatrierPDF(connection)
+            End Using
+
+            SetResultat(ResultatOperation.ResultatEnum.Success)
+        End Sub
+
         Public Overrides Sub Finaliser()
             MainWindowDataContext.DossiersID = DossierID
             MainWindowDataContext.NaviguerAEtapeOuverture()

@@ -1,5 +1,5 @@
 Imports LORVODOR.Data.Entites
-Imports LORVODOR.Data.Utilitaires
+Imports LORVODOR.Model
 Imports LORVODOR.Utilitaires
 Imports LORVODOR.Utilitaires.Fichiers
 Imports LORVODOR.Utilitaires.Enumerations.AffichageRapportsEnum

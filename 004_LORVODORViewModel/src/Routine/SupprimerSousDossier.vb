@@ -79,7 +79,7 @@ Namespace Routine
                 Dim historiqueAffichageDAO As Historique_Affichage = New Historique_Affichage(MainWindowDataContext.DossiersID)
                 historiqueAffichageDAO.DeleteBySousDossierID(sousDossier.Sous_dossierID)
 
-                SetResultat(ResultatOperation.Success)
+                SetResultat(ResultatOperation.ResultatEnum.Success)
 
             Catch ex As Exception
                 Throw ex

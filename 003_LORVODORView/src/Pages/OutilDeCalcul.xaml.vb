@@ -130,21 +130,21 @@ Public Class OutilDeCalcul
     ' targetTabEnum at the enum's default value.
     Select Case selectedTab.Name
       Case "TabGroupeVise"
-        targetTabEnum = OutilDeCalculViewModel.Tabs.GroupeVise
+        targetTabEnum = OutilDeCalculViewModel.Tabs.TabGroupeVise
       Case "TabHeuresNormales"
-        targetTabEnum = OutilDeCalculViewModel.Tabs.HeuresNormales
+        targetTabEnum = OutilDeCalculViewModel.Tabs.TabHeuresNormales
       Case "TabHeuresChomeesEtPayees"
-        targetTabEnum = OutilDeCalculViewModel.Tabs.HeuresChomeesEtPayees
+        targetTabEnum = OutilDeCalculViewModel.Tabs.TabHeuresChomeesEtPayees
       Case "TabRemunerationFlexible"
-        targetTabEnum = OutilDeCalculViewModel.Tabs.RemunerationFlexible
+        targetTabEnum = OutilDeCalculViewModel.Tabs.TabRemunerationFlexible
       Case "TabAssurances"
-        targetTabEnum = OutilDeCalculViewModel.Tabs.Assurances
+        targetTabEnum = OutilDeCalculViewModel.Tabs.TabAssurances
       Case "TabRetraite"
-        targetTabEnum = OutilDeCalculViewModel.Tabs.Retraite
+        targetTabEnum = OutilDeCalculViewModel.Tabs.TabRetraite
       Case "TabAvantagesHorsSalaire"
-        targetTabEnum = OutilDeCalculViewModel.Tabs.AvantagesHorsSalaire
+        targetTabEnum = OutilDeCalculViewModel.Tabs.TabAvantagesHorsSalaire
       Case "TabSommaire"
-        targetTabEnum = OutilDeCalculViewModel.Tabs.Sommaire
+        targetTabEnum = OutilDeCalculViewModel.Tabs.TabSommaire
     End Select
 
     'Note: À cause de l'utilisation d'un sous formulaire, il survient des "double-events" lors des changements

@@ -1,0 +1,1 @@
+-- Catalog ProgicielLORVODOR: the messages (DomaineValeur) shown by the program, by domain.
