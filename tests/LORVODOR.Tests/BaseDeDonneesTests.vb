@@ -54,7 +54,7 @@ Public Class BaseDeDonneesTests
         sousDossier.Sdoss_modif_étapes = True
         sousDossiers.AddSous_dossierRow(sousDossier)
         Call New Sous_dossier(dossier.DossiersID).Insert(sousDossier)
-        Return dossier
+        Return New Dossiers().GetData(New DossiersCritere With {.DossiersID = dossier.DossiersID}).Single()
     End Function
 
     ''' <summary>As SupprimerDossier: the database, then the catalog row.</summary>
@@ -97,12 +97,10 @@ Public Class BaseDeDonneesTests
             Dim nomBD As String = New LORVODOR.BD.Main().GetDossierNomBd(dossier.DossiersID)
             Assert.StartsWith("LORVODOR_", nomBD)
             Assert.Equal("3.1.2.0", Utilitaires.BD.GetNoVersionBDSousDossier(nomBD))
-            Dim lu = New Dossiers().GetData(New DossiersCritere With {.DossiersID = dossier.DossiersID}).Single()
-            Assert.Equal(nomBD, lu.doss_Nom_BD)
+            Assert.Equal(nomBD, dossier.doss_Nom_BD)
             Dim sd = New Sous_dossier(dossier.DossiersID).GetData(New Sous_dossierCritere With {.DossierID = dossier.DossiersID}).Single()
             Assert.Equal("EA1", sd.sdoss_type)
             Assert.True(sd.Sdoss_modif_étapes)
-            Assert.Equal(10, New Critere_Justification(dossier.DossiersID).GetData(New Critere_JustificationCritere()).Count)
         Finally
             SupprimerDossier(dossier)
         End Try

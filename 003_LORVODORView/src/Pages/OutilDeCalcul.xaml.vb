@@ -239,52 +239,5 @@ Public Class OutilDeCalcul
 
 #End Region
 
-#Region "InitializeComponent Code généré"
-  'Les lignes suivantes sont un correctif pour la compilation
-
-  Friend WithEvents tabs As System.Windows.Controls.TabControl
-
-  Friend WithEvents TabGroupeVise As System.Windows.Controls.TabItem
-
-  Friend WithEvents ucOutilDeCalculGroupeVise As LORVODOR.View.UserControl.OutilDeCalculGroupeVise
-
-  Friend WithEvents TabHeuresNormales As System.Windows.Controls.TabItem
-
-  Friend WithEvents ucOutilDeCalculHeuresNormales As LORVODOR.View.UserControl.OutilDeCalculHeuresNormales
-
-  Friend WithEvents TabHeuresChomeesEtPayees As System.Windows.Controls.TabItem
-
-  Friend WithEvents ucOutilDeCalculHeuresChomeesEtPayees As LORVODOR.View.UserControl.OutilDeCalculHeuresChomeesEtPayees
-
-  Friend WithEvents TabRemunerationFlexible As System.Windows.Controls.TabItem
-
-  Friend WithEvents ucOutilDeCalculRemunerationFlexible As LORVODOR.View.UserControl.OutilDeCalculRemunerationFlexible
-
-  Friend WithEvents TabAssurances As System.Windows.Controls.TabItem
-
-  Friend WithEvents ucOutilDeCalculAssurances As LORVODOR.View.UserControl.OutilDeCalculAssurances
-
-  Friend WithEvents TabRetraite As System.Windows.Controls.TabItem
-
-  Friend WithEvents ucOutilDeCalculRetraite As LORVODOR.View.UserControl.OutilDeCalculRetraite
-
-  Friend WithEvents TabAvantagesHorsSalaire As System.Windows.Controls.TabItem
-
-  Friend WithEvents ucOutilDeCalculAutresAvantagesHorsSalaire As LORVODOR.View.UserControl.OutilDeCalculAutresAvantagesHorsSalaire
-
-  Friend WithEvents TabSommaire As System.Windows.Controls.TabItem
-
-  Friend WithEvents dtgSommaire_Remun_AVP As System.Windows.Controls.DataGrid
-
-  Friend WithEvents colType_avantage_desc As System.Windows.Controls.DataGridTextColumn
-
-  Friend WithEvents colDescription As System.Windows.Controls.DataGridTextColumn
-
-  Friend WithEvents colValeur As System.Windows.Controls.DataGridTextColumn
-
-  Friend WithEvents colPourcentage As System.Windows.Controls.DataGridTextColumn
-
-  Friend WithEvents btnFermer As System.Windows.Controls.Button
-#End Region
 
 End Class

@@ -73,14 +73,4 @@ Public Class OuvrirUnExemple
     Return Nothing
   End Function
 
-#Region "InitializeComponent Code généré"
-  'Les lignes suivantes sont un correctif pour la compilation
-
-  Friend WithEvents btnContexte As System.Windows.Controls.Button
-
-  Friend WithEvents btnOuvrirExempleExercice As System.Windows.Controls.Button
-
-  Friend WithEvents btnOuvrirExempleMaintien As System.Windows.Controls.Button
-
-#End Region
 End Class
