@@ -30,13 +30,13 @@ Class Application
         AddHandler Application.Current.DispatcherUnhandledException, AddressOf DispatcherUnhandledExceptionEventHandler
         ' Startup first opens dialogs. The default shutdown mode would end the process when the
         ' first of them closes, so shutdown stays explicit until the main window exists.
-        Application.Current.ShutdownMode = Windows.ShutdownMode.OnExplicitShutdown
+        Application.Current.ShutdownMode = System.Windows.ShutdownMode.OnExplicitShutdown
 
         ' One log file per launch, named to the second. FileMode.Create overwrites a file with the
         ' same name. The stream is closed at End Using, so trace output is only captured during
         ' the checks and migration.
-        Using logStream As New FileStream(Path.Combine(RepertoiresLORVODOR.Tempo, String.Format("Demarrage{0}.log", DateTime.Now.ToString("yyyyMMddHHmmss"))), FileMode.Create, FileAccess.Write)
-            Trace.Listeners.Add(New TextWriterTraceListener(logStream))
+        Using ecouteurDemarrage As New TextWriterTraceListener(New FileStream(Path.Combine(RepertoiresLORVODOR.Tempo, String.Format("Demarrage{0}.log", DateTime.Now.ToString("yyyyMMddHHmmss"))), FileMode.Create, FileAccess.Write))
+            Trace.Listeners.Add(ecouteurDemarrage)
             Trace.AutoFlush = True
 
             ' Makes bindings format numbers and dates with the user's culture instead of en-US.
@@ -45,7 +45,7 @@ Class Application
             Trace.WriteLine("vérifie si localDB est installé")
             ' Without LocalDB the migration cannot run, so only the VersionComplete dialog is
             ' shown and the application exits.
-            If Not BD.EstLocalDBInstalle() Then
+            If Not Utilitaires.BD.EstLocalDBInstalle() Then
                 Trace.WriteLine("localDB n'est pas installé")
                 Dim fenetreVersion As New VersionComplete()
                 fenetreVersion.ShowDialog()
@@ -57,8 +57,8 @@ Class Application
                 Dim loader As New Patienter(New Migrer(New Data.Migration(True)))
                 loader.Width = 200
                 loader.Height = 100
-                loader.WindowStartupLocation = Windows.WindowStartupLocation.CenterScreen
-                loader.WindowStyle = Windows.WindowStyle.None
+                loader.WindowStartupLocation = System.Windows.WindowStartupLocation.CenterScreen
+                loader.WindowStyle = System.Windows.WindowStyle.None
                 ' ShowDialog blocks here, so the main window is only built after the loader window
                 ' has closed.
                 loader.ShowDialog()
@@ -68,13 +68,13 @@ Class Application
 
         ' Switched back only after the dialogs have closed, so that closing the main window ends
         ' the process.
-        Application.Current.ShutdownMode = Windows.ShutdownMode.OnMainWindowClose
+        Application.Current.ShutdownMode = System.Windows.ShutdownMode.OnMainWindowClose
 
         Dim fenetrePrincipale As New MainWindow()
         Application.Current.MainWindow = fenetrePrincipale
-        fenetrePrincipale.WindowStartupLocation = Windows.WindowStartupLocation.CenterScreen
-        fenetrePrincipale.WindowState = Windows.WindowState.Maximized
-        fenetrePrincipale.SizeToContent = Windows.SizeToContent.Manual
+        fenetrePrincipale.WindowStartupLocation = System.Windows.WindowStartupLocation.CenterScreen
+        fenetrePrincipale.WindowState = System.Windows.WindowState.Maximized
+        fenetrePrincipale.SizeToContent = System.Windows.SizeToContent.Manual
         Me.MainWindow.Show()
     End Sub
 

@@ -81,14 +81,14 @@ Public Class MainWindow
     Private Sub MainWindow_Initialized(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Initialized
 
         Try
-            Using baseDonnees As New BD
-                Dim resultatValidation As BD.ResultatValidationConfiguration = baseDonnees.ValiderConfigurationSQLMinimale(True)
-                If resultatValidation = BD.ResultatValidationConfiguration.NouvelleBD OrElse _
-                   resultatValidation = BD.ResultatValidationConfiguration.Valide OrElse _
-                   resultatValidation = BD.ResultatValidationConfiguration.MiseAJourBD Then
+            Using baseDonnees As New Utilitaires.BD
+                Dim resultatValidation As Utilitaires.BD.ResultatValidationConfiguration = baseDonnees.ValiderConfigurationSQLMinimale(True)
+                If resultatValidation = Utilitaires.BD.ResultatValidationConfiguration.BdCrees OrElse _
+                   resultatValidation = Utilitaires.BD.ResultatValidationConfiguration.Reussis OrElse _
+                   resultatValidation = Utilitaires.BD.ResultatValidationConfiguration.FichierAttaches Then
                     ' Case files are checked only when the database already existed, meaning it is
                     ' valid or was just updated.
-                    If resultatValidation <> BD.ResultatValidationConfiguration.NouvelleBD Then MainWindowDataContext.VerifierDossiers()
+                    If resultatValidation <> Utilitaires.BD.ResultatValidationConfiguration.BdCrees Then MainWindowDataContext.VerifierDossiers()
 
                     'Affectation du DataContext de la fenêtre
                     Me.DataContext = Me.MainWindowDataContext
@@ -389,7 +389,7 @@ Public Class MainWindow
                                     'la valeur Yes par défaut est utilisée.
                                     If m_navigationVersAffichageEnCours = False Then
                                         'Si la case à cocher vaut vrai, le bouton Oui est sélectionné
-                                        reponse = If(AfficherPopup(New PredominanceMasc).Value = True, MessageBoxResult.Yes, MessageBoxResult.No)
+                                        reponse = If(AfficherPopup(New PredominanceMasc_Maintient).Value = True, MessageBoxResult.Yes, MessageBoxResult.No)
                                     Else
                                         reponse = MessageBoxResult.Yes
                                     End If
@@ -1373,6 +1373,8 @@ Public Class MainWindow
             If Not miseAJourBD.EstAJour Then
                 ExecuterRoutine(miseAJourBD)
                 MainWindowDataContext.RechargerDomaineValeur()
+                ' Première ouverture d'une nouvelle version : les nouveautés sont présentées.
+                AfficherPopup(New OutilCalcul)
             End If
         Catch ex As Exception
             Trace.WriteLine("échec de la vérification de la mise-à-jour de progicielLORVODOR")

@@ -34,7 +34,7 @@ Public Class CalculDesEcartsSommaireViewModel
     End Sub
 
     Protected Overrides Sub InitierClasse()
-
+        Call New Categ_reslt_calcl(MainContext.DossiersID).CalculerTout(MainContext.SousDossierID)
     End Sub
 
     Protected Overrides Function MettreAjour() As Boolean

@@ -168,16 +168,16 @@ Partial Public Class ValeursAutreMethodeViewModel
     End Property
     Private _valeurPontg As Nullable(Of Int32)
 
-    Public Property CategorieSelectionneDataRowView() As DataRowView
+    Public Property CategorieSelectionneDataRowView() As System.Data.DataRowView
         Get
             Return _categorieSelectionneDataRowView
         End Get
-        Set(ByVal value As DataRowView)
+        Set(ByVal value As System.Data.DataRowView)
             _categorieSelectionneDataRowView = value
             OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs("CategorieSelectionneDataRowView"))
         End Set
     End Property
-    Private _categorieSelectionneDataRowView As DataRowView
+    Private _categorieSelectionneDataRowView As System.Data.DataRowView
 
     Public Property IDcategorieSelectionne() As Integer
         Get

@@ -15,6 +15,7 @@ Partial Friend Class Session
     Private Shared ReadOnly ReListeFichiers As New Regex("^\s*RESTORE\s+FILELISTONLY\s+FROM\s+DISK\s*=\s*" & ARG, O)
     Private Shared ReadOnly ReRestaurer As New Regex("^\s*RESTORE\s+DATABASE\s+" & ARG & "\s+FROM\s+DISK\s*=\s*" & ARG & "(?:\s+WITH\s+(.*))?$", O)
     Private Shared ReadOnly ReDeplacer As New Regex("\bMOVE\s+" & ARG & "\s+TO\s+" & ARG, O)
+    Private Shared ReadOnly ReSupprimer As New Regex("^\s*DROP\s+DATABASE\s+" & ARG & "\s*$", O)
     Private Shared ReadOnly ReSansEffet As New Regex("^\s*(?:(?:CREATE|ALTER|DROP)\s+LOGIN|ALTER\s+SERVER\s+ROLE|(?:EXEC(?:UTE)?\s+)?sp_addsrvrolemember)\b", O)
 
     ''' <summary>Handles the statement when it is one of the server-level forms; False otherwise.</summary>
@@ -44,6 +45,14 @@ Partial Friend Class Session
             End Select
             Return True
         End If
+        m = ReSupprimer.Match(instruction)
+        If m.Success Then
+            Dim pg As String = NomPg(v(m.Groups(1)))
+            Terminer(pg)
+            Commande("DROP DATABASE " & Quoter(pg) & " WITH (FORCE)")
+            OublierNoms()
+            Return True
+        End If
         m = ReDetacher.Match(instruction)
         If m.Success Then
             Dim pg As String = NomPg(v(m.Groups(1)))
@@ -52,6 +61,7 @@ Partial Friend Class Session
             Outil("pg_dump", "-Fc", "-f", fichier, pg)
             Terminer(pg)
             Commande("DROP DATABASE " & Quoter(pg) & " WITH (FORCE)")
+            OublierNoms()
             Return True
         End If
         m = ReSauvegarder.Match(instruction)
@@ -85,6 +95,7 @@ Partial Friend Class Session
                 If Not Regex.IsMatch(options, "\bREPLACE\b", O) Then Throw New InvalidOperationException(String.Format("The database '{0}' already exists; RESTORE needs WITH REPLACE.", v(m.Groups(1))))
                 Terminer(pg)
                 Commande("DROP DATABASE " & Quoter(pg) & " WITH (FORCE)")
+            OublierNoms()
             End If
             Dim deplacement As Match = ReDeplacer.Match(options)
             CreerDepuis(pg, v(m.Groups(2)), If(deplacement.Success, v(deplacement.Groups(2)), Nothing))
@@ -133,6 +144,7 @@ Partial Friend Class Session
             Outil("pg_restore", "--no-owner", "--exit-on-error", "-d", pg, archive)
         Catch
             Commande("DROP DATABASE " & Quoter(pg) & " WITH (FORCE)")
+            OublierNoms()
             Throw
         End Try
         If fichierBd IsNot Nothing Then Commande("COMMENT ON DATABASE " & Quoter(pg) & " IS " & Litteral("tds-file:" & fichierBd))

@@ -41,15 +41,40 @@ Friend Module Traduction
     Private ReadOnly ReSys As New Regex("\bsys\s*\.\s*(databases|master_files|server_principals)\b(\s+(?:AS\s+)?(?!(?:WHERE|ORDER|GROUP|UNION|LIMIT|JOIN|INNER|LEFT|RIGHT|CROSS|ON|HAVING)\b)[A-Za-z_]\w*)?", O)
     Private ReadOnly ReSet As New Regex("^\s*SET\s+(?:LANGUAGE\s+" & ARG & "|NOCOUNT|FMTONLY|NO_BROWSETABLE|ANSI_\w+|QUOTED_IDENTIFIER|ARITHABORT|CONCAT_NULL_YIELDS_NULL|NUMERIC_ROUNDABORT|XACT_ABORT|IMPLICIT_TRANSACTIONS|TEXTSIZE|DATEFORMAT|DATEFIRST|LOCK_TIMEOUT|DEADLOCK_PRIORITY|ROWCOUNT|CURSOR_CLOSE_ON_COMMIT|STATISTICS)\b", O)
 
-    ''' <summary>The PostgreSQL database of a SQL Server database: its name in lower case; master is postgres.</summary>
+    Private ReadOnly Noms As New Concurrent.ConcurrentDictionary(Of String, String)
+
+    ''' <summary>
+    ''' The PostgreSQL database of a SQL Server database, whose names ignore case: the existing database of that name
+    ''' whatever its case, else the name as written (a database created from T-SQL keeps its case); master is postgres.
+    ''' </summary>
     Public Function NomPg(ByVal nom As String) As String
-        nom = nom.ToLowerInvariant()
-        Return If(nom = "master", "postgres", nom)
+        Dim cle As String = nom.ToLowerInvariant()
+        If cle = "master" Then Return "postgres"
+        Dim trouve As String = Nothing
+        If Noms.TryGetValue(cle, trouve) Then Return trouve
+        Dim chaine As New Npgsql.NpgsqlConnectionStringBuilder With {
+            .Host = Reglage("PgHost", "127.0.0.1"), .Port = CInt(Reglage("PgPort", "55432")), .Username = Reglage("PgUser", "postgres"),
+            .Database = "postgres", .Pooling = False, .Enlist = False}
+        Using cnx As New Npgsql.NpgsqlConnection(chaine.ConnectionString)
+            cnx.Open()
+            Using cmd As New Npgsql.NpgsqlCommand("SELECT datname::text FROM pg_database WHERE lower(datname) = @nom ORDER BY datname LIMIT 1", cnx)
+                cmd.Parameters.AddWithValue("nom", cle)
+                trouve = TryCast(cmd.ExecuteScalar(), String)
+            End Using
+        End Using
+        If trouve Is Nothing Then Return nom
+        Noms(cle) = trouve
+        Return trouve
     End Function
 
-    ''' <summary>The same mapping, in SQL.</summary>
+    ''' <summary>Forgets the names found, once a database is dropped.</summary>
+    Public Sub OublierNoms()
+        Noms.Clear()
+    End Sub
+
+    ''' <summary>The condition on pg_database.datname for the database an expression names, in SQL.</summary>
     Private Function NomPgSql(ByVal expression As String) As String
-        Return String.Format("(CASE lower({0}) WHEN 'master' THEN 'postgres' ELSE lower({0}) END)", expression)
+        Return String.Format("lower(datname) = (CASE lower({0}) WHEN 'master' THEN 'postgres' ELSE lower({0}) END)", expression)
     End Function
 
     Public Function Quoter(ByVal nom As String) As String
@@ -173,9 +198,9 @@ Friend Module Traduction
         instruction = ReProprieteBd.Replace(instruction, Function(t)
                                                              If lot.Valeurs(CInt(t.Groups(2).Value)).ToLowerInvariant() <> "collation" Then Return t.Value
                                                              Return "(SELECT CASE WHEN coalesce(daticulocale, datcollate) ILIKE 'fr%' THEN 'French_CI_AS' ELSE coalesce(daticulocale, datcollate) END" &
-                                                                    " FROM pg_database WHERE datname = " & NomPgSql(t.Groups(1).Value) & ")"
+                                                                    " FROM pg_database WHERE " & NomPgSql(t.Groups(1).Value) & ")"
                                                          End Function)
-        instruction = ReDbId.Replace(instruction, Function(t) "(SELECT oid::int FROM pg_database WHERE datname = " & NomPgSql(t.Groups(1).Value) & ")")
+        instruction = ReDbId.Replace(instruction, Function(t) "(SELECT oid::int FROM pg_database WHERE " & NomPgSql(t.Groups(1).Value) & ")")
         instruction = ReSys.Replace(instruction, Function(t)
                                                      Dim table As String
                                                      Select Case t.Groups(1).Value.ToLowerInvariant()

@@ -1,8 +1,9 @@
-Imports System.Data.SqlClient
 Imports LORVODOR.Data.Entites
 Imports LORVODOR.Model
-Imports LORVODOR.Utilitaires
+Imports LORVODOR.ViewModel
+Imports LORVODOR.ViewModel.Routine
 Imports Xunit
+Imports Resultat = LORVODOR.ViewModel.Enums.ResultatOperation.ResultatEnum
 
 ''' <summary>
 ''' The start-up validation, run once for every test class of the collection "BaseDeDonnees": it creates the
@@ -23,7 +24,7 @@ Public Class BaseDeDonneesCollection
     Implements ICollectionFixture(Of BaseDeDonneesFixture)
 End Class
 
-''' <summary>The catalog and the dossier databases through the program's code (each test makes and removes its own dossier).</summary>
+''' <summary>The catalog and the dossier jobs through the program's routines (each test makes and removes its own dossiers).</summary>
 <Collection("BaseDeDonnees")>
 Public Class BaseDeDonneesTests
     Private ReadOnly _fixture As BaseDeDonneesFixture
@@ -32,41 +33,40 @@ Public Class BaseDeDonneesTests
         _fixture = fixture
     End Sub
 
-    ''' <summary>A new dossier (Dossiers.Insert, through CreerBaseDonneeDossier) with its first sub-file, as CreerDossier does.</summary>
-    Private Shared Function CreerDossier(sdossType As String) As DossiersDataSet.DossiersRow
-        Dim table As New DossiersDataSet.DossiersDataTable()
-        Dim dossier = table.NewDossiersRow()
+    Private Shared Function Contexte() As DataContext.MainWindowDataContext
+        Return New DataContext.MainWindowDataContext("3.1.2.0")
+    End Function
+
+    ''' <summary>J1: the routine CreerDossier with a new dossier and its first sub-file, as the sub-file page gives them.</summary>
+    Private Shared Function CreerDossier() As DossiersDataSet.DossiersRow
+        Dim dossier = New DossiersDataSet.DossiersDataTable().NewDossiersRow()
         dossier.DossiersID = -1
         dossier.doss_nom_entreprise = "Test " & Guid.NewGuid().ToString("N").Substring(0, 8)
         dossier.doss_nom_groupe = "Groupe"
         dossier.doss_path_dossier = ""
         dossier.doss_Nom_BD = ""
-        table.AddDossiersRow(dossier)
-        Call New Dossiers().Insert(dossier)
-
-        Dim sousDossiers As New Sous_dossierDataSet.Sous_dossierDataTable()
-        Dim sousDossier = sousDossiers.NewSous_dossierRow()
+        dossier.Table.Rows.Add(dossier)
+        Dim sousDossier = New Sous_dossierDataSet.Sous_dossierDataTable().NewSous_dossierRow()
         sousDossier.Sous_dossierID = -1
-        sousDossier.DossierID = dossier.DossiersID
-        sousDossier.sdoss_type = sdossType
-        sousDossier.sdoss_taille_entreprise = 2
-        sousDossier.sdoss_mode_evaluation = 1
+        sousDossier.DossierID = -1
+        sousDossier.sdoss_type = "EA"
+        sousDossier.sdoss_taille_entreprise = 1
         sousDossier.Sdoss_modif_étapes = True
-        sousDossiers.AddSous_dossierRow(sousDossier)
-        Call New Sous_dossier(dossier.DossiersID).Insert(sousDossier)
+        sousDossier.Table.Rows.Add(sousDossier)
+
+        Dim routine As New CreerDossier(Contexte()) With {.Dossier = dossier, .SousDossier = sousDossier}
+        routine.Executer()
+        Assert.Equal(Resultat.Success, routine.Resultat)
         Return New Dossiers().GetData(New DossiersCritere With {.DossiersID = dossier.DossiersID}).Single()
     End Function
 
-    ''' <summary>As SupprimerDossier: the database, then the catalog row.</summary>
     Private Shared Sub SupprimerDossier(dossier As DossiersDataSet.DossiersRow)
-        Using bd As New Utilitaires.BD()
-            bd.DeleteDB(dossier.doss_Nom_BD)
-        End Using
-        Call New Dossiers().Delete(dossier.DossiersID)
+        Dim routine As New SupprimerDossier(Contexte()) With {.Dossier = dossier}
+        routine.Executer()
     End Sub
 
-    Private Shared Function NombreSousDossiers(dossierID As Integer) As Integer
-        Return New Sous_dossier(dossierID).GetData(New Sous_dossierCritere With {.DossierID = dossierID}).Count
+    Private Shared Function SousDossiers(dossierID As Integer) As Sous_dossierDataSet.Sous_dossierDataTable
+        Return New Sous_dossier(dossierID).GetData(New Sous_dossierCritere With {.DossierID = dossierID})
     End Function
 
     <Fact>
@@ -74,6 +74,7 @@ Public Class BaseDeDonneesTests
         Assert.Contains(_fixture.Resultat, {Utilitaires.BD.ResultatValidationConfiguration.BdCrees, Utilitaires.BD.ResultatValidationConfiguration.Reussis})
         Assert.Equal("3.1.2.0", Utilitaires.BD.GetNoVersionBDProgiciLORVODOR())
         Assert.Equal(Utilitaires.BD.DEFAULT_COLLATION, Utilitaires.BD.GetCollation("ProgicielLORVODOR"))
+        Assert.True(New MiseAJourBDProgiciel(Contexte()).EstAJour)
         ' A second start finds everything in place.
         Using bd As New Utilitaires.BD()
             Assert.Equal(Utilitaires.BD.ResultatValidationConfiguration.Reussis, bd.ValiderConfigurationSQLMinimale(True))
@@ -81,78 +82,108 @@ Public Class BaseDeDonneesTests
     End Sub
 
     <Fact>
-    Public Sub GetDomaineValeur_DomaineSansEgardALaCasse()
-        Dim commun = New DomaineValeur().GetData(New DomaineValeurCritere With {.Domaine = "Commun"})
-        Assert.Contains(commun, Function(m) m.ID = "NAV-999999")
-        Assert.Contains(commun, Function(m) m.ID = "MA" AndAlso m.Message.Contains("{0}"))
+    Public Sub GetDomaineValeur_CommunEtDomaineSansEgardALaCasse()
+        Dim contexte = BaseDeDonneesTests.Contexte()
+        Assert.Equal("Le traitement est terminé.", New MiseAJourBDProgiciel(contexte).TraitementCompleteDescription)
+        Assert.Equal("Évaluation du maintien 2 – affichage", Enums.TypeSousDossier.DescriptionSousDossier("M2A", contexte, False))
         Assert.Contains(New DomaineValeur().GetData(New DomaineValeurCritere With {.Domaine = "categorie_emploi"}), Function(m) m.ID = "OUV-000007")
         Assert.Contains(New DomaineValeur().GetData(New DomaineValeurCritere With {.Domaine = "Categorie_Emploi"}), Function(m) m.ID = "OUV-000007")
     End Sub
 
     <Fact>
-    Public Sub CreerDossier_BaseDuModeleEtPremierSousDossier()
-        Dim dossier = CreerDossier("EA1")
+    Public Sub CreerDossier_BaseDuModeleEtNomDejaPris()
+        Dim dossier = CreerDossier()
         Try
-            Assert.True(dossier.DossiersID > 0)
-            Dim nomBD As String = New LORVODOR.BD.Main().GetDossierNomBd(dossier.DossiersID)
-            Assert.StartsWith("LORVODOR_", nomBD)
-            Assert.Equal("3.1.2.0", Utilitaires.BD.GetNoVersionBDSousDossier(nomBD))
-            Assert.Equal(nomBD, dossier.doss_Nom_BD)
-            Dim sd = New Sous_dossier(dossier.DossiersID).GetData(New Sous_dossierCritere With {.DossierID = dossier.DossiersID}).Single()
-            Assert.Equal("EA1", sd.sdoss_type)
-            Assert.True(sd.Sdoss_modif_étapes)
+            Assert.Equal(dossier.doss_Nom_BD, New LORVODOR.BD.Main().GetDossierNomBd(dossier.DossiersID))
+            Assert.StartsWith("LORVODOR_", dossier.doss_Nom_BD)
+            Assert.Equal("3.1.2.0", Utilitaires.BD.GetNoVersionBDSousDossier(dossier.doss_Nom_BD))
+            Dim sousDossier = SousDossiers(dossier.DossiersID).Single()
+            Assert.Equal("EA", sousDossier.sdoss_type)
+            Assert.True(sousDossier.Sdoss_modif_étapes)
+
+            ' A new dossier under a name already taken (whatever its case) is refused on the sub-file page.
+            Dim page As New SousDossierViewModel(Contexte(), Nothing) With {.NomEntreprise = dossier.doss_nom_entreprise.ToUpper(), .NomGroupe = "groupe"}
+            Assert.Equal(page.GetDomaineValeurMessage("OUV-010000"), page.Item("NomEntreprise"))
         Finally
             SupprimerDossier(dossier)
         End Try
     End Sub
 
+    ''' <summary>J2 and J16: opening a dossier of an earlier version runs the scripts of Main\modele\3.1.2.0 on it.</summary>
+    <Fact>
+    Public Sub OuvrirDossier_MetAJourUnDossierAnterieur()
+        Dim dossier = CreerDossier()
+        Try
+            Utilitaires.BD.UpdateNoVersionBDSousDossier(dossier.doss_Nom_BD, "3.1.1.0")
+            Dim contexte = BaseDeDonneesTests.Contexte()
+            Dim routine As New OuvrirDossier(contexte, dossier.DossiersID)
+            routine.Executer()
+            routine.Finaliser()
+            Assert.Equal("3.1.2.0", Utilitaires.BD.GetNoVersionBDSousDossier(dossier.doss_Nom_BD))
+            Assert.Equal(dossier.doss_Nom_BD, contexte.Dossier.doss_Nom_BD)
+        Finally
+            SupprimerDossier(dossier)
+        End Try
+    End Sub
+
+    ''' <summary>J5 then J4: the exported .lorvodor of a dossier with a closed sub-file comes back, over the dossier of the same name only when asked.</summary>
+    <Fact>
+    Public Sub ExporterPuisImporter_RemplaceLeDossierDemande()
+        Dim dossier = CreerDossier()
+        Dim importe As DossiersDataSet.DossiersRow = Nothing
+        Dim chemin As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
+        Try
+            Dim sousDossier As New Sous_dossier(dossier.DossiersID)
+            Assert.Equal("ENA", sousDossier.DupliquerSousDossier(SousDossiers(dossier.DossiersID).Single().Sous_dossierID).sdoss_type)
+            Dim contexte = BaseDeDonneesTests.Contexte()
+            contexte.DossiersID = dossier.DossiersID
+            Dim exporter As New ExporterDossier(contexte) With {.Chemin = chemin}
+            exporter.Executer()
+
+            Dim importer As New ImporterDossier(BaseDeDonneesTests.Contexte()) With {.Chemin = chemin, .NomFichier = exporter.NomFichier}
+            importer.Executer()
+            Assert.Equal(Resultat.DossierExistant, importer.Resultat)
+
+            importer = New ImporterDossier(BaseDeDonneesTests.Contexte()) With {.Chemin = chemin, .NomFichier = exporter.NomFichier, .EcraserSousDossier = True}
+            importer.Executer()
+            Assert.Equal(Resultat.SuccesAvecNavigationDossier, importer.Resultat)
+            importe = importer.DossierImporte
+            Assert.NotEqual(dossier.DossiersID, importe.DossiersID)
+            Assert.Equal({"EA", "ENA"}, SousDossiers(importe.DossiersID).Select(Function(sd) sd.sdoss_type))
+            Assert.All(SousDossiers(importe.DossiersID), Sub(sd) Assert.Equal(importe.DossiersID, sd.DossierID))
+            Using bd As New Utilitaires.BD()
+                Assert.False(bd.EstBdExistante(dossier.doss_Nom_BD))
+            End Using
+        Finally
+            SupprimerDossier(If(importe, dossier))
+            IO.Directory.Delete(chemin, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ImporterDossier_RefuseUneAutreVersion()
+        Dim chemin As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
+        Try
+            Dim version As String = IO.Path.Combine(chemin, Utilitaires.BD.NOM_FICHIER_VERSION)
+            IO.File.WriteAllText(version, "2.9.0.0")
+            Utilitaires.Zip.AjouterFichier(version, IO.Path.Combine(chemin, "ancien.lorvodor"))
+            Dim importer As New ImporterDossier(Contexte()) With {.Chemin = chemin, .NomFichier = "ancien.lorvodor"}
+            importer.Executer()
+            Assert.Equal(Resultat.ErreurImportVersionIncompatible, importer.Resultat)
+        Finally
+            IO.Directory.Delete(chemin, True)
+        End Try
+    End Sub
+
+    ''' <summary>J6: SupprimerDossier drops the dossier's database and its catalog row.</summary>
     <Fact>
     Public Sub SupprimerDossier_RetireBaseEtInscription()
-        Dim dossier = CreerDossier("EA")
+        Dim dossier = CreerDossier()
         SupprimerDossier(dossier)
         Using bd As New Utilitaires.BD()
             Assert.False(bd.EstBdExistante(dossier.doss_Nom_BD))
         End Using
         Assert.Empty(New Dossiers().GetData(New DossiersCritere With {.DossiersID = dossier.DossiersID}))
-    End Sub
-
-    ''' <summary>Export and import at the database level: a backup restored over the dossier brings back its content.</summary>
-    <Fact>
-    Public Sub BackupPuisRestore_RendLeContenuSauvegarde()
-        Dim dossier = CreerDossier("EA")
-        Dim fichier As String = IO.Path.Combine(IO.Path.GetTempPath(), dossier.doss_Nom_BD & ".bak")
-        Try
-            Using bd As New Utilitaires.BD()
-                Assert.True(bd.BackupDB(dossier.doss_Nom_BD, fichier))
-                Dim sousDossier As New Sous_dossier(dossier.DossiersID)
-                Dim copie = sousDossier.DupliquerSousDossier(sousDossier.GetData(New Sous_dossierCritere With {.DossierID = dossier.DossiersID}).Single().Sous_dossierID, "ENA")
-                Assert.Equal("ENA", copie.sdoss_type)
-                Assert.Equal(2, NombreSousDossiers(dossier.DossiersID))
-                Assert.True(bd.RestoreDB(dossier.doss_Nom_BD, fichier))
-            End Using
-            Assert.Equal(1, NombreSousDossiers(dossier.DossiersID))
-        Finally
-            IO.File.Delete(fichier)
-            SupprimerDossier(dossier)
-        End Try
-    End Sub
-
-    ''' <summary>Schema upgrade (MiseAJourBDDossier's steps): an older dossier runs the 3.1.2.0 folder and gets the new version.</summary>
-    <Fact>
-    Public Sub MettreAJourBD_DossierAnterieurPasseA3120()
-        Dim dossier = CreerDossier("M1A")
-        Try
-            Assert.True(Utilitaires.BD.UpdateNoVersionBDSousDossier(dossier.doss_Nom_BD, "3.1.1.1"))
-            Dim dossierVersion As String = IO.Path.Combine(Fichiers.RepertoiresLORVODOR.Main, "modele", "3.1.2.0")
-            For Each f As String In IO.Directory.GetFiles(dossierVersion)
-                Utilitaires.BD.MettreAJourBD(f, dossier.doss_Nom_BD)
-            Next
-            Utilitaires.BD.UpdateNoVersionBDSousDossier(dossier.doss_Nom_BD, IO.Path.GetFileName(dossierVersion))
-            Assert.Equal("3.1.2.0", Utilitaires.BD.GetNoVersionBDSousDossier(dossier.doss_Nom_BD))
-            Assert.False(Utilitaires.BD.EstMethodePaireEtEtalement(dossier.doss_Nom_BD))
-        Finally
-            SupprimerDossier(dossier)
-        End Try
     End Sub
 
     ''' <summary>J42: the migration from the full server runs through (the stand-in is both servers).</summary>

@@ -29,6 +29,8 @@ Public Class Migrer
     ''' (0, or 1000 on failure) goes to the start-up log.
     ''' </summary>
     Public Overrides Sub Executer()
+        ' Documents and common files of the previous version move to the current layout first.
+        Utilitaires.UtilitaireInstallation.MigrerDossiers()
         If MigrerQuestion.EstMigrationNecessaire Then
             Using processus As Process = Process.Start(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "LORVODOR.MigrerDossiers.exe"))
                 processus.WaitForExit()

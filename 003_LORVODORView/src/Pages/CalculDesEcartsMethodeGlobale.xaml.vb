@@ -64,6 +64,26 @@ Partial Public Class CalculDesEcartsMethodeGlobale
         Return String.Format("{0} ({1} points; {2} $/h)", nomCategorie, pointage, salaire.ToString("0.00"))
     End Function
 
+    ''' <summary>
+    ''' Trace les catégories à prédominance masculine et la droite de la méthode globale ; l'équation et le R² (repris
+    ''' par les rapports) sont affichés.
+    ''' </summary>
+    Private Sub CalculDesEcartsMethodeGlobale_Loaded(sender As Object, e As RoutedEventArgs)
+        Me.DataContext = CalculDesEcartsMethodeGlobaleVM
+        graphCourbeSalariale.RemoveUserElements()
+        Legende.Children.Clear()
+
+        Dim serie = CourbeSalariale.PointsCategories(CalculDesEcartsMethodeGlobaleVM.CategoriesMasculine)
+        CourbeSalariale.AjouterPoints(graphCourbeSalariale, Legende, serie, Brushes.SteelBlue, "Catégories à prédominance masculine")
+        If serie.Count > 0 Then
+            CourbeSalariale.AjouterDroite(graphCourbeSalariale, Legende, CalculDesEcartsMethodeGlobaleVM.TauxPente, CalculDesEcartsMethodeGlobaleVM.OrdonneOrigine, serie.Min(Function(p) p.X_value), serie.Max(Function(p) p.X_value), Brushes.SteelBlue, "Courbe salariale")
+        End If
+
+        txtbEquationCourbe.Text = String.Format("y = {0:0.0000}x + {1:0.00}", CalculDesEcartsMethodeGlobaleVM.TauxPente, CalculDesEcartsMethodeGlobaleVM.OrdonneOrigine)
+        TextR2 = MoindreCarre.Calculer(serie.ToArray()).ToString()
+        txtbR.Text = "R² = " & TextR2
+    End Sub
+
 #Region "Implémentation de l'interface ILorvodorPage"
 
     Public ReadOnly Property Contexte As ViewModel.Base.ViewModelBase Implements ILorvodorPage.Contexte

@@ -159,6 +159,29 @@ Partial Public Class CalculDesEcartsMethodeIndividuelle
     End Sub
 
     ''' <summary>
+    ''' Trace les catégories à prédominance masculine (valeur en points, rémunération globale), leur droite des
+    ''' moindres carrés et la catégorie sélectionnée.
+    ''' </summary>
+    Private Sub AfficherGraphique()
+        graphCourbeSalariale.RemoveUserElements()
+        Legende.Children.Clear()
+
+        Dim serie = CourbeSalariale.PointsCategories(CalculDesEcartsMethodeIndividuelleVM.CategoriesMasculine)
+        AjusterSerie(serie)
+        CourbeSalariale.AjouterPoints(graphCourbeSalariale, Legende, serie, Brushes.SteelBlue, "Catégories à prédominance masculine")
+
+        Dim droite = CourbeSalariale.DroiteMoindresCarres(serie)
+        If droite IsNot Nothing Then
+            CourbeSalariale.AjouterDroite(graphCourbeSalariale, Legende, droite.Item1, droite.Item2, serie.Min(Function(p) p.X_value), serie.Max(Function(p) p.X_value), Brushes.SteelBlue, "Droite des moindres carrés")
+        End If
+
+        Dim categorie = CalculDesEcartsMethodeIndividuelleVM.CategorieSelectionne
+        If categorie IsNot Nothing AndAlso Not categorie.Iscateg_valeur_pontgNull AndAlso Not categorie.IsRenum_globNull Then
+            CourbeSalariale.AjouterPoints(graphCourbeSalariale, Legende, {New IntegerDecimalDataPoint(categorie.categ_valeur_pontg, categorie.Renum_glob)}, Brushes.OrangeRed, categorie.categ_nom)
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Fonction permettant de spécifier une page Uri cible différente pour l'aide à l'affichage d'aide pour la page courante
     ''' </summary>
     ''' <returns>Uri cible différent ou nothing si ce n'est pas surchargé</returns>

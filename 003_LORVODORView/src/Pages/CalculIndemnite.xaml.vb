@@ -142,11 +142,11 @@ Partial Public Class CalculIndemnite
             ' leaves the enum at its default value.
             Select Case TabSelectionne.Name
                 Case "TabTitulaire"
-                    TabSelectionneMap = ViewModel.CalculIndemniteViewModel.Tabs.Titulaire
+                    TabSelectionneMap = ViewModel.CalculIndemniteViewModel.Tabs.TabTitulaire
                 Case "TabPreference"
-                    TabSelectionneMap = ViewModel.CalculIndemniteViewModel.Tabs.Preference
+                    TabSelectionneMap = ViewModel.CalculIndemniteViewModel.Tabs.TabPreference
                 Case "TabCalcul"
-                    TabSelectionneMap = ViewModel.CalculIndemniteViewModel.Tabs.Calcul
+                    TabSelectionneMap = ViewModel.CalculIndemniteViewModel.Tabs.TabCalcul
             End Select
 
             ' SelectionChanged also bubbles up from the ComboBox and DataGrids inside the tabs.
@@ -184,7 +184,7 @@ Partial Public Class CalculIndemnite
 
         ' An unsaved calculation on the Calcul tab takes priority over the general changed-state
         ' check and uses its own message.
-        If (tab = ViewModel.CalculIndemniteViewModel.Tabs.Calcul) AndAlso CalculIndemniteVM.ComporteUnCalculNonEnregistreSurOngletCalcul Then
+        If (tab = ViewModel.CalculIndemniteViewModel.Tabs.TabCalcul) AndAlso CalculIndemniteVM.ComporteUnCalculNonEnregistreSurOngletCalcul Then
 
             Dim message As String = CalculIndemniteVM.GetDomaineValeurMessage("OUC-000013")
 

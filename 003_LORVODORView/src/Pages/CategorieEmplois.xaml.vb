@@ -136,7 +136,7 @@ Partial Public Class CategorieEmplois
         ' loops doing nothing.
         Dim lList As New List(Of Integer)
 
-        For Each Row As DataRowView In dtgEmploisDisponibles.SelectedItems
+        For Each Row As System.Data.DataRowView In dtgEmploisDisponibles.SelectedItems
             lList.Add(CType(Row.Row, EmploisDataSet.EmploisRow).empl_id)
         Next
 
@@ -190,7 +190,7 @@ Partial Public Class CategorieEmplois
         ' The IDs are gathered first for the same reason as in btnAjouterUn_Click.
         Dim lList As New List(Of Integer)
 
-        For Each Row As DataRowView In dtgEmploisAssignes.SelectedItems
+        For Each Row As System.Data.DataRowView In dtgEmploisAssignes.SelectedItems
             lList.Add(CType(Row.Row, EmploisDataSet.EmploisRow).empl_id)
         Next
 
@@ -231,7 +231,7 @@ Partial Public Class CategorieEmplois
         ' 0 means that no category is selected.
         Dim IDCategorieEmploisSelectionne As Integer = 0
         If Not dtgCategorieEmplois.SelectedItem Is Nothing Then
-            IDCategorieEmploisSelectionne = CType(CType(dtgCategorieEmplois.SelectedItem, DataRowView).Row, Data.Entites.Categorie_EmploiDataSet.Categorie_EmploiRow).categ_empl_ID
+            IDCategorieEmploisSelectionne = CType(CType(dtgCategorieEmplois.SelectedItem, System.Data.DataRowView).Row, Data.Entites.Categorie_EmploiDataSet.Categorie_EmploiRow).categ_empl_ID
         End If
         CategorieEmploisVM.IDCategorieEmploisSelectionne = IDCategorieEmploisSelectionne
         ' Changing the category clears any message shown, including OUV-000700.
@@ -319,7 +319,7 @@ Partial Public Class CategorieEmplois
         Return New CategorieEmploiViewModel(mainContexte)
     End Function
 
-    Public ReadOnly Property Contexte() As LORVODOR.ViewModel.Base.ViewModelBase Implements Utilitaires.Enumeration.ILorvodorPage.Contexte
+    Public ReadOnly Property Contexte() As LORVODOR.ViewModel.Base.ViewModelBase Implements ILorvodorPage.Contexte
         Get
             Return Me.CategorieEmploisVM
         End Get

@@ -111,8 +111,8 @@ Partial Public Class EcartEtalement
         ' styles.
         If Not String.IsNullOrEmpty(Me.EcartEtalementVM.EcartDatePremierVersement) Then
             Dim ServiceEcartEtalement As Model.IServiceEcartEtalement = New Model.ServiceEcartEtalement(Me.MainWindow.MainWindowDataContext.DossiersID)
-            Dim monExtrant As ExtrantObtenirEcartEtalementEvenement
-            Dim monIntrant As New IntrantObtenirEcartEtalementEvenement
+            Dim monExtrant As Model.ExtrantObtenirEcartEtalementEvenement
+            Dim monIntrant As New Model.IntrantObtenirEcartEtalementEvenement
 
             monIntrant.IdSousDossierEvenement = Me.MainWindow.MainWindowDataContext.SousDossierID
             ' Value throws if no current maintenance sub-file is set.

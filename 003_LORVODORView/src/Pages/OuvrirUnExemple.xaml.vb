@@ -49,14 +49,14 @@ Public Class OuvrirUnExemple
   Private Sub btnOuvrirExempleMaintien_Click(sender As Object, e As System.Windows.RoutedEventArgs) Handles btnOuvrirExempleMaintien.Click
     ' The routine gets the same data context, so the sample choice is set on it before the
     ' routine is created and run.
-    Me.MainWindow.MainWindowDataContext.ExempleAOuvrir = ExempleAOuvrirEnum.ExempleMaintien
+    Me.MainWindow.MainWindowDataContext.ExempleAOuvrir = ExempleAOuvrirEnum.EvaluationMaintien
 
     Dim routine As New LORVODOR.ViewModel.Routine.OuvrirExemple(Me.MainWindow.MainWindowDataContext)
     Me.MainWindow.ExecuterRoutine(routine)
   End Sub
 
   Private Sub btnOuvrirExempleExercice_Click(sender As Object, e As System.Windows.RoutedEventArgs) Handles btnOuvrirExempleExercice.Click
-    Me.MainWindow.MainWindowDataContext.ExempleAOuvrir = ExempleAOuvrirEnum.ExempleExercice
+    Me.MainWindow.MainWindowDataContext.ExempleAOuvrir = ExempleAOuvrirEnum.ExerciceInitial
 
     Dim routine As New LORVODOR.ViewModel.Routine.OuvrirExemple(Me.MainWindow.MainWindowDataContext)
     Me.MainWindow.ExecuterRoutine(routine)

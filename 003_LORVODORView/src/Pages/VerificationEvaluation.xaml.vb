@@ -66,7 +66,7 @@ Partial Public Class VerificationEvaluation
     Private Sub btnConvertir_Click(sender As Object, e As RoutedEventArgs) Handles btnConvertir.Click
         Dim RC As New GenererRapport(MainWindow.MainWindowDataContext)
 
-        Dim RVE As New Rapport("VerificationDeLEvaluationDesCategories", MainWindow.MainWindowDataContext.ConfigXML)
+        Dim RVE As New Data.Entites.LORVODOR3.x.xml.Rapport("VerificationDeLEvaluationDesCategories", MainWindow.MainWindowDataContext.ConfigXML)
 
         ' The routine generates exactly this one report. The list must be set before the routine
         ' is handed to ExecuterRoutine.

@@ -95,7 +95,7 @@ Namespace UserControl
         End Sub
 
         Private Sub dtgCalculsIndemnites_SelectionChanged(sender As Object, e As SelectionChangedEventArgs) Handles dtgCalculsIndemnites.SelectionChanged
-            Dim CalculIndemnite As CalculIndemnite = Nothing
+            Dim CalculIndemnite As Data.Entites.CalculIndemnite = Nothing
 
             If dtgCalculsIndemnites.SelectedItem IsNot Nothing Then
                 CalculIndemnite = dtgCalculsIndemnites.SelectedItem

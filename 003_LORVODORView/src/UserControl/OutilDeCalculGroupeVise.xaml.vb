@@ -75,7 +75,7 @@ Namespace UserControl
 #Region "Lier des catégories"
 
         Private Sub btnAjouterTout_Click(sender As System.Object, e As System.Windows.RoutedEventArgs) Handles btnAjouterTout.Click
-            Dim drv As DataRowView
+            Dim drv As System.Data.DataRowView
             Dim cat As Categorie_EmploiDataSet.Categorie_EmploiRow
             For Each drv In dtgCategoriesDisponibles.Items
                 cat = drv.Row
@@ -89,7 +89,7 @@ Namespace UserControl
             Dim catsSelectionne = New List(Of Int32)
 
             'Récupération de catégories sélectionnée de l'objet catégories d'apparentement
-            Dim drvs As DataRowView
+            Dim drvs As System.Data.DataRowView
             For Each drvs In dtgCategoriesDisponibles.SelectedItems
                 Dim catdispo As Categorie_EmploiDataSet.Categorie_EmploiRow = drvs.Row
                 catsSelectionne.Add(catdispo.categ_empl_ID)
@@ -113,7 +113,7 @@ Namespace UserControl
             Dim catsSelectionne = New List(Of Int32)
 
             'Récupération de catégories sélectionnée de l'objet catégories d'apparentement
-            Dim drvs As DataRowView
+            Dim drvs As System.Data.DataRowView
             For Each drvs In dtgCategoriesAssignes.SelectedItems
                 Dim catdispo As Categorie_EmploiDataSet.Categorie_EmploiRow = drvs.Row
                 catsSelectionne.Add(catdispo.categ_empl_ID)
@@ -131,7 +131,7 @@ Namespace UserControl
         End Sub
 
         Private Sub btnRetirerTout_Click(sender As System.Object, e As System.Windows.RoutedEventArgs) Handles btnRetirerTout.Click
-            Dim drv As DataRowView
+            Dim drv As System.Data.DataRowView
             Dim cat As Categorie_EmploiDataSet.Categorie_EmploiRow
             For Each drv In dtgCategoriesAssignes.Items
                 cat = drv.Row
@@ -150,7 +150,7 @@ Namespace UserControl
         Private Sub btnAnnuler_Click(sender As System.Object, e As System.Windows.RoutedEventArgs) Handles btnAnnuler.Click
             ' Writing back the same group number is the whole cancel step; the setter must react
             ' to an unchanged value for edits to be dropped.
-            Dim NoAvantage As Int32 = OutilDeCalculVM.GroupAvantageSelectionne
+            Dim NoAvantage = OutilDeCalculVM.GroupAvantageSelectionne
             OutilDeCalculVM.GroupAvantageSelectionne = NoAvantage
             txtNomGroupAvantage.Focus()
         End Sub

@@ -107,8 +107,7 @@ BEGIN
 END;
 $$;
 
--- Global pay ($/h) of a category; the comparison pay of a category adds the part of its exercise gap still to be
--- paid at the event (categ_ecart_calc_exercice, event sub-files only: "Taux de comparaison" on the pages).
+-- Global pay ($/h) of a category.
 CREATE OR REPLACE FUNCTION dbo.calc_remun_globale(c dbo.categorie_emploi)
 RETURNS numeric LANGUAGE sql IMMUTABLE AS $$
     SELECT c.categ_taux_horaire + coalesce(c.categ_remun_flexible, 0) + coalesce(c.categ_avantage_pecun, 0) - coalesce(c.categ_ecart_autorise, 0);
@@ -170,14 +169,20 @@ RETURNS int LANGUAGE sql STABLE AS $$
     SELECT count(*)::int FROM dbo.categ_reslt_calcl WHERE sous_dossierid = p_sous_dossierid AND methd_globl_m IS NOT NULL;
 $$;
 
+-- Gap of a method: the pay it gives - the category's pay, to the cent, 0 when negative, NULL without the method's pay.
+CREATE OR REPLACE FUNCTION dbo.calc_ecart(p_taux float8, p_renum numeric)
+RETURNS float8 LANGUAGE sql IMMUTABLE AS $$
+    SELECT CASE WHEN p_taux IS NOT NULL THEN round(greatest(p_taux - p_renum::float8, 0)::numeric, 2)::float8 END;
+$$;
+
 -- Gap display: two decimals when positive, "-" otherwise (as CalculDesEcartsMethodeIndividuelleViewModel.EcartMetIndPointAffiche).
 CREATE OR REPLACE FUNCTION dbo.calc_ecart_affiche(p_ecart float8)
 RETURNS varchar LANGUAGE sql IMMUTABLE AS $$
     SELECT CASE WHEN p_ecart > 0 THEN to_char(p_ecart, 'FM9999990.00') WHEN p_ecart IS NOT NULL THEN '-' END;
 $$;
 
--- Results of the female-predominant categories (the ones whose gap is estimated). A gap = the pay a method gives -
--- Renum_glob, 0 when negative, to the cent.
+-- Results of the female-predominant categories (the ones whose gap is estimated), gaps against Renum_glob: the global
+-- pay, plus in an event sub-file the exercise gap still to be paid at the event ("Taux de comparaison" on the pages).
 CREATE OR REPLACE VIEW dbo.v_categ_reslt AS
 SELECT r.*,
        dbo.calc_ecart_affiche("Ecart_methd_globl") AS "Ecart_methd_globlAffiche",
@@ -198,10 +203,10 @@ SELECT r.*,
         WHERE k.catgr_id_cepf = r."categ_empl_ID" AND k.categ_choix_mod_ind = CASE WHEN r."Paire" IS NOT NULL THEN 3 ELSE r.categ_choix_mod_ind END)::varchar(3000) AS "comparateurLong"
 FROM (SELECT c.sous_dossierid AS "Sous_dossierID", c.categ_empl_id AS "categ_empl_ID", c.categ_num, c.categ_nom,
              c.categ_valeur_pontg, c.categ_choix_mod_ind, c.categ_taux_horaire, g.renum AS "Renum_glob",
-             x.methd_globl_taux_calcl, round(greatest(x.methd_globl_taux_calcl - g.renum, 0)::numeric, 2)::float8 AS "Ecart_methd_globl",
-             x.methd_indiv_paire AS "Paire", round(greatest(x.methd_indiv_paire - g.renum, 0)::numeric, 2)::float8 AS "Ecart_methd_inv_paire",
-             x.methd_indiv_valr_point AS "M_ind_point", round(greatest(x.methd_indiv_valr_point - g.renum, 0)::numeric, 2)::float8 AS "Ecart_methd_inv_valPoint",
-             x.methd_indiv_regle_trois AS "Regle_trois", round(greatest(x.methd_indiv_regle_trois - g.renum, 0)::numeric, 2)::float8 AS "Ecart_methd_inv_RegTrois"
+             x.methd_globl_taux_calcl, dbo.calc_ecart(x.methd_globl_taux_calcl, g.renum) AS "Ecart_methd_globl",
+             x.methd_indiv_paire AS "Paire", dbo.calc_ecart(x.methd_indiv_paire, g.renum) AS "Ecart_methd_inv_paire",
+             x.methd_indiv_valr_point AS "M_ind_point", dbo.calc_ecart(x.methd_indiv_valr_point, g.renum) AS "Ecart_methd_inv_valPoint",
+             x.methd_indiv_regle_trois AS "Regle_trois", dbo.calc_ecart(x.methd_indiv_regle_trois, g.renum) AS "Ecart_methd_inv_RegTrois"
       FROM dbo.categorie_emploi c
       CROSS JOIN LATERAL (SELECT dbo.calc_remun_globale(c) + coalesce(c.categ_ecart_calc_exercice, 0) AS renum) g
       LEFT JOIN dbo.categ_reslt_calcl x ON x.sous_dossierid = c.sous_dossierid AND x.categ_empl_id = c.categ_empl_id
@@ -477,7 +482,7 @@ DECLARE
                          split_part(current_setting('unix_socket_directories'), ',', 1)), current_setting('port'), current_user);
 BEGIN
     SELECT t.a, t.b, t.c INTO dossiersid, doss_nom_entreprise, doss_nom_groupe
-    FROM public.dblink(v_cnx, format('SELECT dossiersid, doss_nom_entreprise, doss_nom_groupe FROM dbo.dossiers WHERE lower(doss_nom_bd) = %L',
+    FROM public.dblink(v_cnx, format('SELECT dossiersid, doss_nom_entreprise, doss_nom_groupe FROM dbo.dossiers WHERE lower(doss_nom_bd) = lower(%L)',
                                      current_database())) AS t(a int, b varchar, c varchar);
     SELECT jsonb_object_agg(t.id, t.message) INTO textes
     FROM public.dblink(v_cnx, 'SELECT id, message FROM dbo.domainevaleur WHERE lower(domaine) = ''commun''') AS t(id varchar, message text);

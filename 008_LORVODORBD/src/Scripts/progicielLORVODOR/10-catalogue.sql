@@ -85,7 +85,7 @@ BEGIN
     -- CREATE DATABASE cannot run inside a function: it runs through a second connection, once the template is free.
     PERFORM pg_terminate_backend(pid) FROM pg_stat_activity WHERE datname = 'modele' AND pid <> pg_backend_pid();
     PERFORM dblink_exec(format('host=%s port=%s dbname=postgres user=%s', v_hote, current_setting('port'), current_user),
-                        format('CREATE DATABASE %I TEMPLATE modele', lower(v_nom)));
+                        format('CREATE DATABASE %I TEMPLATE modele', v_nom));
     RETURN dbo.adddossiers(p_doss_nom_entreprise, p_doss_nom_groupe, p_doss_path_dossier, v_nom, left(p_doss_user_nt, 50), false);
 END;
 $$;

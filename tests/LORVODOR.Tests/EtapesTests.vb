@@ -1,0 +1,271 @@
+Imports LORVODOR.Data.Entites
+Imports LORVODOR.Model
+Imports Xunit
+
+''' <summary>
+''' The step pages' jobs through the model classes (002), each test on a new dossier made as CreerDossier makes one
+''' (maintenance sub-file M1A), removed afterwards.
+''' </summary>
+<Collection("BaseDeDonnees")>
+Public Class EtapesTests
+    Implements IDisposable
+
+    Private ReadOnly _dossier As DossiersDataSet.DossiersRow
+    Private ReadOnly _id As Integer
+    Private ReadOnly _sd As Integer
+
+    Public Sub New(fixture As BaseDeDonneesFixture)
+        Dim table As New DossiersDataSet.DossiersDataTable()
+        _dossier = table.NewDossiersRow()
+        _dossier.DossiersID = -1
+        _dossier.doss_nom_entreprise = "Étapes " & Guid.NewGuid().ToString("N").Substring(0, 8)
+        _dossier.doss_path_dossier = ""
+        _dossier.doss_Nom_BD = ""
+        table.AddDossiersRow(_dossier)
+        Call New Dossiers().Insert(_dossier)
+        _id = _dossier.DossiersID
+        Dim sousDossier = New Sous_dossierDataSet.Sous_dossierDataTable().NewSous_dossierRow()
+        sousDossier.DossierID = _id
+        sousDossier.sdoss_type = "M1A"
+        sousDossier.sdoss_mode_evaluation = 1
+        Call New Sous_dossier(_id).Insert(sousDossier)
+        _sd = sousDossier.Sous_dossierID
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Using bd As New Utilitaires.BD()
+            bd.DeleteDB(New LORVODOR.BD.Main().GetDossierNomBd(_id))
+        End Using
+        Call New Dossiers().Delete(_id)
+    End Sub
+
+    Private Function Categorie(nom As String, Optional predominance As String = Nothing, Optional sd As Integer = 0) As Categorie_EmploiDataSet.Categorie_EmploiRow
+        Dim ligne = New Categorie_EmploiDataSet.Categorie_EmploiDataTable().NewCategorie_EmploiRow()
+        ligne.Sous_dossierID = If(sd = 0, _sd, sd)
+        ligne.categ_nom = nom
+        ligne.categ_taux_horaire = 20D
+        If predominance IsNot Nothing Then ligne.categ_decis_predomin = predominance
+        Call New Categorie_Emploi(_id).Insert(ligne)
+        Return ligne
+    End Function
+
+    Private Function Emploi(titre As String, categorie As Integer?, titulaire As String) As EmploisDataSet.EmploisRow
+        Dim ligne = New EmploisDataSet.EmploisDataTable().NewEmploisRow()
+        ligne.Sous_dossierID = _sd
+        If categorie.HasValue Then ligne.categ_empl_ID = categorie.Value
+        ligne.empl_titre = titre
+        If titulaire IsNot Nothing Then ligne.empl_titulaire = titulaire
+        ligne.empl_sexe = "F"
+        ligne.empl_taux_horaire = 20D
+        Call New Emplois(_id).Insert(ligne)
+        Return ligne
+    End Function
+
+    Private Function Evenement(titre As String, dateEvenement As Date) As Evenement
+        Dim service As New ServiceGestionEvenement(_id)
+        service.EnregistrerEvenement(New IntrantEnregistrerEvenement With {.IdSousDossierSource = _sd,
+            .Evenement = New Evenement With {.TitreEvenement = titre, .Description = "", .DateEvenement = dateEvenement, .SousDossierMaintienID = _sd}})
+        Return service.ObtenirListeEvenement(New IntrantObtenirListeEvenement With {.SousDossierMaintienID = _sd}).ListeEvenements.Single(Function(e) e.TitreEvenement = titre)
+    End Function
+
+    ''' <summary>J22 and the first step check: jobs are numbered in their sub-file; a job without category blocks (NAV-190000).</summary>
+    <Fact>
+    Public Sub Emplois_NumerotesEtNonAssignesComptes()
+        Dim commis = Categorie("Commis")
+        Dim premier = Emploi("Commis", commis.categ_empl_ID, "Tremblay")
+        Dim second = Emploi("Aide", Nothing, Nothing)
+        Dim emplois As New Emplois(_id)
+        Assert.Equal({1, 2}, {premier.empl_Num, second.empl_Num})
+        Assert.Equal(1, emplois.GetNombreEmploisNonAssignes(New EmploisCritere With {.Sous_dossierID = _sd}))
+
+        second.categ_empl_ID = commis.categ_empl_ID
+        emplois.Update(second)
+        Assert.Equal(0, emplois.GetNombreEmploisNonAssignes(New EmploisCritere With {.Sous_dossierID = _sd}))
+        emplois.Delete(premier.empl_id)
+        Assert.Equal("Aide", emplois.GetData(New EmploisCritere With {.Sous_dossierID = _sd}).Single().empl_titre)
+    End Sub
+
+    ''' <summary>J23: categories are numbered; deleting one frees its jobs.</summary>
+    <Fact>
+    Public Sub Categories_NumeroteesEtSuppressionLibereEmplois()
+        Dim categories As New Categorie_Emploi(_id)
+        Dim commis = Categorie("Commis")
+        Dim aide = Categorie("Aide")
+        Emploi("Aide", aide.categ_empl_ID, Nothing)
+        Assert.Equal({1, 2}, {commis.categ_num, aide.categ_num})
+
+        categories.Delete(aide.categ_empl_ID)
+        Assert.Equal(1, New Emplois(_id).GetNombreEmploisNonAssignes(New EmploisCritere With {.Sous_dossierID = _sd}))
+        Assert.Equal("Commis", categories.GetData(New Categorie_EmploiCritere With {.Sous_dossierID = _sd}).Single().categ_nom)
+    End Sub
+
+    ''' <summary>
+    ''' J23 in an event: the categories of the maintenance missing from the event's sub-file (a new category does not take
+    ''' their number), and a rename reaching both sub-files.
+    ''' </summary>
+    <Fact>
+    Public Sub Categories_ManquantesEtRenommeesDansLEvenement()
+        Dim categories As New Categorie_Emploi(_id)
+        Categorie("Commis")
+        Dim aide = Categorie("Aide")
+        Dim ev = Evenement("Hausse", New Date(2021, 5, 1))
+        categories.Delete(categories.GetData(New Categorie_EmploiCritere With {.Sous_dossierID = ev.SousDossierID, .Categ_num = aide.categ_num}).Single().categ_empl_ID)
+
+        Dim manquantes = categories.ObtenirCategorieEmploiManquante(New IntrantObtenirCategorieEmploiManquante With {.IdSousDossier = ev.SousDossierID}).ListeCategorieEmploi
+        Assert.Equal("Aide", manquantes.Single().NomCategorieEmploi)
+        Assert.Equal(20D, manquantes.Single().TauxHoraire)
+        Assert.Equal(3, Categorie("Préposé", sd:=ev.SousDossierID).categ_num)
+
+        categories.MiseAjourTousNomCategorie(New IntrantMiseAjourTousNomCategorie With {.IdSousDossierMaintien = _sd, .NumeroCategorie = 1, .NomCategorieEmploi = "Commis principal"})
+        Assert.Equal(2, categories.GetData(New Categorie_EmploiCritere With {.Categ_nom = "Commis principal"}).Count)
+    End Sub
+
+    ''' <summary>J24 and its check: undecided categories block (NAV-210000), then the count of each decision (NAV-220000 when none is M).</summary>
+    <Fact>
+    Public Sub Predominance_CategoriesSansDecisionPuisParSexe()
+        Dim categories As New Categorie_Emploi(_id)
+        Dim commis = Categorie("Commis")
+        Categorie("Technicien", "M")
+        Dim critere As New Categorie_EmploiCritere With {.Sous_dossierID = _sd}
+        Assert.Equal(1, categories.GetNombreCategorieSansDecision(critere))
+
+        commis.categ_decis_predomin = "F"
+        categories.Update(commis)
+        Assert.Equal(0, categories.GetNombreCategorieSansDecision(critere))
+        Assert.Equal(1, categories.GetNombreCategoriePredominance(New Categorie_EmploiCritere With {.Sous_dossierID = _sd, .Categ_decis_predomin = "F"}))
+        Assert.Equal(0, categories.GetNombreCategoriePredominance(New Categorie_EmploiCritere With {.Sous_dossierID = _sd, .Categ_decis_predomin = "N"}))
+    End Sub
+
+    ''' <summary>J26 to J28: levels, weights and the points they give; an incomplete evaluation fails its check (NAV-250000).</summary>
+    <Fact>
+    Public Sub Evaluation_PonderationEtPointsDesCategories()
+        Dim commis = Categorie("Commis", "F")
+        Dim categories As New Categorie_Emploi(_id)
+        Dim ponderations As New Ponderation_Justification(_id)
+        Dim evaluations As New Evaluation_Justification(_id)
+        For critere As Integer = 1 To 10
+            Dim p = New Ponderation_JustificationDataSet.Ponderation_JustificationDataTable().NewPonderation_JustificationRow()
+            p.criter_just_ID = critere : p.sous_dossier_ID = _sd : p.Ponderation_valeur = If(critere = 1, 19, 9)
+            ponderations.Insert(p)
+            If critere = 10 Then Assert.False(categories.ValiderNiveauxFormationCategorie(_sd))
+            Dim e = New Evaluation_JustificationDataSet.Evaluation_JustificationDataTable().NewEvaluation_JustificationRow()
+            e.categ_emplo_ID = commis.categ_empl_ID : e.criter_just_ID = critere : e.evaluation_just_valeur = 2
+            evaluations.Insert(e)
+        Next
+        Assert.True(categories.ValiderNiveauxFormationCategorie(_sd))
+        Assert.True(New Sous_dossier(_id).ValiderPonderationSousDossier(_sd))
+        Assert.Equal(2, New VueCategorieEmplois_Evaluation_JustificationCrossTab(_id).GetData(New vueCategorieEmplois_Evaluation_JustificationCrossTabCritere With {.Sous_dossierID = _sd}).Single()("Formation"))
+
+        ' Weight 19 % = 190 points over Formation's 7 levels: level 2 = 54; 9 % = 90 points: level 2 of 7 = 26, of 5 = 36, of 6 = 30.
+        Dim formation = New VueGetPonderationSousDossier(_id).GetData(New vueGetPonderationSousDossierCritere With {.Sous_DossierID = _sd}).First()
+        Assert.Equal({27, 54, 190}, {formation.Ponderation_1, formation.Ponderation_2, formation.Maximum})
+        Dim points = New V_categ_eval_point(_id).GetData(New V_categ_eval_pointCritere With {.Sous_dossierID = _sd}).Single()
+        Assert.Equal(54, points.Formation)
+        Assert.Equal(54 + 26 + 36 * 7 + 30, points.Total_pointage)
+    End Sub
+
+    ''' <summary>J31: a benefit group and its paid hours not worked (holidays, breaks) as hours a year.</summary>
+    <Fact>
+    Public Sub OutilDeCalcul_HeuresChomeesPayeesDuGroupe()
+        Dim groupe = New Groupe_avantageDataSet.Groupe_avantageDataTable().NewGroupe_avantageRow()
+        groupe.nom_group_avantage = "Bureau"
+        groupe.Sous_dossierID = _sd
+        Call New Groupe_avantage(_id, _sd).Insert(groupe)
+        Assert.Equal(1, groupe.num_group_avantage)
+        Dim g As Integer = groupe.Groupe_avantage_id
+
+        Dim periode = New Periode_hrs_norm_renumDataSet.periode_hrs_norm_renumDataTable().Newperiode_hrs_norm_renumRow()
+        periode.Groupe_avantage_id = g : periode.Hrs_norm_desc = "Année" : periode.nombr_hrs_jour = 7.5D : periode.nombr_jrs_semaine = 5D : periode.nombr_sem_an = 52D
+        Call New Periode_hrs_norm_renum(_id, g, _sd).Insert(periode)
+        Dim conge = New CongeDataSet.CongeDataTable().NewCongeRow()
+        conge.Groupe_avantage_id = g
+        For i As Integer = 1 To 15 : conge("ferie_vac" & i.ToString("00")) = i <= 8 : Next
+        Call New Conge(_id, g, _sd).Insert(conge)
+        Dim pause = New PauseDataSet.PauseDataTable().NewPauseRow()
+        pause.Groupe_avantage_id = g : pause.pause_debut_quart = 15 : pause.pause_repas = 0 : pause.pause_fin_quart = 15
+        Call New Pause(_id, g, _sd).Insert(pause)
+
+        Assert.Equal(1950D, New V_periode_hrs_norm_renum(_id).GetData(New V_periode_hrs_norm_renumCritere With {.Groupe_avantage_id = g}).Single().Nombr_hrs_an)
+        Dim heures = New V_Hre_chome_paye(_id).GetData(New V_Hre_chome_payeCritere With {.Groupe_avantage_id = g})
+        Assert.Equal(60D, heures.Single(Function(h) h.Sous_type_avntg_id = 3).Nb_hres)
+        Assert.Equal("Pauses", heures.Single(Function(h) h.Sous_type_avntg_id = 5).Grp_avntg_ss_t_avntg_Desc)
+        Assert.Equal(2, New V_Sommaire_Remun_AVP(_id).GetData(New V_Sommaire_Remun_AVPCritere With {.Groupe_avantage_id = g}).Count)
+    End Sub
+
+    ''' <summary>J37: the committee of the sub-file is replaced as the posting page saves it.</summary>
+    <Fact>
+    Public Sub Comite_RemplaceDuSousDossier()
+        Dim comite As New Comite(_id)
+        For Each nom In {"Gagnon", "Roy", "Côté"}
+            If nom = "Roy" Then comite.DeleteBySousDossierID(_sd)
+            Dim membre = New ComiteDataSet.ComiteDataTable().NewComiteRow()
+            membre.Sous_dossierID = _sd : membre.ComiteNomMembre = nom : membre.ComiteRepresentant = "Employeur"
+            comite.Insert(membre)
+        Next
+        Assert.Equal({"Roy", "Côté"}, comite.GetData(New ComiteCritere With {.Sous_dossierID = _sd}).Select(Function(m) m.ComiteNomMembre))
+    End Sub
+
+    ''' <summary>J38, J39, J25: events get the next code, end (Fermé) with their end date, carry their method, and are deleted.</summary>
+    <Fact>
+    Public Sub Evenements_CodeFinMethodeEtSuppression()
+        Dim service As New ServiceGestionEvenement(_id)
+        Dim premier = Evenement("Hausse", New Date(2021, 5, 1))
+        Dim second = Evenement("Fusion", New Date(2022, 1, 1))
+        Assert.Equal({1, 2}, {premier.NumeroEvenement, second.NumeroEvenement})
+        Assert.Equal("Ouvert", premier.StatutEvenement)
+        Assert.Equal("M1A", premier.TypeMaintientEvenement)
+
+        premier.DateFinEvenement = New Date(2021, 12, 31)
+        service.EnregistrerEvenement(New IntrantEnregistrerEvenement With {.Evenement = premier})
+        Dim sousDossier As New Sous_dossier(_id)
+        Dim sd = sousDossier.GetData(New Sous_dossierCritere With {.Sous_dossierID = second.SousDossierID}).Single()
+        sd.sdoss_mode_evaluation = 2
+        sousDossier.Update(sd)
+        Dim liste = service.ObtenirListeEvenement(New IntrantObtenirListeEvenement With {.SousDossierMaintienID = _sd}).ListeEvenements
+        Assert.Equal({"Fermé", "Ouvert"}, liste.Select(Function(e) e.StatutEvenement))
+        Assert.Equal(2, liste.Last().ModeCalculSelectionne)
+
+        Assert.Equal("Fusion", service.SupprimerEvenement(New IntrantSupprimerEvenement With {.IdSousDossier = premier.SousDossierID, .SousDossierMaintienID = _sd}).ListeEvenements.Single().TitreEvenement)
+    End Sub
+
+    ''' <summary>J40: holders of the categories, a lump-sum calculation kept and removed, the gaps of the events by category.</summary>
+    <Fact>
+    Public Sub CalculIndemnite_TitulairesCalculsEtEcartsDesEvenements()
+        Dim commis = Categorie("Commis", "F")
+        Emploi("Commis", commis.categ_empl_ID, "Tremblay")
+        Emploi("Commis", commis.categ_empl_ID, "Gagnon")
+        Dim service As New ServiceCalculIndemnite(_id)
+        Dim categories = service.ObtenirCategorieEmploi(New IntrantObtenirCategorieEmploi With {.IdSousDossier = _sd}).ListeCategorieEmplois
+        Assert.Equal({"Gagnon", "Tremblay"}, categories.Single().ListeTitulaires)
+
+        service.EnregistrerCalculIndemnite(New IntrantEnregistrerCalculIndemnite With {.CalculIndemnite = New CalculIndemnite With {.SousDossierID = _sd, .NumeroCategorieEmploi = 1, .NomTitulaire = "Gagnon", .ContenuXML = "<ResultatCalculerIndemnite />"}})
+        Dim calcul = service.ObtenirCalculIndemnite(New IntrantObtenirCalculIndemnite With {.IdSousDossier = _sd}).ListeCalculIndemnite.Single()
+        Assert.Equal("Commis", calcul.NomCategorieEmploi)
+        Assert.True(calcul.EstACalculer)
+
+        Dim ev = Evenement("Hausse", New Date(2021, 5, 1))
+        Dim categorieEvenement As New Categorie_Emploi(_id)
+        Dim ligne = categorieEvenement.GetData(New Categorie_EmploiCritere With {.Sous_dossierID = ev.SousDossierID}).Single()
+        ligne.categ_ecart_calc_dollar = 1.25D : ligne.categ_ecart_calc_pourcen = 0.06D
+        categorieEvenement.Update(ligne)
+        Dim ecart = service.ObtenirEvenementIndemnite(New IntrantObtenirEvenementIndemnite With {.SousDossierMaintienID = _sd, .ModeVersement = "$"}).ListeEvenementsIndemnite.Single()
+        Assert.Equal({1.25D, 1D}, {ecart.EcartCalcul, CDec(ecart.NumeroCategorieEmploi)})
+
+        service.SupprimerCalculIndemnite(New IntrantSupprimerCalculIndemnite With {.IdIndemnite = calcul.IndemniteID.Value})
+        Assert.Empty(service.ObtenirCalculIndemnite(New IntrantObtenirCalculIndemnite With {.IdSousDossier = _sd}).ListeCalculIndemnite)
+    End Sub
+
+    ''' <summary>Step checks of J18 on the gap steps: points not entered (NAV-350000), modality missing (NAV-360000), gap not computed.</summary>
+    <Fact>
+    Public Sub VerificationsEtapes_PointsModaliteEtEcart()
+        Dim categories As New Categorie_Emploi(_id)
+        Dim commis = Categorie("Commis", "F")
+        Categorie("Technicien", "M")
+        Assert.Equal({2, 1, 1}, {categories.GetNbPonderationNullMethodeAutreSousDossier(_sd), categories.GetNbCategorieChoixModaliteNulle(_sd), categories.GetNbCategorieEcartNull(_sd)})
+
+        commis.categ_valeur_pontg = 300 : commis.categ_choix_mod_ind = 1 : commis.categ_ecart_calc_dollar = 0.5D
+        categories.Update(commis)
+        Assert.Equal({1, 0, 0}, {categories.GetNbPonderationNullMethodeAutreSousDossier(_sd), categories.GetNbCategorieChoixModaliteNulle(_sd), categories.GetNbCategorieEcartNull(_sd)})
+    End Sub
+
+End Class
