@@ -13,6 +13,9 @@ STATE=${PGDATA_DIR}.started
 en_pg() { if [ "$(id -u)" = 0 ]; then runuser -u postgres -- "$@"; else "$@"; fi; }
 ecoute() { (exec 3<>"/dev/tcp/127.0.0.1/$1") 2>/dev/null; }
 
+# The stand-in's install step, as installing LocalDB does: the registry key BD.EstLocalDBInstalle reads (Mono's registry).
+csharp -e 'Microsoft.Win32.Registry.LocalMachine.CreateSubKey(@"SOFTWARE\Microsoft\Microsoft SQL Server Local DB\Installed Versions\11.0").Close();'
+
 if ! "$PGBIN/pg_isready" -q -h 127.0.0.1 -p "$PGPORT"; then
   if [ ! -s "$PGDATA_DIR/PG_VERSION" ]; then
     mkdir -p "$PGDATA_DIR"

@@ -71,6 +71,8 @@ Public Class BaseDeDonneesTests
 
     <Fact>
     Public Sub ValiderConfigurationSQLMinimale_CatalogueAuVersionEtFrancais()
+        Assert.True(Utilitaires.BD.EstLocalDBInstalle())
+        Assert.True(Utilitaires.BD.TesterConnexion())
         Assert.Contains(_fixture.Resultat, {Utilitaires.BD.ResultatValidationConfiguration.BdCrees, Utilitaires.BD.ResultatValidationConfiguration.Reussis})
         Assert.Equal("3.1.2.0", Utilitaires.BD.GetNoVersionBDProgiciLORVODOR())
         Assert.Equal(Utilitaires.BD.DEFAULT_COLLATION, Utilitaires.BD.GetCollation("ProgicielLORVODOR"))
