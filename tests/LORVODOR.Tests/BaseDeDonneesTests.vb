@@ -1,5 +1,6 @@
 Imports LORVODOR.Data.Entites
 Imports LORVODOR.Model
+Imports LORVODOR.Utilitaires.Fichiers
 Imports LORVODOR.ViewModel
 Imports LORVODOR.ViewModel.Routine
 Imports Xunit
@@ -33,12 +34,13 @@ Public Class BaseDeDonneesTests
         _fixture = fixture
     End Sub
 
-    Private Shared Function Contexte() As DataContext.MainWindowDataContext
-        Return New DataContext.MainWindowDataContext("3.1.2.0")
+    ''' <summary>The program's context, with the dossier opened when one is given.</summary>
+    Private Shared Function Contexte(Optional dossiersID As Integer = 0) As DataContext.MainWindowDataContext
+        Return New DataContext.MainWindowDataContext("3.1.2.0") With {.DossiersID = dossiersID}
     End Function
 
     ''' <summary>J1: the routine CreerDossier with a new dossier and its first sub-file, as the sub-file page gives them.</summary>
-    Private Shared Function CreerDossier() As DossiersDataSet.DossiersRow
+    Private Shared Function CreerDossier(Optional type As String = "EA") As DossiersDataSet.DossiersRow
         Dim dossier = New DossiersDataSet.DossiersDataTable().NewDossiersRow()
         dossier.DossiersID = -1
         dossier.doss_nom_entreprise = "Test " & Guid.NewGuid().ToString("N").Substring(0, 8)
@@ -49,8 +51,9 @@ Public Class BaseDeDonneesTests
         Dim sousDossier = New Sous_dossierDataSet.Sous_dossierDataTable().NewSous_dossierRow()
         sousDossier.Sous_dossierID = -1
         sousDossier.DossierID = -1
-        sousDossier.sdoss_type = "EA"
+        sousDossier.sdoss_type = type
         sousDossier.sdoss_taille_entreprise = 1
+        sousDossier.sdoss_date_delai_real = Date.Today
         sousDossier.Sdoss_modif_étapes = True
         sousDossier.Table.Rows.Add(sousDossier)
 
@@ -188,11 +191,157 @@ Public Class BaseDeDonneesTests
         Assert.Empty(New Dossiers().GetData(New DossiersCritere With {.DossiersID = dossier.DossiersID}))
     End Sub
 
-    ''' <summary>J42: the migration from the full server runs through (the stand-in is both servers).</summary>
+    ''' <summary>J7a: stepping back deletes the closed sub-file and gives its type back to the open one; the page allows it from two sub-files on.</summary>
     <Fact>
-    Public Sub MigrerDossiers_SeTermine()
-        Using bd As New Utilitaires.BD()
-            bd.MigrerDossiers()
-        End Using
+    Public Sub ReculerSousDossier_RouvreLeProcessusPrecedent()
+        Dim dossier = CreerDossier()
+        Try
+            Assert.False(New ReculerSousDossierViewModel(BaseDeDonneesTests.Contexte(dossier.DossiersID)).EstRetourArrierePossible)
+            Dim ouvert = New Sous_dossier(dossier.DossiersID).DupliquerSousDossier(SousDossiers(dossier.DossiersID).Single().Sous_dossierID)
+            Dim contexte = BaseDeDonneesTests.Contexte(dossier.DossiersID)
+            Assert.True(New ReculerSousDossierViewModel(contexte).EstRetourArrierePossible)
+            Dim routine As New ReculerSousDossier(contexte)
+            routine.Executer()
+            Assert.Equal(Resultat.Success, routine.Resultat)
+            Dim reste = SousDossiers(dossier.DossiersID).Single()
+            Assert.Equal(ouvert.Sous_dossierID, reste.Sous_dossierID)
+            Assert.Equal("EA", reste.sdoss_type)
+        Finally
+            SupprimerDossier(dossier)
+        End Try
+    End Sub
+
+    ''' <summary>J7b: deleting the current maintenance sub-file removes it with its events and reopens the previous one.</summary>
+    <Fact>
+    Public Sub SupprimerSousDossier_RetireLeMaintienEtSesEvenements()
+        Dim dossier = CreerDossier()
+        Try
+            Dim ea = SousDossiers(dossier.DossiersID).Single()
+            Dim maintien = New Sous_dossier(dossier.DossiersID).DupliquerSousDossier(ea.Sous_dossierID, "M1A")
+            Call New ServiceGestionEvenement(dossier.DossiersID).EnregistrerEvenement(New IntrantEnregistrerEvenement With {.IdSousDossierSource = maintien.Sous_dossierID,
+                .Evenement = New Evenement With {.TitreEvenement = "Fusion", .Description = "", .DateEvenement = Date.Today, .SousDossierMaintienID = maintien.Sous_dossierID}})
+            Assert.Equal(3, SousDossiers(dossier.DossiersID).Count)
+            Dim contexte = BaseDeDonneesTests.Contexte(dossier.DossiersID)
+            Assert.Equal(maintien.Sous_dossierID, contexte.SousDossierMaintienCourantID.Value)
+            Dim routine As New SupprimerSousDossier(contexte)
+            routine.Executer()
+            Dim reste = SousDossiers(dossier.DossiersID).Single()
+            Assert.Equal(ea.Sous_dossierID, reste.Sous_dossierID)
+            Assert.True(reste.Issdoss_date_effectiveNull)
+        Finally
+            SupprimerDossier(dossier)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' J8: closing the sub-file archives its posting report (Rapports_Affichage and the display history), opens the next
+    ''' sub-file and saves a backup .lorvodor. The report definitions (lorvodor3.0.xml, absent from the repository) and the
+    ''' layout are read from the current directory: a minimal pair is given here.
+    ''' </summary>
+    <Fact>
+    Public Sub FermerDossier_ArchiveLeRapportOuvreLeSuivantEtSauvegarde()
+        Dim dossier = CreerDossier()
+        Dim repertoireCourant As String = Environment.CurrentDirectory
+        Dim config As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
+        Dim fichiers As New List(Of String)
+        Try
+            IO.File.WriteAllText(IO.Path.Combine(config, "lorvodor3.0.xml"), "<lorvodor><fluxTravail><scenario id='commun'><etape id='1' estPremiereEtape='true'/></scenario></fluxTravail>" &
+                                 "<rapport id='10_49AffichageSansCEPF' uri='Affichage.rpx'/></lorvodor>")
+            IO.File.WriteAllText(IO.Path.Combine(config, "Affichage.rpx"), "<ActiveReportsLayout><Sections><Section Type='Detail'><Control Type='AR.Label' Text='Affichage'/></Section></Sections></ActiveReportsLayout>")
+            Environment.CurrentDirectory = config
+            Dim contexte = BaseDeDonneesTests.Contexte(dossier.DossiersID)
+            Dim ea = contexte.SousDossier
+            Dim routine As New FermerDossier(contexte, ea, "Exercice")
+            routine.Executer()
+
+            Assert.Equal(Resultat.SuccesAvecNavigationOuverture, routine.Resultat)
+            Assert.Equal({"EA", "ENA"}, SousDossiers(dossier.DossiersID).Select(Function(sd) sd.sdoss_type))
+            Dim rapport = New Historique_Affichage(dossier.DossiersID).GetData(New Historique_AffichageCritere With {.Sous_dossier_ID = ea.Sous_dossierID}).Single()
+            Assert.Equal("10_49AffichageSansCEPF", rapport.rapportID)
+            fichiers.Add(IO.Path.Combine(RepertoiresLORVODOR.Rapports_Affichage, rapport.histo_nom_pdf_rap_affich))
+            fichiers.Add(IO.Directory.GetFiles(RepertoiresLORVODOR.Sauvegarde, "EA *.lorvodor").Single(Function(f) routine.TraitementCompleteDescription.Contains(f)))
+            Assert.All(fichiers, Sub(f) Assert.True(IO.File.Exists(f)))
+        Finally
+            Environment.CurrentDirectory = repertoireCourant
+            fichiers.ForEach(Sub(f) IO.File.Delete(f))
+            IO.Directory.Delete(config, True)
+            SupprimerDossier(dossier)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' J21: the sub-file page saves edited company information through CreerDossier in update mode; an empty name is
+    ''' refused and so is a new size for a maintenance sub-file (NAV-140000). (On an initial exercise sub-file the page
+    ''' reaches a setter whose signature holds WPF's MessageBoxButton, which does not load under Mono.)
+    ''' </summary>
+    <Fact>
+    Public Sub SousDossier_ModifieLesInformationsDeLEntreprise()
+        Dim dossier = CreerDossier("M1A")
+        Try
+            Dim contexte = BaseDeDonneesTests.Contexte(dossier.DossiersID)
+            ' As the page's handler: the routine CreerDossier with the page's rows (EstModeCreation False).
+            Dim page As New SousDossierViewModel(contexte, Sub(ByRef d As DossiersDataSet.DossiersRow, ByRef sd As Sous_dossierDataSet.Sous_dossierRow) _
+                                                     Call (New CreerDossier(contexte) With {.Dossier = d, .SousDossier = sd}).Executer())
+            page.TailleEntreprise = Enums.TailleEntreprise.TailleEntrepriseEnum.De50A99
+            Assert.Equal(Enums.TailleEntreprise.TailleEntrepriseEnum.De10A49, page.TailleEntreprise)
+            page.NomEntreprise = ""
+            Assert.False(page.Sauvegarder())
+            Assert.Equal(page.GetDomaineValeurMessage("OUV-000001"), page.Item("NomEntreprise"))
+
+            page.NomEntreprise = dossier.doss_nom_entreprise & " inc."
+            Assert.True(page.Sauvegarder())
+            Dim modifie = New Dossiers().GetData(New DossiersCritere With {.DossiersID = dossier.DossiersID}).Single()
+            Assert.Equal(dossier.doss_nom_entreprise & " inc.", modifie.doss_nom_entreprise)
+            Assert.Equal(dossier.doss_Nom_BD, modifie.doss_Nom_BD)
+            Assert.Equal("M1A", SousDossiers(dossier.DossiersID).Single().sdoss_type)
+        Finally
+            SupprimerDossier(dossier)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' J0: at start-up an empty catalog gets back, from the backup XML, the dossiers whose database still exists, with
+    ''' their sub-files attached to the new catalog row; a dossier whose database is gone stays out.
+    ''' </summary>
+    <Fact>
+    Public Sub VerifierDossiers_RetablitLeCatalogueVide()
+        Dim dossier = CreerDossier()
+        Dim supprime = CreerDossier()
+        SupprimerDossier(supprime)
+        Dim retabli As DossiersDataSet.DossiersRow = Nothing
+        Try
+            Dim catalogue As New Dossiers()
+            For Each d In catalogue.GetData(New DossiersCritere())
+                catalogue.Delete(d.DossiersID)
+            Next
+            Contexte().VerifierDossiers()
+            retabli = catalogue.GetData(New DossiersCritere With {.Doss_Nom_BD = dossier.doss_Nom_BD}).Single()
+            Assert.Equal(retabli.DossiersID, SousDossiers(retabli.DossiersID).Single().DossierID)
+            Assert.Empty(catalogue.GetData(New DossiersCritere With {.Doss_Nom_BD = supprime.doss_Nom_BD}))
+        Finally
+            SupprimerDossier(If(retabli, dossier))
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' J42: BD.MigrerDossiers goes through every LORVODOR database of the server; one whose dossier belongs to another
+    ''' Windows account stays where it is, with its catalog row. (A dossier of the current account would be moved, which
+    ''' needs Windows file ACLs: not under Mono.)
+    ''' </summary>
+    <Fact>
+    Public Sub MigrerDossiers_LaisseLeDossierDUnAutreCompte()
+        Dim dossier = CreerDossier()
+        Try
+            dossier.doss_user_nt = "AUTRE\usager"
+            Call New Dossiers().Update(dossier)
+            Using bd As New Utilitaires.BD()
+                bd.MigrerDossiers()
+                Assert.True(bd.EstBdExistante(dossier.doss_Nom_BD))
+            End Using
+            Dim apres = New Dossiers().GetData(New DossiersCritere With {.DossiersID = dossier.DossiersID}).Single()
+            Assert.Equal({dossier.doss_Nom_BD, "AUTRE\usager"}, {apres.doss_Nom_BD, apres.doss_user_nt})
+        Finally
+            SupprimerDossier(dossier)
+        End Try
     End Sub
 End Class
