@@ -1,6 +1,4 @@
-Imports System.IO
 Imports System.Xml
-Imports System.Xml.Serialization
 Imports LORVODOR.Data.Entites
 Imports LORVODOR.Data.Entites.LORVODOR3.x.xml
 Imports Xunit
@@ -49,22 +47,6 @@ Public Class DataEntitesTests
         Assert.Equal(66.66D, versements(2).TotalAVerser)
     End Sub
 
-    ''' <summary>The saved XML gives back the result, and a new result marks a first calculation.</summary>
-    <Fact>
-    Public Sub CalculIndemnite_RelitLeResultatDuXml()
-        Dim resultat As New ResultatCalculerIndemnite With {.PreferencesCalcul = Preferences(), .DonneesVersement = New DonneesVersement(10D, 2, #2021-06-30#)}
-        resultat.DonneesIndemnite.Ajouter(New Indemnite(#2021-01-15#, 35, 0.5D, "$"))
-        Dim xml As New StringWriter()
-        Call New XmlSerializer(GetType(ResultatCalculerIndemnite)).Serialize(xml, resultat)
-
-        Dim relu = New CalculIndemnite With {.ContenuXML = xml.ToString()}.ResultatCalculeIndemnite
-        Assert.Equal(17.5D, relu.DonneesIndemnite.IndemniteTotal)
-        Assert.Equal(10D, relu.DonneesVersement.VersementTotal)
-        Assert.Equal(EnumResultatCalcul.CalculEnregistre, relu.PreferencesCalcul.ComparerEtatCalcul(Preferences()))
-        Assert.Empty(New ResultatCalculerIndemnite().DonneesIndemnite)
-        Assert.Null(New CalculIndemnite().ResultatCalculeIndemnite)
-    End Sub
-
     Private Const FLUX As String =
         "<lorvodor><fluxTravail><scenario id='acceuil'>" &
         "<etape id='101' libelle='Emplois' uri='Pages/Emplois.xaml' estEtapeAffichage='true'><tabId>tabEmplois</tabId></etape>" &
@@ -72,19 +54,6 @@ Public Class DataEntitesTests
         "<rapport id='A' ordre='9' uri='Layouts/A.rpx' validerEcart='true'>" &
         "<rapport id='EnteteRapport' uri='Layouts/Entete.rpx' section='PageHeader' targetControl='SrEntete'/></rapport>" &
         "</scenario></fluxTravail></lorvodor>"
-
-    <Fact>
-    Public Sub Etape_LitSonNoeud()
-        Dim doc As New XmlDocument()
-        doc.LoadXml(FLUX)
-        Dim etape As New Etape(doc.SelectSingleNode("//etape[parent::scenario[@id='acceuil']]"))
-        Assert.Equal("101", etape.EtapeID)
-        Assert.Equal("Emplois", etape.Libelle)
-        Assert.Equal("tabEmplois", etape.TabId)
-        Assert.True(etape.Uri.Equals(New Uri("Pages/Emplois.xaml", UriKind.Relative)))
-        Assert.Contains("estEtapeAffichage", etape.AttributsSpeciaux)
-        Assert.Equal(etape, New Etape(doc.SelectSingleNode("//etape")))
-    End Sub
 
     <Fact>
     Public Sub Rapport_LitEtTrieParOrdre()

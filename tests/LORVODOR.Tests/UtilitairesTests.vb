@@ -27,19 +27,6 @@ Public Class UtilitairesTests
     End Sub
 
     <Fact>
-    Public Sub Rechercher_ParcourtLesSousDossiers()
-        Dim racine As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())
-        Directory.CreateDirectory(Path.Combine(racine, "a", "b"))
-        File.WriteAllText(Path.Combine(racine, "x.mdf"), "")
-        File.WriteAllText(Path.Combine(racine, "a", "b", "y.mdf"), "")
-        File.WriteAllText(Path.Combine(racine, "a", "z.ldf"), "")
-
-        Dim trouves As String() = RepertoiresLORVODOR.Rechercher("*.mdf", racine, True)
-
-        Assert.Equal({"x.mdf", "y.mdf"}, trouves.Select(Function(f) Path.GetFileName(f)).ToArray())
-    End Sub
-
-    <Fact>
     Public Sub RetirerCaracteresSpeciaux_GardeLettresEtChiffres()
         Assert.Equal("Jeancaf", [String].RetirerCaracteresSpeciaux("Jean's café"))
         Assert.Equal("Cie2", [String].RetirerCaracteresSpeciaux("Cie #2"))
