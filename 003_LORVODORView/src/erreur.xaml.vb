@@ -46,6 +46,8 @@ Public Class erreur
     ''' Charge la fenetre des informations sur l'erreur donne le chemin du fichier 
     ''' </summary>
     Private Sub erreur_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
+        ' The icon's binding reads Erreur from the window itself, which the caller has set by now.
+        Me.DataContext = Me
         ' Without an exception, the caller's message and FichierLog are kept as given.
         If Me.Erreur IsNot Nothing Then
 
