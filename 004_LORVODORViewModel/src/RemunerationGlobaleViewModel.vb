@@ -114,6 +114,9 @@ Public Class RemunerationGlobaleViewModel
                 ViderSaisie(value, {CInt(TypeAvantage.TypeAvantageValeur.RemunerationFlexible)}, Categories.categ_remun_flexibleColumn)
                 OnPropertyChanged(New PropertyChangedEventArgs("RemunFlexible"))
                 OnPropertyChanged(New PropertyChangedEventArgs("SontMontantGlobaux"))
+            ElseIf value <> _remunFlexible Then
+                ' Refused: the radio buttons read the kept value back.
+                OnPropertyChanged(New PropertyChangedEventArgs("RemunFlexible"))
             End If
         End Set
     End Property
@@ -131,6 +134,8 @@ Public Class RemunerationGlobaleViewModel
                 ViderSaisie(value, TypesAvantagesValeurPecuniaire, Categories.categ_avantage_pecunColumn)
                 OnPropertyChanged(New PropertyChangedEventArgs("AvantagePecun"))
                 OnPropertyChanged(New PropertyChangedEventArgs("SontMontantGlobaux"))
+            ElseIf value <> _avantagePecun Then
+                OnPropertyChanged(New PropertyChangedEventArgs("AvantagePecun"))
             End If
         End Set
     End Property

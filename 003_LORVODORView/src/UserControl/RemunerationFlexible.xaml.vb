@@ -32,8 +32,8 @@ Namespace UserControl
         ''' </summary>
         Public Property TypesPeriodes As V_type_periode_renumDataSet.V_type_periode_renumDataTable
             Get
-                ' The combo box reads this table once, through a OneTime binding. Assigning a
-                ' different table later does not refresh its list.
+                ' The combo box reads this table through a OneWay binding, so the table the host
+                ' binds here after construction still reaches its list.
                 Return CType(GetValue(TypesPeriodesProperty), V_type_periode_renumDataSet.V_type_periode_renumDataTable)
             End Get
             Set(value As V_type_periode_renumDataSet.V_type_periode_renumDataTable)
