@@ -87,6 +87,9 @@ Public Class V_avantage_val_pecuniaireDataSet
             Me.columnSous_type_avntg_desc = MyBase.Columns.Add("Sous_type_avntg_desc", GetType(String))
             Me.columnType_avntg_type_donne = MyBase.Columns.Add("Type_avntg_type_donne", GetType(Integer))
             Me.columnIsAutreAvantage = MyBase.Columns.Add("IsAutreAvantage", GetType(Integer))
+            Me.columnavp_id.AutoIncrement = true
+            Me.columnavp_id.AutoIncrementSeed = -1
+            Me.columnavp_id.AutoIncrementStep = -1
         End Sub
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow

@@ -436,6 +436,9 @@ Partial Public Class OutilDeCalculViewModel
     ''' </summary>
     Public Property AvantagesValPecuniairesRT As V_grp_avntg_ss_t_avntgDataSet.V_grp_avntg_ss_t_avntgDataTable
         Get
+            If _avantagesValPecuniairesRT Is Nothing AndAlso GroupAvantageSelectionne IsNot Nothing Then
+                _avantagesValPecuniairesRT = ChargerAvantagesValPecuniaires(TypeAvantage.TypeAvantageValeur.Retraite)
+            End If
             Return _avantagesValPecuniairesRT
         End Get
         Set(ByVal value As V_grp_avntg_ss_t_avntgDataSet.V_grp_avntg_ss_t_avntgDataTable)

@@ -18,6 +18,9 @@ Partial Public Class OutilDeCalculViewModel
     Public Property AvantagesValPecuniairesRTUserControl As V_avantage_val_pecuniaireDataSet.V_avantage_val_pecuniaireDataTable
 
         Get
+            If _avantagesValPecuniairesRTUserControl Is Nothing AndAlso GroupAvantageSelectionne IsNot Nothing AndAlso SousTypeAvantageRTSelectionne IsNot Nothing Then
+                _avantagesValPecuniairesRTUserControl = ChargerAvantagesValPecuniairesUserControl(Enums.TypeAvantage.TypeAvantageValeur.Retraite, SousTypeAvantageRTSelectionne)
+            End If
             Return _avantagesValPecuniairesRTUserControl
         End Get
         Set(ByVal value As V_avantage_val_pecuniaireDataSet.V_avantage_val_pecuniaireDataTable)

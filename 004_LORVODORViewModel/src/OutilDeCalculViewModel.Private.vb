@@ -598,6 +598,35 @@ Partial Public Class OutilDeCalculViewModel
     End Function
 #End Region
 
+#Region "Avantages à valeur pécuniaire"
+
+    ''' <summary>
+    ''' Values of the selected group for one benefit type, as the global pay calculation wrote them (master grids).
+    ''' </summary>
+    Private Function ChargerAvantagesValPecuniaires(ByVal typeAvantageId As TypeAvantage.TypeAvantageValeur) As V_grp_avntg_ss_t_avntgDataSet.V_grp_avntg_ss_t_avntgDataTable
+        Dim valeurs = (New V_grp_avntg_ss_t_avntg(MainContext.DossiersID)).GetData(New V_grp_avntg_ss_t_avntgCritere With {.Groupe_avantage_id = GroupAvantageSelectionne.Groupe_avantage_id})
+        For Each autreType In valeurs.Where(Function(v) v.Type_avantage_id <> typeAvantageId).ToList()
+            valeurs.RemoveV_grp_avntg_ss_t_avntgRow(autreType)
+        Next
+        Return valeurs
+    End Function
+
+    ''' <summary>
+    ''' Values entered for the selected group and benefit type (detail grids): those of the sub-type, the "other"
+    ''' entries for AutresID, or all of them without a sub-type.
+    ''' </summary>
+    Private Function ChargerAvantagesValPecuniairesUserControl(ByVal typeAvantageId As TypeAvantage.TypeAvantageValeur, ByVal sousType As V_sous_type_avantageDataSet.V_sous_type_avantageRow) As V_avantage_val_pecuniaireDataSet.V_avantage_val_pecuniaireDataTable
+        Dim critere As New V_avantage_val_pecuniaireCritere With {.Groupe_avantage_id = GroupAvantageSelectionne.Groupe_avantage_id, .Type_avantage_id = typeAvantageId}
+        If sousType IsNot Nothing AndAlso sousType.Sous_type_avntg_id = AutresID Then
+            critere.IsAutreAvantage = 1
+        ElseIf sousType IsNot Nothing Then
+            critere.Sous_type_avntg_id = sousType.Sous_type_avntg_id
+        End If
+        Return (New V_avantage_val_pecuniaire(MainContext.DossiersID)).GetData(critere)
+    End Function
+
+#End Region
+
 #End Region
 
 #End Region

@@ -35,6 +35,9 @@ Partial Public Class OutilDeCalculViewModel
     ''' <remarks></remarks>
     Public Property AvantagesValPecuniairesHSUserControl() As V_avantage_val_pecuniaireDataSet.V_avantage_val_pecuniaireDataTable
         Get
+            If _avantagesValPecuniairesHSUserControl Is Nothing AndAlso GroupAvantageSelectionne IsNot Nothing Then
+                _avantagesValPecuniairesHSUserControl = ChargerAvantagesValPecuniairesUserControl(Enums.TypeAvantage.TypeAvantageValeur.AutresAvantagesHorsSalaire, Nothing)
+            End If
             Return _avantagesValPecuniairesHSUserControl
         End Get
         Set(ByVal value As V_avantage_val_pecuniaireDataSet.V_avantage_val_pecuniaireDataTable)

@@ -108,6 +108,9 @@ Partial Public Class OutilDeCalculViewModel
     ' REPRESENTE LA SOURCE POUR LA VUE MASTER/DETAIL
     Public Property AvantagesValPecuniairesAss As V_grp_avntg_ss_t_avntgDataSet.V_grp_avntg_ss_t_avntgDataTable
         Get
+            If _avantagesValPecuniairesAss Is Nothing AndAlso GroupAvantageSelectionne IsNot Nothing Then
+                _avantagesValPecuniairesAss = ChargerAvantagesValPecuniaires(TypeAvantage.TypeAvantageValeur.Assurances)
+            End If
             Return _avantagesValPecuniairesAss
         End Get
         Set(ByVal value As V_grp_avntg_ss_t_avntgDataSet.V_grp_avntg_ss_t_avntgDataTable)
@@ -124,6 +127,9 @@ Partial Public Class OutilDeCalculViewModel
     ''' </summary>
     Public Property AvantagesValPecuniairesAssUserControl As V_avantage_val_pecuniaireDataSet.V_avantage_val_pecuniaireDataTable
         Get
+            If _avantagesValPecuniairesAssUserControl Is Nothing AndAlso GroupAvantageSelectionne IsNot Nothing AndAlso SousTypeAvantageAssSelectionne IsNot Nothing Then
+                _avantagesValPecuniairesAssUserControl = ChargerAvantagesValPecuniairesUserControl(TypeAvantage.TypeAvantageValeur.Assurances, SousTypeAvantageAssSelectionne)
+            End If
             Return _avantagesValPecuniairesAssUserControl
         End Get
         Set(ByVal value As V_avantage_val_pecuniaireDataSet.V_avantage_val_pecuniaireDataTable)

@@ -96,6 +96,9 @@ Partial Public Class OutilDeCalculViewModel
     ' REPRESENTE LA SOURCE POUR LA VUE MASTER/DETAIL
     Public Property AvantagesValPecuniairesHS As V_grp_avntg_ss_t_avntgDataSet.V_grp_avntg_ss_t_avntgDataTable
         Get
+            If _avantagesValPecuniairesHS Is Nothing AndAlso GroupAvantageSelectionne IsNot Nothing Then
+                _avantagesValPecuniairesHS = ChargerAvantagesValPecuniaires(TypeAvantage.TypeAvantageValeur.AutresAvantagesHorsSalaire)
+            End If
             Return _avantagesValPecuniairesHS
         End Get
         Set(ByVal value As V_grp_avntg_ss_t_avntgDataSet.V_grp_avntg_ss_t_avntgDataTable)

@@ -1,5 +1,7 @@
 Imports LORVODOR.Data.Entites
 Imports LORVODOR.Model
+Imports LORVODOR.ViewModel
+Imports LORVODOR.ViewModel.DataContext
 Imports Xunit
 
 ''' <summary>
@@ -190,6 +192,29 @@ Public Class EtapesTests
         Assert.Equal(60D, heures.Single(Function(h) h.Sous_type_avntg_id = 3).Nb_hres)
         Assert.Equal("Pauses", heures.Single(Function(h) h.Sous_type_avntg_id = 5).Grp_avntg_ss_t_avntg_Desc)
         Assert.Equal(2, New V_Sommaire_Remun_AVP(_id).GetData(New V_Sommaire_Remun_AVPCritere With {.Groupe_avantage_id = g}).Count)
+    End Sub
+
+    ''' <summary>J31, insurance tab: a life insurance added and saved as the tab does, read back in its detail and master grids.</summary>
+    <Fact>
+    Public Sub OutilDeCalcul_AssuranceAjouteeRelueParSesGrilles()
+        Dim groupe = New Groupe_avantageDataSet.Groupe_avantageDataTable().NewGroupe_avantageRow()
+        groupe.nom_group_avantage = "Bureau"
+        groupe.Sous_dossierID = _sd
+        Call New Groupe_avantage(_id, _sd).Insert(groupe)
+        Dim vm As New OutilDeCalculViewModel(New MainWindowDataContext("3.1.2.0") With {.DossiersID = _id})
+        vm.TabAffiche = OutilDeCalculViewModel.Tabs.TabAssurances
+        vm.GroupAvantageSelectionne = groupe
+        vm.SousTypeAvantageAssSelectionne = vm.SousTypesAvantagesAssurances.Single(Function(s) s.Sous_type_avntg_id = 20)
+        Assert.Empty(vm.AvantagesValPecuniairesAssUserControl)
+        vm.AjouterAssurance()
+        vm.AvantagesValPecuniairesAssUserControl(0).avp_typeDonnees = 1
+        vm.AvantagesValPecuniairesAssUserControl(0).avp_valeur = 2.5D
+        Assert.True(vm.Sauvegarder())
+
+        Dim vie = vm.AvantagesValPecuniairesAssUserControl.Single()
+        Assert.True(vie.avp_id > 0)
+        Assert.Equal(2.5D, vie.avp_valeur)
+        Assert.Equal(20, vm.AvantagesValPecuniairesAss.Single().Sous_type_avntg_id)
     End Sub
 
     ''' <summary>J37: the committee of the sub-file is replaced as the posting page saves it.</summary>

@@ -124,7 +124,8 @@ FROM dbo.categorie_emploi c JOIN dbo.grp_avntg_ss_t_avntg g ON g.groupe_avantage
 -- Calculation tool. Values of a benefit group by sub-type (written by calc_remun_glob) with their description.
 CREATE OR REPLACE VIEW dbo.v_grp_avntg_ss_t_avntg AS
 SELECT g.groupe_avantage_id, g.sous_type_avntg_id, g.grp_avntg_ss_t_avntg_typedonnee, g.grp_avntg_ss_t_avntg_valeur,
-       g.grp_avntg_ss_t_avntg_desc, st.sous_type_avntg_desc, coalesce(nullif(g.grp_avntg_ss_t_avntg_desc, ''), st.sous_type_avntg_desc) AS descrip
+       g.grp_avntg_ss_t_avntg_desc, st.sous_type_avntg_desc, coalesce(nullif(g.grp_avntg_ss_t_avntg_desc, ''), st.sous_type_avntg_desc) AS descrip,
+       st.type_avantage_id
 FROM dbo.grp_avntg_ss_t_avntg g JOIN dbo.sous_type_avantage st ON st.sous_type_avntg_id = g.sous_type_avntg_id;
 
 -- Pecuniary benefits entered for a group, with their sub-type (IsAutreAvantage 1 for the free "other" entries).

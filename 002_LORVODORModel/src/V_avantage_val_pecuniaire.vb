@@ -1,0 +1,24 @@
+''' <summary>
+''' Read-only view over its base, which supplies Fill. The screens only read it through GetData,
+''' so Insert, Update and Delete are refused.
+''' </summary>
+Public Class V_avantage_val_pecuniaire
+    Inherits Base.V_avantage_val_pecuniaire_Base
+
+    Public Sub New(ByVal dossierID As Integer)
+        MyBase.New(dossierID)
+    End Sub
+
+    Public Overrides Sub Insert(ByVal newElement As Data.Entites.V_avantage_val_pecuniaireDataSet.V_avantage_val_pecuniaireRow)
+        Throw New NotSupportedException()
+    End Sub
+
+    Public Overrides Sub Update(ByVal updatedElement As Data.Entites.V_avantage_val_pecuniaireDataSet.V_avantage_val_pecuniaireRow)
+        Throw New NotSupportedException()
+    End Sub
+
+    Public Overrides Sub Delete(ByVal elementKey As Integer)
+        Throw New NotSupportedException()
+    End Sub
+
+End Class
