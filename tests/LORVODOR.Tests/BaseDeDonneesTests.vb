@@ -235,20 +235,13 @@ Public Class BaseDeDonneesTests
 
     ''' <summary>
     ''' J8: closing the sub-file archives its posting report (Rapports_Affichage and the display history), opens the next
-    ''' sub-file and saves a backup .lorvodor. The report definitions (lorvodor3.0.xml, absent from the repository) and the
-    ''' layout are read from the current directory: a minimal pair is given here.
+    ''' sub-file and saves a backup .lorvodor (the workflow file and layouts are read from the current directory).
     ''' </summary>
     <Fact>
     Public Sub FermerDossier_ArchiveLeRapportOuvreLeSuivantEtSauvegarde()
         Dim dossier = CreerDossier()
-        Dim repertoireCourant As String = Environment.CurrentDirectory
-        Dim config As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
         Dim fichiers As New List(Of String)
         Try
-            IO.File.WriteAllText(IO.Path.Combine(config, "lorvodor3.0.xml"), "<lorvodor><fluxTravail><scenario id='commun'><etape id='1' estPremiereEtape='true'/></scenario></fluxTravail>" &
-                                 "<rapport id='10_49AffichageSansCEPF' uri='Affichage.rpx'/></lorvodor>")
-            IO.File.WriteAllText(IO.Path.Combine(config, "Affichage.rpx"), "<ActiveReportsLayout><Sections><Section Type='Detail'><Control Type='AR.Label' Text='Affichage'/></Section></Sections></ActiveReportsLayout>")
-            Environment.CurrentDirectory = config
             Dim contexte = BaseDeDonneesTests.Contexte(dossier.DossiersID)
             Dim ea = contexte.SousDossier
             Dim routine As New FermerDossier(contexte, ea, "Exercice")
@@ -262,9 +255,7 @@ Public Class BaseDeDonneesTests
             fichiers.Add(IO.Directory.GetFiles(RepertoiresLORVODOR.Sauvegarde, "EA *.lorvodor").Single(Function(f) routine.TraitementCompleteDescription.Contains(f)))
             Assert.All(fichiers, Sub(f) Assert.True(IO.File.Exists(f)))
         Finally
-            Environment.CurrentDirectory = repertoireCourant
             fichiers.ForEach(Sub(f) IO.File.Delete(f))
-            IO.Directory.Delete(config, True)
             SupprimerDossier(dossier)
         End Try
     End Sub
