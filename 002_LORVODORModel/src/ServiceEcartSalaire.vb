@@ -72,7 +72,7 @@ Public Class ServiceEcartSalaire
     ''' Retire les événements où aucune catégorie n'a d'écart, puis les catégories sans écart à
     ''' aucun des événements qui restent. L'écart en dollars décide.
     ''' </summary>
-    Public Shared Function FiltrerEcarts(ByVal ecarts As DataTable, ByVal exclureEvenementSansEcart As Boolean, ByVal exclureCategorieSansEcart As Boolean) As List(Of DataRow)
+    Private Shared Function FiltrerEcarts(ByVal ecarts As DataTable, ByVal exclureEvenementSansEcart As Boolean, ByVal exclureCategorieSansEcart As Boolean) As List(Of DataRow)
         Dim lignes As List(Of DataRow) = ecarts.AsEnumerable().ToList()
         If exclureEvenementSansEcart Then
             lignes = lignes.GroupBy(Function(r) r("EvenementID")).Where(Function(g) g.Any(Function(r) Valeur(r, "EcartSalarial") <> 0D)).SelectMany(Function(g) g).ToList()
@@ -95,7 +95,7 @@ Public Class ServiceEcartSalaire
     ''' Une entrée par catégorie, dans l'ordre des numéros, chacune avec tous les événements
     ''' retenus par date, pour que les en-têtes lus sur la première catégorie valent pour toutes.
     ''' </summary>
-    Public Shared Function GrouperParCategorie(ByVal ecarts As List(Of DataRow)) As List(Of EvenementCategorie)
+    Private Shared Function GrouperParCategorie(ByVal ecarts As List(Of DataRow)) As List(Of EvenementCategorie)
         Dim evenements As List(Of DataRow) = OrdonnerEvenements(ecarts)
         Return ecarts.GroupBy(Function(r) r("categ_num")).OrderBy(Function(g) g.Key) _
                      .Select(Function(g) New EvenementCategorie With {
@@ -109,7 +109,7 @@ Public Class ServiceEcartSalaire
     ''' l'écart à l'évaluation du maintien. Les valeurs sont mises en forme; une valeur absente
     ''' reste vide.
     ''' </summary>
-    Public Shared Function ConstruireTableRapport(ByVal ecarts As List(Of DataRow), ByVal colonneEcart As String, ByVal colonneTotal As String, ByVal format As String) As DataTable
+    Private Shared Function ConstruireTableRapport(ByVal ecarts As List(Of DataRow), ByVal colonneEcart As String, ByVal colonneTotal As String, ByVal format As String) As DataTable
         Dim evenements As List(Of Object) = OrdonnerEvenements(ecarts).Select(Function(r) r("EvenementID")).ToList()
         Dim table As New DataTable("EvenementCategorie")
         table.Columns.Add("categ_num", GetType(Integer))

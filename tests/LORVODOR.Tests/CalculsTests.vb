@@ -176,4 +176,28 @@ Public Class CalculsTests
         Assert.Equal(25D, relue.categ_taux_horaire)
         Assert.True(relue.categ_resp_semb)
     End Sub
+
+    ''' <summary>J37 (gap tables of the reports): a maintenance with events of 2021-01-15 and 2022-01-15. Category 1 has
+    ''' a gap of 1.50 $ at the second event only and 3.00 $ at the maintenance; category 2 never has one. The first event
+    ''' and category 2 are left out: one row (1), one event column EcartSalarial1 = "1.50 $", EcartSalarialTotal = "3.00 $".</summary>
+    <Fact>
+    Public Sub EcartsSalariaux_RapportSansEvenementNiCategorieSansEcart()
+        Dim m As Integer = _d.SousDossier("M1A", {1, 20, "F", 300}, {2, 25, "M", 300})
+        Dim service As New ServiceGestionEvenement(_id)
+        For Each annee In {2021, 2022}
+            service.EnregistrerEvenement(New IntrantEnregistrerEvenement With {.IdSousDossierSource = m,
+                .Evenement = New Evenement With {.TitreEvenement = "E" & annee, .Description = "", .DateEvenement = New Date(annee, 1, 15), .SousDossierMaintienID = m}})
+        Next
+        Dim v2 As Integer = service.ObtenirListeEvenement(New IntrantObtenirListeEvenement With {.SousDossierMaintienID = m}).ListeEvenements.Single(Function(e) e.DateEvenement.Year = 2022).SousDossierID
+        _d.Sql("UPDATE dbo.categorie_emploi SET categ_ecart_calc_dollar = 3 WHERE sous_dossierid = @p0 AND categ_num = 1;" &
+               "UPDATE dbo.categorie_emploi SET categ_ecart_calc_dollar = 1.5 WHERE sous_dossierid = @p1 AND categ_num = 1", m, v2)
+
+        Dim ecarts As New ServiceEcartSalaire(_id)
+        Dim table As DataTable = ecarts.ObtenirEcartSalaireEvenementPourRapport(New IntrantObtenirEcartSalaireEvenement With {
+            .IdSousDossier = m, .ExclureEvenementSansEcart = True, .ExclureCategorieSansEcart = True}).TableEvenementCategorie
+        Assert.Equal({"categ_num", "categ_nom", "EcartSalarial1", "EcartSalarialTotal"}, table.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).ToArray())
+        Dim ligne As DataRow = table.Rows.Cast(Of DataRow).Single()
+        Assert.Equal({"1", "1.50 $", "3.00 $"}, {ligne("categ_num").ToString(), ligne("EcartSalarial1"), ligne("EcartSalarialTotal")})
+        Assert.True(ecarts.EstEcartSalarialPresent(New IntrantEstEcartSalarialPresent With {.IdSousDossierMaintient = m, .CategorieEcartCalcul = EnumCategorieEcartCalcul.EcartExistant}))
+    End Sub
 End Class
