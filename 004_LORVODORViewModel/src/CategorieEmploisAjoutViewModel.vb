@@ -100,6 +100,8 @@ Public Class CategorieEmploisAjoutViewModel
         Resultat.JustificationCategorie = Justification
         Resultat.NomCategorie = NomCategorie
         Resultat.SalaireCategorie = SalaireMaximum
+        ' A category picked from the list is the maintenance's own, associated to the event; a typed one is new.
+        Resultat.EstAssociationCategorie = CategorieSelectionne IsNot Nothing
 
         Return True
     End Function

@@ -705,6 +705,7 @@ Partial Public Class EvaluationCategoriesViewModel
                 ' pick, as happens while the list is rebuilt, is ignored. The field is written
                 ' without raising a change notification.
                 _idNiveauSousFacteurSelectionne = value.Value
+                SetCritereJustificationValeur(CriterJustIdSelectionne, value.Value)
                 Sauvegarder()
             End If
 
@@ -1020,7 +1021,16 @@ Partial Public Class EvaluationCategoriesViewModel
             Return _criterJustIdSelectionne
         End Get
         Set(ByVal value As SousFacteurCritereJustification.SousFacteurCritereJustificationValeur)
-            _criterJustIdSelectionne = value
+            If _criterJustIdSelectionne <> value Then
+                _criterJustIdSelectionne = value
+                ' The levels, the level picked and the categories' rows are those of the sub-factor chosen.
+                _niveauxFormation = Nothing
+                _categoriesParSousFacteur = Nothing
+                _idNiveauSousFacteurSelectionne = GetCritereJustificationValeur(value)
+                OnPropertyChanged(New PropertyChangedEventArgs("NiveauxFormation"))
+                OnPropertyChanged(New PropertyChangedEventArgs("NiveauSousFacteurSelectionne"))
+                OnPropertyChanged(New PropertyChangedEventArgs("CategoriesParSousFacteur"))
+            End If
         End Set
     End Property
 

@@ -566,9 +566,9 @@ Partial Public Class GestionEvenementViewModel
 
         ' A False flag is what the constructor reads as event mode on. It is saved through the
         ' base Update before the screen switches back.
-        MainContext.SousDossier.Sdoss_mode_aff_actif = False
+        MainContext.SousDossierMaintienCourant.Sdoss_mode_aff_actif = False
         sousDossier = New Sous_dossier(MainContext.DossiersID)
-        DirectCast(sousDossier, Sous_dossier_Base).Update(MainContext.SousDossier)
+        DirectCast(sousDossier, Sous_dossier_Base).Update(MainContext.SousDossierMaintienCourant)
 
         VisibiliteActions = True
         EstModeEvenement = True

@@ -316,7 +316,8 @@ Partial Public Class OutilDeCalculViewModel
         Get
             Dim categorisAssign As New Categorie_EmploiDataSet.Categorie_EmploiDataTable
             'Récupérer une collection de categir avec les champs  groupe_avantage_id = pk.Groupe_avantage_id
-            Dim categorieAssignesRows = Categories.Where(Function(cat) cat.groupe_avantage_id = GroupeAvantageId).ToArray
+            ' A category outside every group holds no group id (CategoriesDisponibles, RetirerCategorie).
+            Dim categorieAssignesRows = Categories.Where(Function(cat) Not cat.Isgroupe_avantage_idNull AndAlso cat.groupe_avantage_id = GroupeAvantageId).ToArray
             For Each cat In categorieAssignesRows
                 categorisAssign.ImportRow(cat)
             Next

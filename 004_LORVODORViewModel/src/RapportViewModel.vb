@@ -101,7 +101,7 @@ Public Class RapportViewModel
             ' With a null sdoss_type, only ecartAcessible is added here and no state-specific
             ' report appears.
             If (Not Me.MainContext.SousDossier.Issdoss_typeNull()) Then
-                Select Case Me.MainContext.EtatApplication
+                Select Case New ContexteHistorique(Me.MainContext.SousDossier).EtatApplication
 
                     Case EnumEtatApplication.Harmonisation
                         list.Add(LORVODOR.ViewModel.Enums.Scenario.ScenarioValeur.ecartEtalement)

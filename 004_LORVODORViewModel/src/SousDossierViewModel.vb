@@ -151,8 +151,13 @@ Partial Public Class SousDossierViewModel
             ' VB string comparison treats Nothing as "", so changing between the two raises no
             ' notification.
             If _nomEntreprise <> value Then
-                _nomEntreprise = value
-                OnPropertyChanged(New PropertyChangedEventArgs("NomEntreprise"))
+                ' The name of a loaded sub-file's dossier changes only once the page confirms it (NAV-170000).
+                Dim apercu As New PreviewPropertyChangedEventArgs("NomEntreprise") With {.Value = value}
+                If IDSousDossierSelectionne > 0 Then OnPreviewPropertyChanged(apercu)
+                If Not apercu.Cancel Then
+                    _nomEntreprise = value
+                    OnPropertyChanged(New PropertyChangedEventArgs("NomEntreprise"))
+                End If
             End If
         End Set
     End Property

@@ -262,7 +262,8 @@ Public Class BaseDeDonneesTests
 
     ''' <summary>
     ''' J21: the sub-file page saves edited company information through CreerDossier in update mode; an empty name is
-    ''' refused and so is a new size for a maintenance sub-file (NAV-140000). (On an initial exercise sub-file the page
+    ''' refused and so is a new size for a maintenance sub-file (NAV-140000); a new name is confirmed first (NAV-170000), and
+    ''' the reload after the save keeps the sub-file's own steps. (On an initial exercise sub-file the page
     ''' reaches a setter whose signature holds WPF's MessageBoxButton, which does not load under Mono.)
     ''' </summary>
     <Fact>
@@ -270,9 +271,21 @@ Public Class BaseDeDonneesTests
         Dim dossier = CreerDossier("M1A")
         Try
             Dim contexte = BaseDeDonneesTests.Contexte(dossier.DossiersID)
-            ' As the page's handler: the routine CreerDossier with the page's rows (EstModeCreation False).
-            Dim page As New SousDossierViewModel(contexte, Sub(ByRef d As DossiersDataSet.DossiersRow, ByRef sd As Sous_dossierDataSet.Sous_dossierRow) _
-                                                     Call (New CreerDossier(contexte) With {.Dossier = d, .SousDossier = sd}).Executer())
+            ' As the page's handler on step 2_1: the routine CreerDossier with the page's rows (EstModeCreation False), run as MainWindow runs it.
+            Assert.True(contexte.Naviguer("2_1"))
+            Dim page As New SousDossierViewModel(contexte, Sub(ByRef d As DossiersDataSet.DossiersRow, ByRef sd As Sous_dossierDataSet.Sous_dossierRow)
+                                                               Dim routine As New CreerDossier(contexte) With {.Dossier = d, .SousDossier = sd}
+                                                               routine.Executer()
+                                                               routine.Finaliser()
+                                                           End Sub)
+            ' A new name is first put to the user (NAV-170000), as the page's preview handler does; No keeps the old one.
+            Dim questions As New List(Of String)
+            page.PreviewPropertyChangedHandler = Sub(s, p)
+                                                     questions.Add(p.PropertyName)
+                                                     p.Cancel = CStr(p.Value).EndsWith("ltée")
+                                                 End Sub
+            page.NomEntreprise = dossier.doss_nom_entreprise & " ltée"
+            Assert.Equal(dossier.doss_nom_entreprise, page.NomEntreprise)
             page.TailleEntreprise = Enums.TailleEntreprise.TailleEntrepriseEnum.De50A99
             Assert.Equal(Enums.TailleEntreprise.TailleEntrepriseEnum.De10A49, page.TailleEntreprise)
             page.NomEntreprise = ""
@@ -280,7 +293,11 @@ Public Class BaseDeDonneesTests
             Assert.Equal(page.GetDomaineValeurMessage("OUV-000001"), page.Item("NomEntreprise"))
 
             page.NomEntreprise = dossier.doss_nom_entreprise & " inc."
+            Assert.Equal(3, questions.Count)
             Assert.True(page.Sauvegarder())
+            ' The save reloads the dossier, which keeps the steps of its own maintenance sub-file.
+            Assert.Equal("2_1", contexte.IDEtapeCourante)
+            Assert.Contains("501", contexte.EtapesHierarchiques.Select(Function(e) e.EtapeID))
             Dim modifie = New Dossiers().GetData(New DossiersCritere With {.DossiersID = dossier.DossiersID}).Single()
             Assert.Equal(dossier.doss_nom_entreprise & " inc.", modifie.doss_nom_entreprise)
             Assert.Equal(dossier.doss_Nom_BD, modifie.doss_Nom_BD)

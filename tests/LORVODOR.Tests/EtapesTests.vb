@@ -158,12 +158,53 @@ Public Class EtapesTests
         Assert.True(New Sous_dossier(_id).ValiderPonderationSousDossier(_sd))
         Assert.Equal(2, New VueCategorieEmplois_Evaluation_JustificationCrossTab(_id).GetData(New vueCategorieEmplois_Evaluation_JustificationCrossTabCritere With {.Sous_dossierID = _sd}).Single()("Formation"))
 
-        ' Weight 19 % = 190 points over Formation's 7 levels: level 2 = 54; 9 % = 90 points: level 2 of 7 = 26, of 5 = 36, of 6 = 30.
+        ' Weight 19 % = 190 points over Formation's 7 levels: level 2 = 54; 9 % = 90 points: level 2 of 7 = 26, of 5 = 36.
         Dim formation = New VueGetPonderationSousDossier(_id).GetData(New vueGetPonderationSousDossierCritere With {.Sous_DossierID = _sd}).First()
         Assert.Equal({27, 54, 190}, {formation.Ponderation_1, formation.Ponderation_2, formation.Maximum})
         Dim points = New V_categ_eval_point(_id).GetData(New V_categ_eval_pointCritere With {.Sous_dossierID = _sd}).Single()
         Assert.Equal(54, points.Formation)
-        Assert.Equal(54 + 26 + 36 * 7 + 30, points.Total_pointage)
+        Assert.Equal(54 + 26 + 36 * 8, points.Total_pointage)
+    End Sub
+
+    ''' <summary>
+    ''' J26 as the page drives it: the level list follows the sub-factor chosen, and a level picked in the quick entry by
+    ''' category is the one stored.
+    ''' </summary>
+    <Fact>
+    Public Sub Evaluation_NiveauxDuSousFacteurChoisiEtSaisieParCategorie()
+        Dim commis = Categorie("Commis", "F")
+        Dim vm As New EvaluationCategoriesViewModel(New MainWindowDataContext("3.1.2.0") With {.DossiersID = _id})
+        vm.CriterJustIdSelectionne = Enums.SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Formation
+        Assert.Equal(7, vm.NiveauxFormation.Length)
+        vm.CriterJustIdSelectionne = Enums.SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Dexterite
+        Assert.Equal(5, vm.NiveauxFormation.Length)
+
+        vm.ModeSaisieAssistant = False
+        vm.ModeSaisieRapideParSousFacteur = False
+        vm.NiveauSousFacteurSelectionne = vm.NiveauxFormation(3)
+        Dim stocke = New Evaluation_Justification(_id).GetData(New Evaluation_JustificationCritere With {.Categ_emplo_ID = commis.categ_empl_ID, .Criter_just_ID = 3}).Single()
+        Assert.Equal(4, stocke.evaluation_just_valeur)
+    End Sub
+
+    ''' <summary>The checks before a save: weights missing or not totalling 100 (J27), no end-of-event choice (J39), an authorised gap without justification (J30).</summary>
+    <Fact>
+    Public Sub Validations_PonderationFinEvenementEcartAutorise()
+        Categorie("Commis", "F")
+        Dim contexte As New MainWindowDataContext("3.1.2.0") With {.DossiersID = _id}
+        Dim ponderation As New PonderationViewModel(contexte)
+        Assert.False(ponderation.Sauvegarder())
+        For Each ligne As DataRowView In ponderation.SousFacteurs
+            ligne("Ponderation_valeur") = If(CInt(ligne("criter_just_ID")) = 1, 14, 9)
+        Next
+        Assert.Equal(95, ponderation.TotalPonderation)
+        Assert.False(ponderation.Sauvegarder())
+        Assert.Contains(ponderation.GetDomaineValeurMessage("PON-000002"), ponderation.Error)
+
+        Assert.False(New FinEvenementViewModel(contexte).Sauvegarder())
+
+        Dim remuneration As New RemunerationGlobaleViewModel(contexte)
+        remuneration.Categories.Single().categ_ecart_autorise = 1.5D
+        Assert.False(remuneration.Sauvegarder())
     End Sub
 
     ''' <summary>J31: a benefit group and its paid hours not worked (holidays, breaks) as hours a year.</summary>
@@ -201,9 +242,13 @@ Public Class EtapesTests
         groupe.nom_group_avantage = "Bureau"
         groupe.Sous_dossierID = _sd
         Call New Groupe_avantage(_id, _sd).Insert(groupe)
+        Categorie("Commis")
         Dim vm As New OutilDeCalculViewModel(New MainWindowDataContext("3.1.2.0") With {.DossiersID = _id})
         vm.TabAffiche = OutilDeCalculViewModel.Tabs.TabAssurances
         vm.GroupAvantageSelectionne = groupe
+        ' The category in no group yet is offered to the group.
+        Assert.Equal("Commis", vm.CategoriesDisponibles.Single().categ_nom)
+        Assert.Empty(vm.CategoriesAssignes)
         vm.SousTypeAvantageAssSelectionne = vm.SousTypesAvantagesAssurances.Single(Function(s) s.Sous_type_avntg_id = 20)
         Assert.Empty(vm.AvantagesValPecuniairesAssUserControl)
         vm.AjouterAssurance()
@@ -251,6 +296,16 @@ Public Class EtapesTests
         Assert.Equal(2, liste.Last().ModeCalculSelectionne)
 
         Assert.Equal("Fusion", service.SupprimerEvenement(New IntrantSupprimerEvenement With {.IdSousDossier = premier.SousDossierID, .SousDossierMaintienID = _sd}).ListeEvenements.Single().TitreEvenement)
+
+        ' "Réactiver" with the event row selected turns the maintenance's event mode back on.
+        Dim maintien = sousDossier.GetData(New Sous_dossierCritere With {.Sous_dossierID = _sd}).Single()
+        maintien.Sdoss_mode_aff_actif = True
+        sousDossier.Update(maintien)
+        Dim contexte As New MainWindowDataContext("3.1.2.0") With {.DossiersID = _id}
+        contexte.EvenementEnCours = second
+        Call New GestionEvenementViewModel(contexte).ReactiverModeEvenement()
+        Assert.False(sousDossier.GetData(New Sous_dossierCritere With {.Sous_dossierID = _sd}).Single().Sdoss_mode_aff_actif)
+        Assert.True(New GestionEvenementViewModel(New MainWindowDataContext("3.1.2.0") With {.DossiersID = _id}).EstModeEvenement)
     End Sub
 
     ''' <summary>J40: holders of the categories, a lump-sum calculation kept and removed, the gaps of the events by category.</summary>

@@ -172,6 +172,12 @@ Public Class FluxTravailTests
         Next
         Assert.Contains("Magasinier", TextePdf(routine.RapportGeneres("Categories")))
         Assert.Contains(_dossier.doss_nom_entreprise, TextePdf(routine.RapportGeneres("CaracteristiquesDeLEntreprise")))
+
+        ' Once the gaps are reachable (here: the other evaluation method), the exercise's own reports come too, as in the history.
+        contexte.SousDossier.sdoss_mode_evaluation = 2
+        Dim offerts = New RapportViewModel(contexte).Rapports.Select(Function(r) r.RapportID)
+        Assert.Contains("ModaliteVersement", offerts)
+        Assert.DoesNotContain("EcartDuEtalement", offerts)
     End Sub
 
     ''' <summary>Every report of the workflow file has its layout, and each sub-report the control of its parent layout where it goes.</summary>

@@ -11,11 +11,11 @@ Namespace My.Resources
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
      Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute(), _
      Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
-    Friend Module Resources
+    Public Module Resources
 
         Private resourceMan As Global.System.Resources.ResourceManager
 
-        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+        Public ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
             Get
                 If Object.ReferenceEquals(resourceMan, Nothing) Then
                     resourceMan = New Global.System.Resources.ResourceManager("LORVODOR.View.Resources", GetType(Resources).Assembly)
@@ -24,43 +24,43 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend ReadOnly Property Afficher_Rapport_Historique() As String
+        Public ReadOnly Property Afficher_Rapport_Historique() As String
             Get
                 Return ResourceManager.GetString("Afficher_Rapport_Historique")
             End Get
         End Property
 
-        Friend ReadOnly Property Bouton_Consulter() As String
+        Public ReadOnly Property Bouton_Consulter() As String
             Get
                 Return ResourceManager.GetString("Bouton_Consulter")
             End Get
         End Property
 
-        Friend ReadOnly Property Bouton_Fermer() As String
+        Public ReadOnly Property Bouton_Fermer() As String
             Get
                 Return ResourceManager.GetString("Bouton_Fermer")
             End Get
         End Property
 
-        Friend ReadOnly Property Bouton_Imprimer() As String
+        Public ReadOnly Property Bouton_Imprimer() As String
             Get
                 Return ResourceManager.GetString("Bouton_Imprimer")
             End Get
         End Property
 
-        Friend ReadOnly Property Fermer_Historique() As String
+        Public ReadOnly Property Fermer_Historique() As String
             Get
                 Return ResourceManager.GetString("Fermer_Historique")
             End Get
         End Property
 
-        Friend ReadOnly Property Historique_SelectionnerRapports() As String
+        Public ReadOnly Property Historique_SelectionnerRapports() As String
             Get
                 Return ResourceManager.GetString("Historique_SelectionnerRapports")
             End Get
         End Property
 
-        Friend ReadOnly Property Imprimer_Rapport_Historique() As String
+        Public ReadOnly Property Imprimer_Rapport_Historique() As String
             Get
                 Return ResourceManager.GetString("Imprimer_Rapport_Historique")
             End Get

@@ -94,7 +94,7 @@ Public Class Affichage
             Me.txtAssoInfoBulle.ToolTip = "Vous devez mettre en place un processus de participation lorsque vous réalisez l'évaluation du maintien seul si, il y a au moins une association accréditée visée par l'évaluation du maintien."
         End If
 
-        If Me.MainWindow.MainWindowDataContext.EtatApplication = LORVODOR.Data.Entites.EnumEtatApplication.COMPL_2014 Then
+        If New ContexteHistorique(Me.MainWindow.MainWindowDataContext.SousDossier).EtatApplication = LORVODOR.Data.Entites.EnumEtatApplication.COMPL_2014 Then
             Me.btnRptModificationsNouvelAffichage.Content = "Visualiser les modifications faites depuis les derniers travaux d'équité salariale"
         End If
 
@@ -117,7 +117,7 @@ Public Class Affichage
         Me.txtbErreur.Text = message
         ' In COMPL_2014 the change log is written first, then a fixed report is printed. Otherwise
         ' a comparison report is built with no data set and no history check.
-        If Me.MainWindow.MainWindowDataContext.EtatApplication = LORVODOR.Data.Entites.EnumEtatApplication.COMPL_2014 Then
+        If New ContexteHistorique(Me.MainWindow.MainWindowDataContext.SousDossier).EtatApplication = LORVODOR.Data.Entites.EnumEtatApplication.COMPL_2014 Then
             Me.AffichageVM.Journaliser()
             Me.ImprimerRapport("RapportDesModifications", Me.AffichageVM.SousDossier.Sous_dossierID)
         Else

@@ -53,7 +53,7 @@ Namespace DataContext
                 ' that reset.
                 If value Is Nothing Then
                     ' Aucun dossier n'est chargé
-                    EtatApplication = EnumEtatApplication.EtapeDemarrage
+                    If Me._evenementEnCours IsNot Nothing Then EtatApplication = EnumEtatApplication.EtapeDemarrage
                     Me._evenementEnCours = Nothing
                 ElseIf Me._evenementEnCours Is Nothing Then
                     ' Un dossier vient de charger

@@ -321,7 +321,7 @@ INSERT INTO dbo.critere_justification (criter_just_id, criter_titre_facteur, cri
     (5, 'Responsabilités assumées', 'Communications', 5),
     (6, 'Responsabilités assumées', 'Supervision', 5),
     (7, 'Efforts requis', 'Effort intellectuel', 5),
-    (8, 'Efforts requis', 'Concentration et attention sensorielle', 6),
+    (8, 'Efforts requis', 'Concentration et attention sensorielle', 5),
     (9, 'Efforts requis', 'Effort physique', 5),
     (10, 'Conditions de travail', 'Inconvénients et risques', 5);
 
