@@ -2,7 +2,8 @@ Imports LORVODOR.Data.Entites
 Imports LORVODOR.ViewModel.Enums
 
 ''' <summary>
-''' Sous-dossier consulté dans l'historique et l'état qui en découle pour le choix des rapports.
+''' Sous-dossier consulté dans l'historique (ou courant, pour les pages Rapports et Affichage) et l'état qui en
+''' découle pour le choix des rapports.
 ''' </summary>
 Public Class ContexteHistorique
 
