@@ -205,7 +205,7 @@ Public Class FluxTravailTests
         Assert.Contains("Total", texte)
     End Sub
 
-    ''' <summary>J37: the posting and notice reports of the sub-file, with the female categories and the signatures.</summary>
+    ''' <summary>J37: the posting and notice reports of the sub-file, with the female categories and the signatures; the report of the changes.</summary>
     <Fact>
     Public Sub Affichage_RapportsDAffichageEtDAvis()
         Dim contexte = CreerDossier()
@@ -221,6 +221,13 @@ Public Class FluxTravailTests
         Assert.DoesNotContain("Magasinier", texte)
         Assert.Contains("Pour l'employeur", texte)
         Assert.Contains("Avis d'affichage", TextePdf(routine.RapportGeneres("AvisAffichage")))
+
+        ' "Visualiser les modifications" on an exercise sub-file: its changes are logged, then the report of the changes printed.
+        Assert.Equal(EnumEtatApplication.COMPL_2014, New ContexteHistorique(contexte.SousDossier).EtatApplication)
+        affichage.Journaliser()
+        routine = New GenererRapport(contexte) With {.ListeRapport = {New Rapport("RapportDesModifications", contexte.ConfigXML)}, .SousDossierID = contexte.SousDossierID}
+        routine.Executer()
+        Assert.Contains("Modifications", TextePdf(routine.RapportGeneres("RapportDesModifications")))
     End Sub
 
     ''' <summary>J10: an archived posting is listed under its sub-file with its label, and printing it takes the archived PDF.</summary>
