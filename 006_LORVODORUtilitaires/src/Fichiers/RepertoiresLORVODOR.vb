@@ -95,11 +95,10 @@ Namespace Fichiers
                 ValiderDossier(pRepertoireDestination)
                 CopierFichier(pRepertoireSource, pRepertoireDestination)
 
-                ' Only the direct subfolders are handled, and only their files. Folders two or
-                ' more levels down are not copied.
+                ' Each subfolder is copied the same way, so every level comes along.
                 For Each repertoire As String In Directory.GetDirectories(pRepertoireSource)
                     Dim sousDossier As New DirectoryInfo(repertoire)
-                    CopierFichier(Path.Combine(pRepertoireSource, sousDossier.Name), Path.Combine(pRepertoireDestination, sousDossier.Name))
+                    CopierDossier(Path.Combine(pRepertoireSource, sousDossier.Name), Path.Combine(pRepertoireDestination, sousDossier.Name))
                 Next
             End If
 
@@ -339,7 +338,8 @@ Namespace Fichiers
         Public Shared ReadOnly Property RacineCommunAppDataAncienneVersion() As String
             Get
                 Try
-                    Return ValiderDossier(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), AncienneVersion))
+                    ' Not created here, so MigrerDossiers can test whether the previous version left it.
+                    Return Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), AncienneVersion)
                 Catch ex As Exception
                     Return Nothing
                 End Try
