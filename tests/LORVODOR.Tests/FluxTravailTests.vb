@@ -136,7 +136,10 @@ Public Class FluxTravailTests
         Assert.Equal("3_2", contexte.IDEtapeCourante)
     End Sub
 
-    ''' <summary>J14 (and J12, J41): every step has its page help as MainWindow looks it up, and the PDFs it links or opens exist.</summary>
+    ''' <summary>
+    ''' J14 (and J12, J41): every step has its page help as MainWindow looks it up, as have the Rapports and Historique pages
+    ''' opened at that step, and the PDFs it links or opens exist.
+    ''' </summary>
     <Fact>
     Public Sub AideEnContexte_ChaqueEtapeEtSesPdf()
         Dim contexte As New MainWindowDataContext("3.1.2.0")
@@ -145,7 +148,9 @@ Public Class FluxTravailTests
             Dim etape As New Etape(noeud)
             Dim requete As String = If(etape.TabId IsNot Nothing, "//pages/page[uri='{0}' and tabId='{1}']/aidePage",
                                     If(etape.OptionPage IsNot Nothing, "//pages/page[uri='{0}'and option='{2}']/aidePage", "//pages/page[uri='{0}']/aidePage"))
-            Assert.True(aide.SelectSingleNode(String.Format(requete, etape.Uri, etape.TabId, etape.OptionPage)) IsNot Nothing, etape.EtapeID)
+            For Each uri In {etape.Uri.ToString(), "Pages/rapport.xaml", "Pages/historique.xaml"}
+                Assert.True(aide.SelectSingleNode(String.Format(requete, uri, etape.TabId, etape.OptionPage)) IsNot Nothing, etape.EtapeID & " " & uri)
+            Next
             If etape.Uri.ToString() = "Pages/PdfBrowser.xaml" Then Assert.NotEmpty(TextePdf(Path.Combine(RepertoiresLORVODOR.AppPath, etape.Args)))
         Next
         Assert.Contains("dossier", aide.SelectSingleNode("//pages/page[uri='Pages/presentation.xaml']/aideEnContexte/aide[@id='btnCreerDossier']").InnerText)
