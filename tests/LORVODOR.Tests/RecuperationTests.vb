@@ -2,7 +2,10 @@ Imports System.IO
 Imports System.Xml
 Imports LORVODOR.AssistantRecuperationBD
 Imports LORVODOR.AssistantRecuperationBD.HelperClass
+Imports LORVODOR.Data.Entites
 Imports LORVODOR.Utilitaires
+Imports LORVODOR.Utilitaires.Fichiers
+Imports LORVODOR.ViewModel.Routine
 Imports Xunit
 
 ''' <summary>
@@ -10,6 +13,7 @@ Imports Xunit
 ''' the history file assistantRecuperation.xml (read and written in the current directory). Each test works in
 ''' its own folder, made the current directory, and gives back the current directory and XDG_DATA_HOME.
 ''' </summary>
+<Collection("BaseDeDonnees")>
 Public Class RecuperationTests
     Implements IDisposable
 
@@ -44,15 +48,19 @@ Public Class RecuperationTests
         Assert.Equal({"LORVODOR1", "LORVODOR2"}, Rechercher().Fichiers.Select(Function(f) f.NomFichier).OrderBy(Function(n) n).ToArray())
     End Sub
 
-    ''' <summary>The export packs the .mdf, Version and dossier.xml, removes the two temporary files and records the success.</summary>
+    ''' <summary>
+    ''' The export packs the .mdf, Version and dossier.xml, removes the two temporary files and records the success; Importer (J4)
+    ''' takes the archive's version and goes as far as attaching the .mdf, which needs Windows file ACLs (not under Mono).
+    ''' </summary>
     <Fact>
     Public Sub Recuperer_Export_ArchiveEtHistorique()
         Dim mdf As String = Path.Combine(_racine, "LORVODOR7.mdf")
         File.WriteAllBytes(mdf, {1, 2, 3})
+        Dim entreprise As String = "Acme " & Guid.NewGuid().ToString("N")
         Dim assistant As New AssistantRecuperation With {
             .FormatDestination = AssistantRecuperation.TypeDestination.ExportAuFormatLORVODOR,
             .CheminDestination = _racine, .NomFichierFormatLORVODOR = "LORVODOR7.lorvodor",
-            .FichierSelection = New Fichier With {.Emplacement = mdf, .NomFichier = "LORVODOR7", .NomEntreprise = "Acme"}}
+            .FichierSelection = New Fichier With {.Emplacement = mdf, .NomFichier = "LORVODOR7", .NomEntreprise = entreprise}}
 
         assistant.Recuperer()
 
@@ -62,11 +70,21 @@ Public Class RecuperationTests
         Assert.Equal("3.0.0.1", File.ReadAllText(Path.Combine(sortie, "Version")))
         Dim dossier As New XmlDocument
         dossier.Load(Path.Combine(sortie, "dossier.xml"))
-        Assert.Equal("Acme", dossier.SelectSingleNode("//doss_nom_entreprise").InnerText)
+        Assert.Equal(entreprise, dossier.SelectSingleNode("//doss_nom_entreprise").InnerText)
         Assert.False(File.Exists(Path.Combine(_racine, "dossier.xml")))
         Dim historique As New XmlDocument
         historique.Load(Path.Combine(_racine, "assistantRecuperation.xml"))
         Assert.Equal("succès", historique.SelectSingleNode("assistantRecuperation/recuperations/recuperation[nomFichier='LORVODOR7']/etat").InnerText)
+
+        Dim contexte As New ViewModel.DataContext.MainWindowDataContext("3.1.2.0")
+        Try
+            Assert.Throws(Of PlatformNotSupportedException)(Sub() Call New ImporterDossier(contexte) With {.Chemin = _racine, .NomFichier = "LORVODOR7.lorvodor"}.Executer())
+        Finally
+            For Each inscrit In New Model.Dossiers().GetData(New DossiersCritere With {.Doss_nom_entreprise = entreprise})
+                Call New SupprimerDossier(contexte) With {.Dossier = inscrit}.Executer()
+            Next
+            File.Delete(Path.Combine(RepertoiresLORVODOR.Dossiers, "LORVODOR7.mdf"))
+        End Try
     End Sub
 
     ''' <summary>A failed recovery is rethrown and still recorded, and a later search shows the file's recovery date.</summary>

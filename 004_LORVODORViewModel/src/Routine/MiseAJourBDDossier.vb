@@ -36,7 +36,7 @@ Public Class MiseAJourBDDossier
 
             Dim j As Integer = modele.IndexOf(Path.Combine(Path.Combine(RepertoiresLORVODOR.Main, "modele"), version)) + 1
             While version <> MainWindowDataContext.Version
-                For Each f As String In Directory.GetFiles(modele(j))
+                For Each f As String In Directory.GetFiles(modele(j)).OrderBy(Function(n) n, StringComparer.Ordinal)
                     Utilitaires.BD.MettreAJourBD(f, dr.doss_Nom_BD)
                 Next
 

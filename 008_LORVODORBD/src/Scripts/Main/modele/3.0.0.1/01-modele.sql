@@ -1,0 +1,3 @@
+-- Upgrade of a dossier database to 3.0.0.1, the version the recovery assistant gives its archives (the oldest a dossier
+-- file carries): nothing to run. MiseAJourBDDossier starts after the folder of the dossier's own version, so a 3.0.0.1
+-- dossier takes the folders that follow (3.1.2.0: the 3.1 line's columns and tables, then the template's functions and views).
