@@ -54,7 +54,7 @@ Class Application
                 Return
             Else
                 Trace.WriteLine("Lancement du loader")
-                Dim loader As New Patienter(New Migrer(New Data.Migration(True)))
+                Dim loader As New Patienter(New Migrer(New Migration(True)))
                 loader.Width = 200
                 loader.Height = 100
                 loader.WindowStartupLocation = System.Windows.WindowStartupLocation.CenterScreen

@@ -72,9 +72,33 @@ Public Class BaseDeDonneesTests
         Return New Sous_dossier(dossierID).GetData(New Sous_dossierCritere With {.DossierID = dossierID})
     End Function
 
+    ''' <summary>
+    ''' J0, start-up: LocalDB is found; the loader's routine Migrer makes no 3.0 folder where 3.0 never was, and asks the
+    ''' migration question only when the check finds dossiers to move and "ne plus demander" is off (asking shows the
+    ''' window, whose PresentationFramework Mono lacks); then the main window's validation.
+    ''' </summary>
     <Fact>
     Public Sub ValiderConfigurationSQLMinimale_CatalogueAuVersionEtFrancais()
         Assert.True(Utilitaires.BD.EstLocalDBInstalle())
+        Dim migrer As New View.Helper.Migrer(Nothing)
+        Dim reglages As Object = GetType(View.Helper.Migrer).Assembly.GetType("LORVODOR.View.My.MySettings").GetProperty("Default").GetValue(Nothing)
+        reglages.NePlusDemanderMigration = False
+        Global.LORVODOR.Utilitaires.My.MySettings.Default.VersionMigration = ""
+        migrer.Executer()
+        Assert.False(IO.Directory.Exists(RepertoiresLORVODOR.RacineCommunAppDataAncienneVersion))
+        ' A dossier on SQL Server 2008's instance, as its setup registers it (Mono's registry): the check now says yes.
+        Dim instances = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Microsoft SQL Server\Instance Names\SQL")
+        Dim dossier = CreerDossier()
+        Try
+            instances.SetValue("PROGICIELCES", "MSSQL10.PROGICIELCES")
+            reglages.NePlusDemanderMigration = True
+            migrer.Executer()
+            reglages.NePlusDemanderMigration = False
+            Assert.Contains("PresentationFramework", Record.Exception(AddressOf migrer.Executer).Message)
+        Finally
+            instances.DeleteValue("PROGICIELCES")
+            SupprimerDossier(dossier)
+        End Try
         Assert.True(Utilitaires.BD.TesterConnexion())
         Assert.Contains(_fixture.Resultat, {Utilitaires.BD.ResultatValidationConfiguration.BdCrees, Utilitaires.BD.ResultatValidationConfiguration.Reussis})
         Assert.Equal("3.1.2.0", Utilitaires.BD.GetNoVersionBDProgiciLORVODOR())
