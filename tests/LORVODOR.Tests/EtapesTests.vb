@@ -143,18 +143,31 @@ Public Class EtapesTests
     Public Sub Evaluation_PonderationEtPointsDesCategories()
         Dim commis = Categorie("Commis", "F")
         Dim categories As New Categorie_Emploi(_id)
-        Dim ponderations As New Ponderation_Justification(_id)
+        Dim contexte As New MainWindowDataContext("3.1.2.0") With {.DossiersID = _id}
+        ' As the weighting page: a weight and its justification typed in each row of the grid, then the total.
+        Using page As New PonderationViewModel(contexte)
+            For Each ligne As DataRowView In page.SousFacteurs
+                ligne("Ponderation_valeur") = If(CInt(ligne("criter_just_ID")) = 1, 19, 9)
+                ligne("Ponderation_just_texte") = "Selon les tâches"
+            Next
+            Assert.Equal(100, page.TotalPonderation)
+            Assert.True(page.Sauvegarder())
+        End Using
         Dim evaluations As New Evaluation_Justification(_id)
-        For critere As Integer = 1 To 10
-            Dim p = New Ponderation_JustificationDataSet.Ponderation_JustificationDataTable().NewPonderation_JustificationRow()
-            p.criter_just_ID = critere : p.sous_dossier_ID = _sd : p.Ponderation_valeur = If(critere = 1, 19, 9)
-            ponderations.Insert(p)
-            If critere = 10 Then Assert.False(categories.ValiderNiveauxFormationCategorie(_sd))
+        For critere As Integer = 1 To 9
             Dim e = New Evaluation_JustificationDataSet.Evaluation_JustificationDataTable().NewEvaluation_JustificationRow()
             e.categ_emplo_ID = commis.categ_empl_ID : e.criter_just_ID = critere : e.evaluation_just_valeur = 2
             evaluations.Insert(e)
         Next
+        Assert.False(categories.ValiderNiveauxFormationCategorie(_sd))
+        ' As the evaluation page in quick mode by category: the row selected, the level chosen in a sub-factor's panel.
+        Using page As New EvaluationCategoriesViewModel(contexte) With {.ModeSaisieAssistant = False, .ModeSaisieRapideParSousFacteur = False}
+            page.CategorieSelectionne = page.Categories.Single()
+            page.Inconvenient = 2
+            Assert.True(page.Sauvegarder())
+        End Using
         Assert.True(categories.ValiderNiveauxFormationCategorie(_sd))
+        Assert.Equal("Selon les tâches", New Ponderation_Justification(_id).GetData(New Ponderation_JustificationCritere With {.Sous_dossier_ID = _sd}).First().Ponderation_just_texte)
         Assert.True(New Sous_dossier(_id).ValiderPonderationSousDossier(_sd))
         Assert.Equal(2, New VueCategorieEmplois_Evaluation_JustificationCrossTab(_id).GetData(New vueCategorieEmplois_Evaluation_JustificationCrossTabCritere With {.Sous_dossierID = _sd}).Single()("Formation"))
 

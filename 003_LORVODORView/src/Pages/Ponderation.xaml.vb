@@ -84,9 +84,11 @@ Partial Public Class Ponderation : Inherits System.Windows.Controls.Page : Imple
 
     Private Sub btnEnregistrer_Click(sender As System.Object, e As System.Windows.RoutedEventArgs) Handles btnEnregistrer.Click
 
-        ' On failure nothing here changes, so the grid and error text stay as they were.
-        If PonderationVM.Sauvegarder() Then
-            Me.txtbErreur.Text = PonderationVM.Error
+        ' The error text follows every save: empty once saved, otherwise why the save was refused. On
+        ' failure the grid selection stays as it was.
+        Dim estSauvegarde As Boolean = PonderationVM.Sauvegarder()
+        Me.txtbErreur.Text = PonderationVM.Error
+        If estSauvegarde Then
             ' After a save, the selection is rebuilt from scratch around the current factor.
             dtgPonderation.SelectedItems.Clear()
             SelectionnerDataGrid(PonderationVM.FacteurSelectionne)
