@@ -230,17 +230,23 @@ Public Class EtapesTests
         Assert.Equal(20, vm.AvantagesValPecuniairesAss.Single().Sous_type_avntg_id)
     End Sub
 
-    ''' <summary>J37: the committee of the sub-file is replaced as the posting page saves it.</summary>
+    ''' <summary>J37: the posting page saves who carried out the maintenance and the committee it names, replacing the sub-file's.</summary>
     <Fact>
     Public Sub Comite_RemplaceDuSousDossier()
         Dim comite As New Comite(_id)
-        For Each nom In {"Gagnon", "Roy", "Côté"}
-            If nom = "Roy" Then comite.DeleteBySousDossierID(_sd)
-            Dim membre = New ComiteDataSet.ComiteDataTable().NewComiteRow()
-            membre.Sous_dossierID = _sd : membre.ComiteNomMembre = nom : membre.ComiteRepresentant = "Employeur"
-            comite.Insert(membre)
-        Next
+        Dim membre = New ComiteDataSet.ComiteDataTable().NewComiteRow()
+        membre.Sous_dossierID = _sd : membre.ComiteNomMembre = "Gagnon" : membre.ComiteRepresentant = "Employeur"
+        comite.Insert(membre)
+        ' As the page: a committee chosen, its number of members typed, then each member's name and side in the grid.
+        Using page As New AffichageViewModel(New MainWindowDataContext("3.1.2.0") With {.DossiersID = _id})
+            page.MaintientRealisePar = Enums.RealisationMaintient.RealisationMaintienLACEtat.comiteFormel
+            page.NbMembreComite = 2
+            page.Comite(0).ComiteNomMembre = "Roy" : page.Comite(0).ComiteRepresentant = "Employeur"
+            page.Comite(1).ComiteNomMembre = "Côté" : page.Comite(1).ComiteRepresentant = "Personnes salariées"
+            Assert.True(page.Sauvegarder())
+        End Using
         Assert.Equal({"Roy", "Côté"}, comite.GetData(New ComiteCritere With {.Sous_dossierID = _sd}).Select(Function(m) m.ComiteNomMembre))
+        Assert.Equal(2, New Sous_dossier(_id).GetData(New Sous_dossierCritere With {.Sous_dossierID = _sd}).Single().sdoss_maintien_realise_par)
     End Sub
 
     ''' <summary>J38, J39, J25: events get the next code, end (Fermé) with their end date, carry their method, and are deleted.</summary>
