@@ -261,6 +261,12 @@ Public Class EtapesTests
 
         premier.DateFinEvenement = New Date(2021, 12, 31)
         service.EnregistrerEvenement(New IntrantEnregistrerEvenement With {.Evenement = premier})
+        ' The end-of-event page of the open event: the new-event choice saved leads back to the events step.
+        Dim contexte As New MainWindowDataContext("3.1.2.0") With {.DossiersID = _id, .EvenementEnCours = second}
+        Using page As New FinEvenementViewModel(contexte) With {.EstNouvelEvenement = True}
+            Assert.True(page.Sauvegarder())
+        End Using
+        Assert.Equal("507", contexte.IDEtapeCourante)
         Dim sousDossier As New Sous_dossier(_id)
         Dim sd = sousDossier.GetData(New Sous_dossierCritere With {.Sous_dossierID = second.SousDossierID}).Single()
         sd.sdoss_mode_evaluation = 2

@@ -61,6 +61,8 @@ Public Class FinEvenement
 
     Private Sub btnEnregistrer_Click(sender As Object, e As RoutedEventArgs) Handles btnEnregistrer.Click
         FinEvenementsVM.Sauvegarder()
+        ' Shows why the save was refused (no choice made), or clears an earlier message.
+        txtbErreur.Text = FinEvenementsVM.Error
     End Sub
 
     Public Event PropertyChanged(sender As Object, e As PropertyChangedEventArgs) Implements ComponentModel.INotifyPropertyChanged.PropertyChanged
