@@ -217,6 +217,7 @@ Public Class BaseDeDonneesTests
         Dim dossier = CreerDossier()
         Try
             Dim ea = SousDossiers(dossier.DossiersID).Single()
+            Assert.False(New ReculerSousDossierViewModel(BaseDeDonneesTests.Contexte(dossier.DossiersID)).EstRefaireAffichagePossible)
             Dim maintien = New Sous_dossier(dossier.DossiersID).DupliquerSousDossier(ea.Sous_dossierID, "M1A")
             Call New ServiceGestionEvenement(dossier.DossiersID).EnregistrerEvenement(New IntrantEnregistrerEvenement With {.IdSousDossierSource = maintien.Sous_dossierID,
                 .Evenement = New Evenement With {.TitreEvenement = "Fusion", .Description = "", .DateEvenement = Date.Today, .SousDossierMaintienID = maintien.Sous_dossierID}})
