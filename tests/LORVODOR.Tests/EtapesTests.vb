@@ -143,18 +143,31 @@ Public Class EtapesTests
     Public Sub Evaluation_PonderationEtPointsDesCategories()
         Dim commis = Categorie("Commis", "F")
         Dim categories As New Categorie_Emploi(_id)
-        Dim ponderations As New Ponderation_Justification(_id)
+        Dim contexte As New MainWindowDataContext("3.1.2.0") With {.DossiersID = _id}
+        ' As the weighting page: a weight and its justification typed in each row of the grid, then the total.
+        Using page As New PonderationViewModel(contexte)
+            For Each ligne As DataRowView In page.SousFacteurs
+                ligne("Ponderation_valeur") = If(CInt(ligne("criter_just_ID")) = 1, 19, 9)
+                ligne("Ponderation_just_texte") = "Selon les tâches"
+            Next
+            Assert.Equal(100, page.TotalPonderation)
+            Assert.True(page.Sauvegarder())
+        End Using
         Dim evaluations As New Evaluation_Justification(_id)
-        For critere As Integer = 1 To 10
-            Dim p = New Ponderation_JustificationDataSet.Ponderation_JustificationDataTable().NewPonderation_JustificationRow()
-            p.criter_just_ID = critere : p.sous_dossier_ID = _sd : p.Ponderation_valeur = If(critere = 1, 19, 9)
-            ponderations.Insert(p)
-            If critere = 10 Then Assert.False(categories.ValiderNiveauxFormationCategorie(_sd))
+        For critere As Integer = 1 To 9
             Dim e = New Evaluation_JustificationDataSet.Evaluation_JustificationDataTable().NewEvaluation_JustificationRow()
             e.categ_emplo_ID = commis.categ_empl_ID : e.criter_just_ID = critere : e.evaluation_just_valeur = 2
             evaluations.Insert(e)
         Next
+        Assert.False(categories.ValiderNiveauxFormationCategorie(_sd))
+        ' As the evaluation page in quick mode by category: the row selected, the level chosen in a sub-factor's panel.
+        Using page As New EvaluationCategoriesViewModel(contexte) With {.ModeSaisieAssistant = False, .ModeSaisieRapideParSousFacteur = False}
+            page.CategorieSelectionne = page.Categories.Single()
+            page.Inconvenient = 2
+            Assert.True(page.Sauvegarder())
+        End Using
         Assert.True(categories.ValiderNiveauxFormationCategorie(_sd))
+        Assert.Equal("Selon les tâches", New Ponderation_Justification(_id).GetData(New Ponderation_JustificationCritere With {.Sous_dossier_ID = _sd}).First().Ponderation_just_texte)
         Assert.True(New Sous_dossier(_id).ValiderPonderationSousDossier(_sd))
         Assert.Equal(2, New VueCategorieEmplois_Evaluation_JustificationCrossTab(_id).GetData(New vueCategorieEmplois_Evaluation_JustificationCrossTabCritere With {.Sous_dossierID = _sd}).Single()("Formation"))
 
@@ -262,17 +275,23 @@ Public Class EtapesTests
         Assert.Equal(20, vm.AvantagesValPecuniairesAss.Single().Sous_type_avntg_id)
     End Sub
 
-    ''' <summary>J37: the committee of the sub-file is replaced as the posting page saves it.</summary>
+    ''' <summary>J37: the posting page saves who carried out the maintenance and the committee it names, replacing the sub-file's.</summary>
     <Fact>
     Public Sub Comite_RemplaceDuSousDossier()
         Dim comite As New Comite(_id)
-        For Each nom In {"Gagnon", "Roy", "Côté"}
-            If nom = "Roy" Then comite.DeleteBySousDossierID(_sd)
-            Dim membre = New ComiteDataSet.ComiteDataTable().NewComiteRow()
-            membre.Sous_dossierID = _sd : membre.ComiteNomMembre = nom : membre.ComiteRepresentant = "Employeur"
-            comite.Insert(membre)
-        Next
+        Dim membre = New ComiteDataSet.ComiteDataTable().NewComiteRow()
+        membre.Sous_dossierID = _sd : membre.ComiteNomMembre = "Gagnon" : membre.ComiteRepresentant = "Employeur"
+        comite.Insert(membre)
+        ' As the page: a committee chosen, its number of members typed, then each member's name and side in the grid.
+        Using page As New AffichageViewModel(New MainWindowDataContext("3.1.2.0") With {.DossiersID = _id})
+            page.MaintientRealisePar = Enums.RealisationMaintient.RealisationMaintienLACEtat.comiteFormel
+            page.NbMembreComite = 2
+            page.Comite(0).ComiteNomMembre = "Roy" : page.Comite(0).ComiteRepresentant = "Employeur"
+            page.Comite(1).ComiteNomMembre = "Côté" : page.Comite(1).ComiteRepresentant = "Personnes salariées"
+            Assert.True(page.Sauvegarder())
+        End Using
         Assert.Equal({"Roy", "Côté"}, comite.GetData(New ComiteCritere With {.Sous_dossierID = _sd}).Select(Function(m) m.ComiteNomMembre))
+        Assert.Equal(2, New Sous_dossier(_id).GetData(New Sous_dossierCritere With {.Sous_dossierID = _sd}).Single().sdoss_maintien_realise_par)
     End Sub
 
     ''' <summary>J38, J39, J25: events get the next code, end (Fermé) with their end date, carry their method, and are deleted.</summary>
@@ -287,6 +306,12 @@ Public Class EtapesTests
 
         premier.DateFinEvenement = New Date(2021, 12, 31)
         service.EnregistrerEvenement(New IntrantEnregistrerEvenement With {.Evenement = premier})
+        ' The end-of-event page of the open event: the new-event choice saved leads back to the events step.
+        Dim contexte As New MainWindowDataContext("3.1.2.0") With {.DossiersID = _id, .EvenementEnCours = second}
+        Using page As New FinEvenementViewModel(contexte) With {.EstNouvelEvenement = True}
+            Assert.True(page.Sauvegarder())
+        End Using
+        Assert.Equal("507", contexte.IDEtapeCourante)
         Dim sousDossier As New Sous_dossier(_id)
         Dim sd = sousDossier.GetData(New Sous_dossierCritere With {.Sous_dossierID = second.SousDossierID}).Single()
         sd.sdoss_mode_evaluation = 2
