@@ -86,7 +86,8 @@ Public Class ReculerSousDossierViewModel
 			Dim delegAllowed As Boolean = Not (Me.SousDossiers Is Nothing OrElse Me.SousDossiers.DefaultView.Count < 2)
 			If delegAllowed Then
 				'Impossible de refaire après un retour avant que les CD soit réévalué
-				If Me.MainContext.EtatApplication = EnumEtatApplication.Implantation OrElse Me.MainContext.EtatApplication = EnumEtatApplication.Equite Then
+				Dim etat As EnumEtatApplication = New ContexteHistorique(Me.MainContext.SousDossier).EtatApplication
+				If etat = EnumEtatApplication.Implantation OrElse etat = EnumEtatApplication.Equite Then
 
 					' This separate view ignores the DefaultView filter, so V rows count here.
 					' OriginalRows leaves out rows added and not yet accepted.

@@ -274,6 +274,8 @@ Public Class BaseDeDonneesTests
 
             Assert.Equal(Resultat.SuccesAvecNavigationOuverture, routine.Resultat)
             Assert.Equal({"EA", "ENA"}, SousDossiers(dossier.DossiersID).Select(Function(sd) sd.sdoss_type))
+            ' The step-back page now offers to redo the posting ("Supprimer": the new display goes, the exercise reopens).
+            Assert.True(New ReculerSousDossierViewModel(BaseDeDonneesTests.Contexte(dossier.DossiersID)).EstRefaireAffichagePossible)
             Dim rapport = New Historique_Affichage(dossier.DossiersID).GetData(New Historique_AffichageCritere With {.Sous_dossier_ID = ea.Sous_dossierID}).Single()
             Assert.Equal("10_49AffichageSansCEPF", rapport.rapportID)
             fichiers.Add(IO.Path.Combine(RepertoiresLORVODOR.Rapports_Affichage, rapport.histo_nom_pdf_rap_affich))

@@ -326,8 +326,6 @@ Public Class EtapesTests
         Dim maintien = sousDossier.GetData(New Sous_dossierCritere With {.Sous_dossierID = _sd}).Single()
         maintien.Sdoss_mode_aff_actif = True
         sousDossier.Update(maintien)
-        Dim contexte As New MainWindowDataContext("3.1.2.0") With {.DossiersID = _id}
-        contexte.EvenementEnCours = second
         Call New GestionEvenementViewModel(contexte).ReactiverModeEvenement()
         Assert.False(sousDossier.GetData(New Sous_dossierCritere With {.Sous_dossierID = _sd}).Single().Sdoss_mode_aff_actif)
         Assert.True(New GestionEvenementViewModel(New MainWindowDataContext("3.1.2.0") With {.DossiersID = _id}).EstModeEvenement)
