@@ -93,12 +93,18 @@ Public Class CalculsTests
         Assert.Equal(4D, sommaire.Single(Function(l) l.Description = "Vacances").Pourcentage)
     End Sub
 
-    ''' <summary>J32: female 300 points at 26 $/h; male (300, 29), (400, 33), (500, 39). Male line: m = 1000 / 20000 = 0.05,
+    ''' <summary>J32, LORVODOR evaluation method (points from the evaluation: formation and experience weighted 35, 50 points
+    ''' a level, at levels 3, 3, 4 and 5): female 300 points at 26 $/h; male (300, 29), (400, 33), (500, 39). Male line: m = 1000 / 20000 = 0.05,
     ''' b = 101/3 - 0.05 x 400 = 13.6667, so 28.6667 at 300 points (gap 2.67); pair 29 (gap 3); point value
     ''' 300 x 101 / 1200 = 25.25 (no gap, "-"); rule of three with the closest male category 29 x 300 / 300 = 29.</summary>
     <Fact>
     Public Sub EstimationDesEcarts_MethodesGlobaleEtIndividuelles()
-        Dim s As Integer = _d.SousDossier("EA", {1, 26, "F", 300}, {2, 29, "M", 300}, {3, 33, "M", 400}, {4, 39, "M", 500})
+        Dim s As Integer = _d.SousDossier("EA", {1, 26, "F", 0}, {2, 29, "M", 0}, {3, 33, "M", 0}, {4, 39, "M", 0})
+        _d.Sql("UPDATE dbo.sous_dossier SET sdoss_mode_evaluation = 1 WHERE sous_dossierid = @p0;" &
+               "INSERT INTO dbo.ponderation_justification (criter_just_id, sous_dossier_id, ponderation_valeur) VALUES (1, @p0, 35), (2, @p0, 35);" &
+               "INSERT INTO dbo.evaluation_justification (categ_emplo_id, criter_just_id, evaluation_just_valeur)" &
+               " SELECT c.categ_empl_id, f.id, n.niveau FROM dbo.categorie_emploi c CROSS JOIN (VALUES (1), (2)) AS f(id)" &
+               " JOIN (VALUES (1, 3), (2, 3), (3, 4), (4, 5)) AS n(num, niveau) ON n.num = c.categ_num WHERE c.sous_dossierid = @p0", s)
 
         Call New Categ_reslt_calcl(_id).CalculerTout(s)
         Dim resultat = New Categ_reslt_calcl(_id).GetData(New Categ_reslt_calclCritere With {.Sous_dossierID = s}).First()
@@ -107,6 +113,7 @@ Public Class CalculsTests
 
         Dim f = New V_categ_Reslt(_id).GetData(New V_categ_ResltCritere With {.Sous_dossierID = s}).Single()
         Assert.Equal(26D, f.Renum_glob)
+        Assert.Equal(300, f.categ_valeur_pontg)
         Assert.Equal(28.666667, f.methd_globl_taux_calcl, 5)
         Assert.Equal(2.67, f.Ecart_methd_globl)
         Assert.Equal(3.0, f.Ecart_methd_inv_paire)

@@ -120,12 +120,17 @@ $$;
 -- Individual method, female-predominant categories with points, against male ones: pair (modality 3) = the average
 -- pay of the male categories of equal points; point value (1) = points x (sum of pay / sum of points) of every male
 -- category; rule of three (2) = the average of pay x points / their points over the male categories of the closest points.
+-- Points: under the LORVODOR evaluation method (sdoss_mode_evaluation 1) the evaluated ones (V_categ_eval_point.total_pointage).
 CREATE OR REPLACE FUNCTION dbo.calc_toute_methd(p_sdosr int)
 RETURNS void LANGUAGE plpgsql AS $$
 DECLARE
     v_m float8;
     v_b float8;
 BEGIN
+    UPDATE dbo.categorie_emploi c SET categ_valeur_pontg = p.total_pointage
+    FROM dbo.v_categ_eval_point p JOIN dbo.sous_dossier s ON s.sous_dossierid = p.sous_dossierid AND s.sdoss_mode_evaluation = 1
+    WHERE p.categ_empl_id = c.categ_empl_id AND p.sous_dossierid = p_sdosr;
+
     SELECT m, (sy - m * sx) / n INTO v_m, v_b
     FROM (SELECT CASE WHEN count(*) >= 2 AND sum(x * x) - sum(x) ^ 2 / count(*) > 0
                       THEN (sum(x * y) - sum(x) * sum(y) / count(*)) / (sum(x * x) - sum(x) ^ 2 / count(*)) END AS m,
