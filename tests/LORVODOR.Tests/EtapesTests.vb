@@ -166,7 +166,8 @@ Public Class EtapesTests
         Assert.Equal(54 + 26 + 36 * 7 + 30, points.Total_pointage)
     End Sub
 
-    ''' <summary>J31: a benefit group and its paid hours not worked (holidays, breaks) as hours a year.</summary>
+    ''' <summary>J31: a benefit group, its normal hours entered in the tool's inputs, and its paid hours not worked (holidays,
+    ''' breaks) as hours a year.</summary>
     <Fact>
     Public Sub OutilDeCalcul_HeuresChomeesPayeesDuGroupe()
         Dim groupe = New Groupe_avantageDataSet.Groupe_avantageDataTable().NewGroupe_avantageRow()
@@ -176,9 +177,11 @@ Public Class EtapesTests
         Assert.Equal(1, groupe.num_group_avantage)
         Dim g As Integer = groupe.Groupe_avantage_id
 
-        Dim periode = New Periode_hrs_norm_renumDataSet.periode_hrs_norm_renumDataTable().Newperiode_hrs_norm_renumRow()
-        periode.Groupe_avantage_id = g : periode.Hrs_norm_desc = "Année" : periode.nombr_hrs_jour = 7.5D : periode.nombr_jrs_semaine = 5D : periode.nombr_sem_an = 52D
-        Call New Periode_hrs_norm_renum(_id, g, _sd).Insert(periode)
+        Dim outil As New OutilDeCalculViewModel(New MainWindowDataContext("3.1.2.0") With {.DossiersID = _id})
+        outil.TabAffiche = OutilDeCalculViewModel.Tabs.TabHeuresNormales
+        outil.GroupAvantageSelectionne = groupe
+        outil.HrsNormDesc = "Année" : outil.NombrHrsJour = 7.5D : outil.NombrJrsSemaine = 5D : outil.NombrSemAn = 52D
+        Assert.True(outil.Sauvegarder())
         Dim conge = New CongeDataSet.CongeDataTable().NewCongeRow()
         conge.Groupe_avantage_id = g
         For i As Integer = 1 To 15 : conge("ferie_vac" & i.ToString("00")) = i <= 8 : Next
