@@ -68,8 +68,9 @@ Public Class EcartEtalementViewModel
 #End Region
     Public Property ActionMiseAJourCategorie As Boolean
     ''' <summary>
-    ''' These are bit flags tested with And in the Est... properties. ModeExercice 7 holds bits 2
-    ''' and 4, so the grid is visible and the date editable. ModePremierEvenementMaintien 5 holds 4
+    ''' These are bit flags tested with And in the Est... properties. ModeExercice 39 holds bits 2,
+    ''' 4 and 32, so the grid is visible and the date and the selected category (payments of the
+    ''' exercise gap) editable. ModePremierEvenementMaintien 5 holds 4
     ''' but not 2, so the date is editable and the grid hidden. ModeDateNull 4 alone makes only the
     ''' date editable.
     ''' </summary>
@@ -78,7 +79,7 @@ Public Class EcartEtalementViewModel
         GrilleVisible = 2
         ModeDateNull = 4
 
-        ModeExercice = 7
+        ModeExercice = 39
         ModePremierEvenementMaintien = 5
 
 
@@ -191,7 +192,7 @@ Public Class EcartEtalementViewModel
 
 
             ' An existing fiscal-year value, or any event but the first of the maintenance, shows
-            ' the grid and the date (7). Only the first event without one hides the grid (5).
+            ' the grid, the date and the category (39). Only the first event without one hides the grid (5).
             If (ExtrantEcarts.EstExercicePresent = True) Then
 
                 EtatEcartEtalement = EtatEcartEtalementEnum.ModeExercice

@@ -155,7 +155,8 @@ Public Class CalculsTests
 
     ''' <summary>J36/J38: an event of 2022-01-15 under a maintenance whose exercise paid from 2020-06-01; the exercise gap
     ''' of 1.00 $/h in 3 payments is 0.33, 0.33, 0.34 due 2020-06-01, 2021-06-01, 2022-06-01: only the last one is
-    ''' still to pay at the event. A category of the maintenance is associated again to the event (V2_DupliqueCategorie).</summary>
+    ''' still to pay at the event; the page refuses 0 payments for it (OUV-090200). A category of the maintenance is associated
+    ''' again to the event (V2_DupliqueCategorie).</summary>
     <Fact>
     Public Sub Evenement_EcartEtalementEtCategorieAssociee()
         Dim m As Integer = _d.SousDossier("M1A", {1, 20, "F", 300}, {2, 25, "M", 300})
@@ -171,6 +172,14 @@ Public Class CalculsTests
         Assert.Equal({0.33D, 0.33D, 0.34D, 0D, 0D}, {commis.Versement1, commis.Versement2, commis.Versement3, commis.Versement4, commis.Versement5})
         Assert.Equal(New Date(2020, 6, 1), commis.DatePremierVersement.Value)
         Assert.Equal(0.34D, categories.GetData(New Categorie_EmploiCritere With {.Sous_dossierID = v}).Single(Function(c) c.categ_num = 1).categ_ecart_calc_exercice)
+
+        Dim page As New LORVODOR.ViewModel.EcartEtalementViewModel(New LORVODOR.ViewModel.DataContext.MainWindowDataContext("3.1.2.0") With {.DossiersID = _id, .EvenementEnCours = evenements.Single()}, True)
+        page.EcartSelectionne = page.ListeEcarts.First()
+        Assert.True(page.EstCategorieEditable)
+        page.EcartNbVersement = 0
+        page.ActionMiseAJourCategorie = True
+        Assert.False(page.Sauvegarder())
+        Assert.Contains(page.GetDomaineValeurMessage("OUV-090200"), page.Error)
 
         _d.Sql("DELETE FROM dbo.categorie_emploi WHERE sous_dossierid = @p0 AND categ_num = 2", v)
         Dim ligne = New Categorie_EmploiDataSet.Categorie_EmploiDataTable().NewCategorie_EmploiRow()
