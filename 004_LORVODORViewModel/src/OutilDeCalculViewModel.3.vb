@@ -79,6 +79,14 @@ Partial Public Class OutilDeCalculViewModel
 
     Public Property AutreConge As Autre_congeDataSet.Autre_congeDataTable
         Get
+            ' Loaded like Maladie: the group's Autre_conge rows, but the Maladie one.
+            If _autreConge Is Nothing AndAlso GroupAvantageSelectionne IsNot Nothing Then
+                Dim srv As New Autre_conge(MainContext.DossiersID, GroupAvantageSelectionne.Groupe_avantage_id, MainContext.SousDossierID)
+                _autreConge = srv.GetData(New Autre_congeCritere() With {.Groupe_avantage_id = GroupAvantageSelectionne.Groupe_avantage_id})
+                For Each maladieDr In _autreConge.Where(Function(a) a.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.Maladie).ToList()
+                    _autreConge.Rows.Remove(maladieDr)
+                Next
+            End If
             Return _autreConge
         End Get
         Set(ByVal value As Autre_congeDataSet.Autre_congeDataTable)
@@ -189,8 +197,7 @@ Partial Public Class OutilDeCalculViewModel
     End Sub
 
     Public Sub AjouterAutreConge()
-        ' _autreConge is read directly, and the AutreConge getter loads nothing, so the table has
-        ' to be assigned before this call.
+        ' _autreConge is read directly, so the table must already be loaded by a read of AutreConge (the grid's).
         Dim dr As Autre_congeDataSet.Autre_congeRow = _autreConge.NewAutre_congeRow()
         Dim position As Integer = _autreConge.Count + 1
         dr.Groupe_avantage_id = GroupAvantageSelectionne.Groupe_avantage_id

@@ -221,7 +221,7 @@ Public Class EtapesTests
     End Sub
 
     ''' <summary>J31: a benefit group, its normal hours entered in the tool's inputs, and its paid hours not worked (holidays,
-    ''' breaks) as hours a year.</summary>
+    ''' breaks, other leave entered in its grid) as hours a year.</summary>
     <Fact>
     Public Sub OutilDeCalcul_HeuresChomeesPayeesDuGroupe()
         Dim groupe = New Groupe_avantageDataSet.Groupe_avantageDataTable().NewGroupe_avantageRow()
@@ -243,12 +243,20 @@ Public Class EtapesTests
         Dim pause = New PauseDataSet.PauseDataTable().NewPauseRow()
         pause.Groupe_avantage_id = g : pause.pause_debut_quart = 15 : pause.pause_repas = 0 : pause.pause_fin_quart = 15
         Call New Pause(_id, g, _sd).Insert(pause)
+        ' Other leave, as its group box does: "Autres" chosen, a line added to the grid and filled.
+        outil.TabAffiche = OutilDeCalculViewModel.Tabs.TabHeuresChomeesEtPayees
+        outil.SousTypeAvantageCPSelectionne = outil.SousTypesAvantagesHeuresChomeesEtPayees.Single(Function(st) st.Sous_type_avntg_id < 0)
+        Assert.Empty(outil.AutreConge)
+        outil.AjouterAutreConge()
+        outil.AutreConge(0).Autre_conge_desc = "Déménagement" : outil.AutreConge(0).Autre_conge_nbr_jrs = 2D
+        Assert.True(outil.Sauvegarder())
 
         Assert.Equal(1950D, New V_periode_hrs_norm_renum(_id).GetData(New V_periode_hrs_norm_renumCritere With {.Groupe_avantage_id = g}).Single().Nombr_hrs_an)
         Dim heures = New V_Hre_chome_paye(_id).GetData(New V_Hre_chome_payeCritere With {.Groupe_avantage_id = g})
         Assert.Equal(60D, heures.Single(Function(h) h.Sous_type_avntg_id = 3).Nb_hres)
         Assert.Equal("Pauses", heures.Single(Function(h) h.Sous_type_avntg_id = 5).Grp_avntg_ss_t_avntg_Desc)
-        Assert.Equal(2, New V_Sommaire_Remun_AVP(_id).GetData(New V_Sommaire_Remun_AVPCritere With {.Groupe_avantage_id = g}).Count)
+        Assert.Equal(15D, heures.Single(Function(h) h.Sous_type_avntg_id = 6).Nb_hres)
+        Assert.Equal(3, New V_Sommaire_Remun_AVP(_id).GetData(New V_Sommaire_Remun_AVPCritere With {.Groupe_avantage_id = g}).Count)
     End Sub
 
     ''' <summary>J31, insurance tab: a life insurance added and saved as the tab does, read back in its detail and master grids.</summary>

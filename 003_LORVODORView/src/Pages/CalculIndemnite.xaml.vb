@@ -145,6 +145,8 @@ Partial Public Class CalculIndemnite
                     TabSelectionneMap = ViewModel.CalculIndemniteViewModel.Tabs.TabTitulaire
                 Case "TabPreference"
                     TabSelectionneMap = ViewModel.CalculIndemniteViewModel.Tabs.TabPreference
+                Case "TabCalcul"
+                    TabSelectionneMap = ViewModel.CalculIndemniteViewModel.Tabs.TabCalcul
             End Select
 
             ' SelectionChanged also bubbles up from the ComboBox and DataGrids inside the tabs.

@@ -141,15 +141,14 @@ SELECT groupe_avantage_id, hrs_norm_id, hrs_norm_desc, nombr_hrs_jour, nombr_jrs
 FROM dbo.periode_hrs_norm_renum;
 
 -- Paid hours not worked of a group (vacations, holidays, sick and other leaves, breaks): hours a year and their share
--- of the normal hours as text, from calc_remun_glob's rows; an "other" leave carries its Autre_conge id.
+-- of the normal hours as text, from calc_remun_glob's rows; an "other" leave's row has Autre_conge_id -1 (the calculation
+-- tool's line "Autres"), the others 0.
 CREATE OR REPLACE VIEW dbo.v_hre_chome_paye AS
 SELECT g.groupe_avantage_id, g.sous_type_avntg_id,
        coalesce(nullif(g.grp_avntg_ss_t_avntg_desc, ''), st.sous_type_avntg_desc) AS grp_avntg_ss_t_avntg_desc,
        g.grp_avntg_ss_t_avntg_valeur_afich AS nb_hres,
        (to_char(g.grp_avntg_ss_t_avntg_valeur, 'FM999990D00') || ' %')::varchar(32) AS valeur,
-       (SELECT min(a.autre_conge_id) FROM dbo.autre_conge a
-        WHERE a.groupe_avantage_id = g.groupe_avantage_id AND a.sous_type_avntg_id = g.sous_type_avntg_id
-          AND dbo.est_sous_type_autre(g.sous_type_avntg_id) = 1) AS autre_conge_id
+       (CASE WHEN dbo.est_sous_type_autre(g.sous_type_avntg_id) = 1 THEN -1 ELSE 0 END) AS autre_conge_id
 FROM dbo.grp_avntg_ss_t_avntg g JOIN dbo.sous_type_avantage st ON st.sous_type_avntg_id = g.sous_type_avntg_id
 WHERE st.type_avantage_id = 2;
 
