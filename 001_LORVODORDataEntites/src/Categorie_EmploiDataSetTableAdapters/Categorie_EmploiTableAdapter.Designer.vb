@@ -202,8 +202,8 @@ Namespace Categorie_EmploiDataSetTableAdapters
                 "([categ_ecart_autorise] = @Original_categ_ecart_autorise)) AND ((@IsNull_categ_j"& _ 
                 "ust_ecart_autorise = 1 AND [categ_just_ecart_autorise] IS NULL) OR ([categ_just_"& _ 
                 "ecart_autorise] = @Original_categ_just_ecart_autorise)) AND ((@IsNull_categ_ecar"& _ 
-                "t_calc_event = 1 AND [categ_ecart_calc_exercice] IS NULL) OR ([categ_ecart_calc_"& _ 
-                "event] = @Original_categ_ecart_calc_exercice)) AND ((@IsNull_categ_nbr_versement"& _ 
+                "t_calc_exercice = 1 AND [categ_ecart_calc_exercice] IS NULL) OR ([categ_ecart_calc_"& _ 
+                "exercice] = @Original_categ_ecart_calc_exercice)) AND ((@IsNull_categ_nbr_versement"& _ 
                 "_exercice = 1 AND [categ_nbr_versement_exercice] IS NULL) OR ([categ_nbr_verseme"& _ 
                 "nt_exercice] = @Original_categ_nbr_versement_exercice)) AND ((@IsNull_categ_taux"& _ 
                 "_compar_exercice = 1 AND [categ_ecart_saisi_exercice] IS NULL) OR ([categ_ecart_"& _ 
@@ -275,7 +275,7 @@ Namespace Categorie_EmploiDataSetTableAdapters
                 "], [categ_pourcen_effectif], [categ_decis_predomin], [categ_just_decis_predomin]"& _ 
                 ", [categ_valeur_pontg], [groupe_avantage_id], [categ_remun_flexible], [categ_ava"& _ 
                 "ntage_pecun], [categ_ecart_autorise], [categ_just_ecart_autorise], [categ_ecart_"& _ 
-                "calc_event], [categ_nbr_versement_exercice], [categ_ecart_saisi_exercice]) VALUE"& _ 
+                "calc_exercice], [categ_nbr_versement_exercice], [categ_ecart_saisi_exercice]) VALUE"& _ 
                 "S (@Sous_dossierID, @categ_num, @categ_nom, @categ_taux_horaire, @categ_ecart_ca"& _ 
                 "lc_dollar, @categ_ecart_calc_pourcen, @categ_nbr_versement, @categ_choix_mod_ind"& _ 
                 ", @categ_resp_semb, @categ_taux_unique, @categ_meme_echelle, @categ_progression,"& _ 
@@ -283,7 +283,7 @@ Namespace Categorie_EmploiDataSetTableAdapters
                 "@categ_stereotype, @categ_historique, @categ_pourcen_effectif, @categ_decis_pred"& _ 
                 "omin, @categ_just_decis_predomin, @categ_valeur_pontg, @groupe_avantage_id, @cat"& _ 
                 "eg_remun_flexible, @categ_avantage_pecun, @categ_ecart_autorise, @categ_just_eca"& _ 
-                "rt_autorise, @categ_ecart_calc_event, @categ_nbr_versement_exercice, @categ_ecar"& _ 
+                "rt_autorise, @categ_ecart_calc_exercice, @categ_nbr_versement_exercice, @categ_ecar"& _ 
                 "t_saisi_exercice);"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"SELECT categ_empl_ID, Sous_dossierID, categ_num"& _ 
                 ", categ_nom, categ_taux_horaire, categ_ecart_calc_dollar, categ_ecart_calc_pourc"& _ 
                 "en, categ_nbr_versement, categ_choix_mod_ind, categ_resp_semb, categ_taux_unique"& _ 
@@ -291,7 +291,7 @@ Namespace Categorie_EmploiDataSetTableAdapters
                 ", categ_nbr_femme, categ_nbr_homme, categ_stereotype, categ_historique, categ_pou"& _ 
                 "rcen_effectif, categ_decis_predomin, categ_just_decis_predomin, categ_valeur_pon"& _ 
                 "tg, groupe_avantage_id, categ_remun_flexible, categ_avantage_pecun, categ_ecart_"& _ 
-                "autorise, categ_just_ecart_autorise, categ_ecart_calc_event, categ_nbr_versement"& _ 
+                "autorise, categ_just_ecart_autorise, categ_ecart_calc_exercice, categ_nbr_versement"& _ 
                 "_exercice, categ_ecart_saisi_exercice FROM Categorie_Emploi WHERE (categ_empl_ID"& _ 
                 " = SCOPE_IDENTITY())"
             Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
@@ -343,8 +343,8 @@ Namespace Categorie_EmploiDataSetTableAdapters
                 "ble] = @categ_remun_flexible, [categ_avantage_pecun] = @categ_avantage_pecun, [ca"& _ 
                 "teg_ecart_autorise] = @categ_ecart_autorise, [categ_just_ecart_autorise] = @categ"& _ 
                 "_just_ecart_autorise, [categ_ecart_calc_exercice] = @categ_ecart_calc_exercice, ["& _ 
-                "categ_nbr_event] = @categ_nbr_versement_exercice, [categ_ecart_saisi_exercice] ="& _ 
-                " @categ_taux_compar_event WHERE (([categ_empl_ID] = @Original_categ_empl_ID) AND "& _ 
+                "categ_nbr_versement_exercice] = @categ_nbr_versement_exercice, [categ_ecart_saisi_exercice] ="& _ 
+                " @categ_ecart_saisi_exercice WHERE (([categ_empl_ID] = @Original_categ_empl_ID) AND "& _ 
                 "([Sous_dossierID] = @Original_Sous_dossierID) AND ((@IsNull_categ_num = 1 AND [c"& _ 
                 "ateg_num] IS NULL) OR ([categ_num] = @Original_categ_num)) AND ([categ_nom] = @O"& _ 
                 "riginal_categ_nom) AND ([categ_taux_horaire] = @Original_categ_taux_horaire) AND"& _ 
@@ -385,12 +385,12 @@ Namespace Categorie_EmploiDataSetTableAdapters
                 "_ecart_autorise] = @Original_categ_ecart_autorise)) AND ((@IsNull_categ_just_"& _ 
                 "ecart_autorise = 1 AND [categ_just_ecart_autorise] IS NULL) OR ([categ_just_ecar"& _ 
                 "t_autorise] = @Original_categ_just_ecart_autorise)) AND ((@IsNull_categ_ecart_ca"& _ 
-                "lc_exercice = 1 AND [categ_ecart_calc_event] IS NULL) OR ([categ_ecart_calc_exer"& _ 
-                "cice] = @Original_categ_ecart_calc_event)) AND ((@IsNull_categ_nbr_versement_exe"& _ 
+                "lc_exercice = 1 AND [categ_ecart_calc_exercice] IS NULL) OR ([categ_ecart_calc_exer"& _ 
+                "cice] = @Original_categ_ecart_calc_exercice)) AND ((@IsNull_categ_nbr_versement_exe"& _ 
                 "rcice = 1 AND [categ_nbr_versement_exercice] IS NULL) OR ([categ_nbr_versement_e"& _ 
                 "xercice] = @Original_categ_nbr_versement_exercice)) AND ((@IsNull_categ_taux_com"& _ 
-                "par_event = 1 AND [categ_ecart_saisi_exercice] IS NULL) OR ([categ_taux_compar_e"& _ 
-                "vent] = @Original_categ_taux_compar_exercice)));"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"SELECT categ_empl_ID, Sous"& _ 
+                "par_exercice = 1 AND [categ_ecart_saisi_exercice] IS NULL) OR ([categ_ecart_saisi"& _ 
+                "_exercice] = @Original_categ_taux_compar_exercice)));"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"SELECT categ_empl_ID, Sous"& _ 
                 "_dossierID, categ_num, categ_nom, categ_taux_horaire, categ_ecart_calc_dollar, c"& _ 
                 "ateg_ecart_calc_pourcen, categ_nbr_versement, categ_choix_mod_ind, categ_resp_se"& _ 
                 "mb, categ_taux_unique, categ_meme_echelle, categ_progression, categ_flex_av_semb"& _ 
@@ -398,7 +398,7 @@ Namespace Categorie_EmploiDataSetTableAdapters
                 "_historique, categ_pourcen_effectif, categ_decis_predomin, categ_just_decis_pred"& _ 
                 "omin, categ_valeur_pontg, groupe_avantage_id, categ_remun_flexible, categ_avantag"& _ 
                 "e_pecun, categ_ecart_autorise, categ_just_ecart_autorise, categ_ecart_calc_exerc"& _ 
-                "ice, categ_nbr_event, categ_ecart_saisi_exercice FROM Categorie_Emp"& _ 
+                "ice, categ_nbr_versement_exercice, categ_ecart_saisi_exercice FROM Categorie_Emp"& _ 
                 "loi WHERE (categ_empl_ID = @categ_empl_ID)"
             Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
             Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Sous_dossierID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Sous_dossierID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
