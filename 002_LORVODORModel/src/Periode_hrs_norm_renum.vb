@@ -38,7 +38,7 @@ Public Class Periode_hrs_norm_renum
 
     End Sub
 
-    Public Overloads Sub Delete(ByVal elementKey As Integer)
+    Public Overrides Sub Delete(ByVal elementKey As Integer)
         MyBase.Delete(elementKey)
         CalculerRemunGlobale()
 
