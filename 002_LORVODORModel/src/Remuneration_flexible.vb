@@ -40,7 +40,7 @@ Public Class Remuneration_flexible
 
     End Sub
 
-    Public Overloads Sub Delete(ByVal elementKey As Integer)
+    Public Overrides Sub Delete(ByVal elementKey As Integer)
         MyBase.Delete(elementKey)
         CalculerRemunGlobale()
 
