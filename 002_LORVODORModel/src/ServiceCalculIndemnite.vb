@@ -200,6 +200,7 @@ Public Class ServiceCalculIndemnite : Inherits Base.ServiceBase2(Of LORVODOR.BD.
 
         '1. Récupérer les préférences de calcul
         Dim calculIndemniteExistant = Me.ObtenirCalculIndemnite(New IntrantObtenirCalculIndemnite With {.IdIndemnite = pIntrant.IdIndemnite, .IdSousDossier = pIntrant.IdSousDossier, .DatePremierVersement = pIntrant.DatePremierVersement}).ListeCalculIndemnite.FirstOrDefault
+        If calculIndemniteExistant Is Nothing OrElse calculIndemniteExistant.ResultatCalculeIndemnite Is Nothing Then Return extrant
         resultatCalcul = calculIndemniteExistant.ResultatCalculeIndemnite
         resultatCalcul.Titulaire = New Titulaire With {.NomCategorieEmploi = calculIndemniteExistant.NomCategorieEmploi, .NomTitulaire = calculIndemniteExistant.NomTitulaire, .NumeroCategorieEmploi = calculIndemniteExistant.NumeroCategorieEmploi}
         ' Without saved preferences, nothing is calculated and the default result is returned.
