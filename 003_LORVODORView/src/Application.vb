@@ -89,7 +89,7 @@ Class Application
             ' Reached when MainWindow is not yet a MainWindow, for example during the startup
             ' dialogs, or when showing the error fails. The error then goes to a file in the temp
             ' folder.
-            Dim filename As String = String.Format("Erreur_{0}.txt", DateTime.Now.ToString("yyyy-MM-dd_hhmmss"))
+            Dim filename As String = String.Format("Erreur_{0}.txt", DateTime.Now.ToString("yyyy-MM-dd_HHmmss"))
             Using writer As New StreamWriter(Path.Combine(RepertoiresLORVODOR.Tempo, filename))
                 writer.Write(e.Exception.ToString())
                 writer.WriteLine("")
