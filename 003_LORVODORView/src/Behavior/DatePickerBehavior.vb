@@ -23,10 +23,10 @@ Public Class DatePickerBehavior
 
     Private Shared Sub TextChangedCallback(ByVal d As DependencyObject, ByVal e As DependencyPropertyChangedEventArgs)
 
-        If TypeOf e.OldValue Is DatePicker Then
-            RemoveHandler TryCast(e.OldValue, DatePicker).PreviewTextInput, AddressOf DatePicker_PreviewTextInput
-            RemoveHandler TryCast(e.OldValue, DatePicker).PreviewLostKeyboardFocus, AddressOf DatePicker_PreviewLostKeyboardFocus
-            RemoveHandler TryCast(e.OldValue, DatePicker).SelectedDateChanged, AddressOf DatePicker_SelectedDateChanged
+        If TypeOf d Is DatePicker Then
+            RemoveHandler TryCast(d, DatePicker).PreviewTextInput, AddressOf DatePicker_PreviewTextInput
+            RemoveHandler TryCast(d, DatePicker).PreviewLostKeyboardFocus, AddressOf DatePicker_PreviewLostKeyboardFocus
+            RemoveHandler TryCast(d, DatePicker).SelectedDateChanged, AddressOf DatePicker_SelectedDateChanged
         End If
 
         Dim picker As DatePicker = TryCast(d, DatePicker)
