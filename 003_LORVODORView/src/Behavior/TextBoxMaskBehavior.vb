@@ -123,10 +123,12 @@ Public Class TextBoxMaskBehavior
 
     Private Shared Sub MaskChangedCallback(ByVal d As DependencyObject, ByVal e As DependencyPropertyChangedEventArgs)
 
-        If TypeOf e.OldValue Is TextBox Then
-            RemoveHandler TryCast(e.OldValue, TextBox).PreviewTextInput, AddressOf TextBox_PreviewTextInput
-            RemoveHandler TryCast(e.OldValue, TextBox).TextChanged, AddressOf TextBox_TextChanged
-            DataObject.RemovePastingHandler(TryCast(e.OldValue, TextBox), AddressOf TextBoxPastingEventHandler)
+        If TypeOf d Is TextBox Then
+            RemoveHandler TryCast(d, TextBox).PreviewTextInput, AddressOf TextBox_PreviewTextInput
+            RemoveHandler TryCast(d, TextBox).TextChanged, AddressOf TextBox_TextChanged
+            RemoveHandler TryCast(d, TextBox).LostFocus, AddressOf TextBox_LostFocus
+            RemoveHandler TryCast(d, TextBox).GotFocus, AddressOf TextBox_GotFocus
+            DataObject.RemovePastingHandler(TryCast(d, TextBox), AddressOf TextBoxPastingEventHandler)
         End If
 
         Dim tb As TextBox = TryCast(d, TextBox)
@@ -225,6 +227,8 @@ Public Class TextBoxMaskBehavior
 
             For Each c As Char In input
                 Select Case True
+                    Case c = "-"c
+                        textToInput.Add(c)
                     Case Char.IsPunctuation(c)
                         ' A decimal separator is inserted only while the existing text contains
                         ' neither "." nor ",". It is always the culture's separator.
