@@ -109,6 +109,8 @@ Partial Public Class CalculIndemnite
         DataContext = CalculIndemniteVM
 
         ' Associe le gestionnaire d'événement pour afficher des messages à l'utilisateur
+        RemoveHandler CalculIndemniteVM.AfficherMessageRequete, AddressOf GestionEvenement_AfficherMessageRequete
+        RemoveHandler CalculIndemniteVM.ChangerTabCalculIndemnite, AddressOf CalculIndemnite_ChangerTab
         AddHandler CalculIndemniteVM.AfficherMessageRequete, AddressOf GestionEvenement_AfficherMessageRequete
         AddHandler CalculIndemniteVM.ChangerTabCalculIndemnite, AddressOf CalculIndemnite_ChangerTab
 
