@@ -21,7 +21,7 @@ Public Class ConjonctionBooleanConverter
 
             ' Values whose text is not "True" or "False" are skipped, so {True, "x", False} gives
             ' False.
-            If Boolean.TryParse(value.ToString, bValue) Then
+            If value IsNot Nothing AndAlso Boolean.TryParse(value.ToString, bValue) Then
 
                 If allTrue.HasValue Then
 
