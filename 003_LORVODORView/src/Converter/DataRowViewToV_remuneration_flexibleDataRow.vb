@@ -13,10 +13,14 @@ Public Class DataRowViewToV_remuneration_flexibleDataRow
         Dim retour As DataRowView = Nothing
         If TypeOf value Is LORVODOR.Data.Entites.V_remuneration_flexibleDataSet.V_remuneration_flexibleRow Then
             Dim row As LORVODOR.Data.Entites.V_remuneration_flexibleDataSet.V_remuneration_flexibleRow = CType(value, LORVODOR.Data.Entites.V_remuneration_flexibleDataSet.V_remuneration_flexibleRow)
-            ' The row's position in Table.Rows is reused in DefaultView. That matches only while
-            ' the default view keeps the table's order, with no sort, no filter and no hidden
-            ' deleted rows.
-            retour = row.Table.DefaultView.Item(row.Table.Rows.IndexOf(row))
+            ' The entry of DefaultView whose Row is this row is returned, whatever the view's
+            ' sort or filter. A row absent from the view gives Nothing.
+            For Each vue As DataRowView In row.Table.DefaultView
+                If vue.Row Is row Then
+                    retour = vue
+                    Exit For
+                End If
+            Next
         End If
         Return retour
     End Function
