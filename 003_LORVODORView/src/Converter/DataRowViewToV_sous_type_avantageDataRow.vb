@@ -13,9 +13,14 @@ Public Class DataRowViewToV_sous_type_avantageDataRow
         Dim retour As DataRowView = Nothing
         If TypeOf value Is LORVODOR.Data.Entites.V_sous_type_avantageDataSet.V_sous_type_avantageRow Then
             Dim row As LORVODOR.Data.Entites.V_sous_type_avantageDataSet.V_sous_type_avantageRow = CType(value, LORVODOR.Data.Entites.V_sous_type_avantageDataSet.V_sous_type_avantageRow)
-            ' The index in Table.Rows serves as the DefaultView index. The two agree only while
-            ' the default view is unsorted, unfiltered and hides no deleted rows.
-            retour = row.Table.DefaultView.Item(row.Table.Rows.IndexOf(row))
+            ' The DefaultView is searched for the view whose Row is this row, whatever its sort,
+            ' filter or row state.
+            For Each drv As DataRowView In row.Table.DefaultView
+                If drv.Row Is row Then
+                    retour = drv
+                    Exit For
+                End If
+            Next
         End If
         Return retour
     End Function
