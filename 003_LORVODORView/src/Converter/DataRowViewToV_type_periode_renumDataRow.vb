@@ -13,9 +13,14 @@ Public Class DataRowViewToV_type_periode_renumDataRow
         Dim retour As DataRowView = Nothing
         If TypeOf value Is LORVODOR.Data.Entites.V_type_periode_renumDataSet.V_type_periode_renumRow Then
             Dim row As LORVODOR.Data.Entites.V_type_periode_renumDataSet.V_type_periode_renumRow = CType(value, LORVODOR.Data.Entites.V_type_periode_renumDataSet.V_type_periode_renumRow)
-            ' The row's position in Table.Rows is used as its DefaultView position. That holds
-            ' only while the default view has no sort or filter and hides no deleted rows.
-            retour = row.Table.DefaultView.Item(row.Table.Rows.IndexOf(row))
+            ' The DataRowView wrapping the row is looked up in the table's DefaultView, so sort,
+            ' filter and deleted rows do not shift the match. A row absent from the view gives Nothing.
+            For Each drv As DataRowView In row.Table.DefaultView
+                If drv.Row Is row Then
+                    retour = drv
+                    Exit For
+                End If
+            Next
         End If
         Return retour
     End Function
