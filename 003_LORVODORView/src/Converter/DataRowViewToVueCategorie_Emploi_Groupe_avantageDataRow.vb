@@ -13,10 +13,14 @@ Public Class DataRowViewToVueCategorie_Emploi_Groupe_avantageDataRow
         Dim retour As DataRowView = Nothing
         If TypeOf value Is LORVODOR.Data.Entites.VueCategorie_Emploi_Groupe_avantageDataSet.vueCategorie_Emploi_Groupe_avantageRow Then
             Dim row As LORVODOR.Data.Entites.VueCategorie_Emploi_Groupe_avantageDataSet.vueCategorie_Emploi_Groupe_avantageRow = CType(value, LORVODOR.Data.Entites.VueCategorie_Emploi_Groupe_avantageDataSet.vueCategorie_Emploi_Groupe_avantageRow)
-            ' The index in Table.Rows is reused as the index in DefaultView. The result is the
-            ' matching row only while the default view is unsorted, unfiltered and hides no
-            ' deleted rows.
-            retour = row.Table.DefaultView.Item(row.Table.Rows.IndexOf(row))
+            ' The DataRowView whose Row is this row is searched in DefaultView. A row that the
+            ' default view does not show gives Nothing.
+            For Each drv As DataRowView In row.Table.DefaultView
+                If drv.Row Is row Then
+                    retour = drv
+                    Exit For
+                End If
+            Next
         End If
         Return retour
     End Function
