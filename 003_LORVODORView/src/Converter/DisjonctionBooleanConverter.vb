@@ -18,7 +18,7 @@ Public Class DisjonctionBooleanConverter
             bValue = False
             ' Unlike the conjunction, values that cannot be parsed are not skipped. They count as
             ' False, so {"x"} gives False, not Nothing.
-            Dim tryparse = Boolean.TryParse(value.ToString(), bValue)
+            Dim tryparse = Boolean.TryParse(If(value Is Nothing, String.Empty, value.ToString()), bValue)
 
             If anyTrue.HasValue Then
 
