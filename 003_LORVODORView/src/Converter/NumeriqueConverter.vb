@@ -81,9 +81,9 @@ Public Class NumeriqueConverter
                 Case "Decimal"
                     Try
                         Dim aDecValue As Decimal = 0
-                        ' Parsed with the current culture. Unparsable text such as "12a" leaves 0,
-                        ' and 0 is written.
-                        Decimal.TryParse(aStrValue, aDecValue)
+                        ' Parsed with the current culture. Unparsable text such as "12a" throws,
+                        ' and the original value is returned.
+                        aDecValue = Decimal.Parse(aStrValue)
                         aResultat = aDecValue
                     Catch ex As Exception
                         aResultat = value
@@ -91,8 +91,8 @@ Public Class NumeriqueConverter
                 Case "Integer"
                     Try
                         Dim aIntValue As Integer = 0
-                        ' Decimal text such as "2.5" fails the Integer parse and gives 0.
-                        Integer.TryParse(aStrValue, aIntValue)
+                        ' Decimal text such as "2.5" fails the Integer parse and returns the original value.
+                        aIntValue = Integer.Parse(aStrValue)
                         aResultat = aIntValue
                     Catch ex As Exception
                         aResultat = value
