@@ -16,7 +16,7 @@ Public Class ReverseBooleanConverter
         ' negation.
         Dim val As Boolean = CBool(value)
 
-        Return Not value
+        Return Not val
 
     End Function
 
