@@ -31,18 +31,11 @@ Public Class ReverseVisibleConverter
     End Function
 
     Public Function ConvertBack(ByVal value As Object, ByVal targetType As System.Type, ByVal parameter As Object, ByVal culture As System.Globalization.CultureInfo) As Object Implements System.Windows.Data.IValueConverter.ConvertBack
-        'Valeur par défaut
-        Dim aVisibility As Visibility = Visibility.Hidden
-
-        If Not parameter Is Nothing AndAlso TryCast(parameter, String) = "Collapsed" Then
-            aVisibility = Visibility.Collapsed
+        If TypeOf value Is Visibility Then
+            Return CType(value, Visibility) <> Visibility.Visible
         End If
 
-        If TypeOf value Is Boolean AndAlso Not CBool(value) Then
-            aVisibility = Visibility.Visible
-        End If
-
-        Return aVisibility
+        Return Binding.DoNothing
     End Function
 
 End Class
