@@ -61,7 +61,7 @@ Partial Public Class Dossier
     Private Sub OuvrirDossier()
         ' GetWindow returns Nothing while the page is not hosted, so nothing happens then. A host
         ' of another window type makes the cast throw.
-        If Not Me.MainWindow Is Nothing Then
+        If Not Me.MainWindow Is Nothing AndAlso Not Me.dtgDossier.SelectedItem Is Nothing Then
             ' This needs a selected row, and the grid's items must be DataRowView objects wrapping
             ' DossiersDataSet.DossiersRow.
             Dim DossiersID As Integer = DirectCast(DirectCast(Me.dtgDossier.SelectedItem, DataRowView).Row, DossiersDataSet.DossiersRow).DossiersID
