@@ -80,7 +80,7 @@ Public Class GestionEvenement
     Private Sub Row_DoubleClick(sender As Object, e As System.Windows.Input.MouseButtonEventArgs)
         ' Moves to the next step only if pending changes are accepted and the view model is in
         ' event mode.
-        If Me.ValiderPageHote(False) AndAlso GestionEvenementsVM.EstModeEvenement Then
+        If Me.ValiderPageHote(True) AndAlso GestionEvenementsVM.EstModeEvenement Then
             MainWindow.MainWindowDataContext.PasserAEtapeSuivante()
         End If
 
