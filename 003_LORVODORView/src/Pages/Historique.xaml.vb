@@ -179,6 +179,7 @@ Partial Public Class Historique
 
     Private Sub Historique_Unloaded(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs) Handles Me.Unloaded
         _historiqueVM.Dispose()
+        _historiqueVM = Nothing
     End Sub
 
     Private Sub dtgSousDossier_SelectionChanged(ByVal sender As Object, ByVal e As System.Windows.Controls.SelectionChangedEventArgs) Handles dtgSousDossier.SelectionChanged
