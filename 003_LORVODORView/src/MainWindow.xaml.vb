@@ -215,7 +215,8 @@ Public Class MainWindow
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function GetEtapeIDFromEtapeItem(ByVal itemName As String) As String
-        Return itemName.TrimStart(String.Format(ETAPE_ITEM_NAME_FORMAT, "").ToCharArray())
+        Dim prefixe As String = String.Format(ETAPE_ITEM_NAME_FORMAT, "")
+        Return If(itemName.StartsWith(prefixe), itemName.Substring(prefixe.Length), itemName)
     End Function
 
     Private Sub SelectionnneMenuEtapeCourante()
@@ -668,7 +669,7 @@ Public Class MainWindow
                 RemoveHandler CType(f.Content, ILorvodorTabPage).TabChanged, AddressOf PageTabChanged
 
                 'Disposer des Frames contenu dans l'onglet et de toutes les refs
-                For Each frame In CType(Me.frmPrincipal.Content, ILorvodorTabPage).GetTabs()
+                For Each frame In CType(f.Content, ILorvodorTabPage).GetTabs()
                     DisposeFrameContent(frame)
                 Next
             End If
@@ -1000,6 +1001,8 @@ Public Class MainWindow
     Private Sub Dialogue_TraitementComplete(sender As Object, e As Patienter.TraitementCompleteArgs)
         Dim dialogue As Patienter = CType(sender, Patienter)
 
+        If TypeOf e.Instigateur Is MiseAJourBDProgiciel Then MainWindowDataContext.RechargerDomaineValeur()
+
         ' Each result code below is raised only by the routine type it is cast to, for example
         ' ErreuravecIssue comes from ImporterDossier. Another routine returning it would throw
         ' InvalidCastException.
@@ -1039,7 +1042,10 @@ Public Class MainWindow
                     ' command line of the executable registered under App Paths. One hidden
                     ' process is started per report and none is awaited.
                     For Each chemin In CType(e.Instigateur, GenererRapport).RapportGeneres.Values
-                        Dim acrobatPath As String = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\App Paths\AcroRd32.exe").GetValue("").ToString()
+                        Dim acrobatPath As String
+                        Using cleAcrobat As RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\App Paths\AcroRd32.exe")
+                            acrobatPath = cleAcrobat.GetValue("").ToString()
+                        End Using
 
                         Dim varProcess As New Process()
                         varProcess.EnableRaisingEvents = True
@@ -1056,6 +1062,7 @@ Public Class MainWindow
                         varProcess.StartInfo = varStartInfo
 
                         varProcess.Start()
+                        varProcess.Dispose()
                     Next
                 End If
             Case ResultatEnum.SuccesAvecOuvertureDocument
@@ -1372,7 +1379,6 @@ Public Class MainWindow
             ' A database update failure is only traced and never stops start-up.
             If Not miseAJourBD.EstAJour Then
                 ExecuterRoutine(miseAJourBD)
-                MainWindowDataContext.RechargerDomaineValeur()
                 ' Première ouverture d'une nouvelle version : les nouveautés sont présentées.
                 AfficherPopup(New OutilCalcul)
             End If
