@@ -142,7 +142,7 @@ Partial Public Class PonderationDistributionMethodeEvaluation
                     Throw New ArgumentException
             End Select
             ' Returns Nothing until the hosted page has loaded, so callers must handle Nothing.
-            If CType(frm.Content, Page).IsLoaded Then
+            If frm.Content IsNot Nothing AndAlso CType(frm.Content, Page).IsLoaded Then
                 Return CType(frm.Content, ILorvodorPage).Contexte
             Else
                 Return Nothing
