@@ -146,7 +146,7 @@ Partial Public Class Rapport
     End Sub
 
     Public Function CreerContexte(mainContexte As MainWindowDataContext, etape As Etape) As Base.ViewModelBase Implements ILorvodorPage.CreerContexte
-        Return New HistoriqueViewModel(mainContexte, mainContexte.SousDossierID)
+        Return New RapportViewModel(mainContexte)
     End Function
 
     Public ReadOnly Property Contexte As Base.ViewModelBase Implements ILorvodorPage.Contexte
