@@ -83,6 +83,7 @@ Public Class SousDossier
         End Select
 
         SousDossierVM.ActiverEvenementOuvert()
+        RemoveHandler SousDossierVM.AfficherMessageRequete, AddressOf SousDossier_AfficherMessageRequete
         AddHandler SousDossierVM.AfficherMessageRequete, AddressOf SousDossier_AfficherMessageRequete
     End Sub
 
