@@ -77,9 +77,13 @@ Namespace UserControl
         Private Sub btnAjouterTout_Click(sender As System.Object, e As System.Windows.RoutedEventArgs) Handles btnAjouterTout.Click
             Dim drv As System.Data.DataRowView
             Dim cat As Categorie_EmploiDataSet.Categorie_EmploiRow
+            Dim ids = New List(Of Int32)
             For Each drv In dtgCategoriesDisponibles.Items
                 cat = drv.Row
-                OutilDeCalculVM.AssignerCategorie(cat.categ_empl_ID)
+                ids.Add(cat.categ_empl_ID)
+            Next
+            For Each id As Int32 In ids
+                OutilDeCalculVM.AssignerCategorie(id)
             Next
         End Sub
 
@@ -133,9 +137,13 @@ Namespace UserControl
         Private Sub btnRetirerTout_Click(sender As System.Object, e As System.Windows.RoutedEventArgs) Handles btnRetirerTout.Click
             Dim drv As System.Data.DataRowView
             Dim cat As Categorie_EmploiDataSet.Categorie_EmploiRow
+            Dim ids = New List(Of Int32)
             For Each drv In dtgCategoriesAssignes.Items
                 cat = drv.Row
-                OutilDeCalculVM.RetirerCategorie(cat.categ_empl_ID)
+                ids.Add(cat.categ_empl_ID)
+            Next
+            For Each id As Int32 In ids
+                OutilDeCalculVM.RetirerCategorie(id)
             Next
         End Sub
 
