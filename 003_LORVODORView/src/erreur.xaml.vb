@@ -55,7 +55,7 @@ Public Class erreur
 
             ' The name only goes down to the second. A second error in the same second reuses it,
             ' and the StreamWriter replaces that file.
-            Dim strFileName As String = String.Format("Erreur_{0}.txt", Date.Now.ToString("yyyy-MM-dd_hhmmss"))
+            Dim strFileName As String = String.Format("Erreur_{0}.txt", Date.Now.ToString("yyyy-MM-dd_HHmmss"))
 
             Using fsw As New StreamWriter(Path.Combine(RepertoiresLORVODOR.Tempo, strFileName))
 
