@@ -626,7 +626,7 @@ Partial Public Class AffichageViewModel
         Set(ByVal value As Date?)
             ' Each answer setter also raises EstMsgResultDispoAffiche, because that property reads
             ' these answers.
-            If Not _dateAffichage.HasValue OrElse value <> _dateAffichage Then
+            If Not _dateAffichage.HasValue OrElse Not value.HasValue OrElse value <> _dateAffichage Then
                 _dateAffichage = value
                 OnPropertyChanged(New PropertyChangedEventArgs("DateAffichage"))
                 OnPropertyChanged(New PropertyChangedEventArgs("EstMsgResultDispoAffiche"))
@@ -675,7 +675,7 @@ Partial Public Class AffichageViewModel
             Return _nbMembreComite
         End Get
         Set(ByVal value As Integer?)
-            If Not _nbMembreComite.HasValue OrElse _nbMembreComite <> value Then
+            If Not _nbMembreComite.HasValue OrElse Not value.HasValue OrElse _nbMembreComite <> value Then
                 _nbMembreComite = value
                 ' Rows are adjusted before the notifications, so bound views of Comite already see
                 ' the new row count when they refresh. Reading Comite here first loads the table
@@ -721,7 +721,7 @@ Partial Public Class AffichageViewModel
             Return _dateDonneesExercice
         End Get
         Set(ByVal value As Date?)
-            If Not _dateDonneesExercice.HasValue OrElse _dateDonneesExercice <> value Then
+            If Not _dateDonneesExercice.HasValue OrElse Not value.HasValue OrElse _dateDonneesExercice <> value Then
                 _dateDonneesExercice = value
                 OnPropertyChanged(New PropertyChangedEventArgs("DateDonneesExercice"))
                 OnPropertyChanged(New PropertyChangedEventArgs("EstMsgResultDispoAffiche"))
@@ -737,7 +737,7 @@ Partial Public Class AffichageViewModel
             Return _dateDonneesFinExercice
         End Get
         Set(ByVal value As Date?)
-            If Not _dateDonneesFinExercice.HasValue OrElse _dateDonneesFinExercice <> value Then
+            If Not _dateDonneesFinExercice.HasValue OrElse Not value.HasValue OrElse _dateDonneesFinExercice <> value Then
                 _dateDonneesFinExercice = value
                 OnPropertyChanged(New PropertyChangedEventArgs("DateDonneesFinExercice"))
                 OnPropertyChanged(New PropertyChangedEventArgs("EstMsgResultDispoAffiche"))
@@ -908,7 +908,7 @@ Partial Public Class AffichageViewModel
             Return _dateNouvelAffichage
         End Get
         Set(ByVal value As Date?)
-            If Not _dateNouvelAffichage.HasValue OrElse _dateNouvelAffichage <> value Then
+            If Not _dateNouvelAffichage.HasValue OrElse Not value.HasValue OrElse _dateNouvelAffichage <> value Then
                 _dateNouvelAffichage = value
                 OnPropertyChanged(New PropertyChangedEventArgs("DateNouvelAffichage"))
                 OnPropertyChanged(New PropertyChangedEventArgs("EstMsgResultDispoAffiche"))
@@ -2051,28 +2051,30 @@ Partial Public Class AffichageViewModel
             End Select
         Else 'Rapports de maintien
             dossierNonMtn = sousDossier.sdoss_type.Contains("N")
-            Select Case RealisationMaintient.ToRealisationMaintient(sousDossier.sdoss_maintien_realise_par)
-                Case RealisationMaintient.RealisationMaintienLACEtat.comiteConjoint
-                    If dossierNonMtn Then
-                        ' Reads the screen's current answer, not a column of the row; Nothing
-                        ' counts as False.
-                        If ExisteProcPartComplete Then
-                            rapportDef = New Rapport("MaintienNouvelAffichageEmployeurSeulParticipation", configXML)
-                        Else
-                            rapportDef = New Rapport("MaintienNouvelAffichageEmployeurSeul", configXML)
+            If (Not sousDossier.Issdoss_maintien_realise_parNull) Then
+                Select Case RealisationMaintient.ToRealisationMaintient(sousDossier.sdoss_maintien_realise_par)
+                    Case RealisationMaintient.RealisationMaintienLACEtat.comiteConjoint
+                        If dossierNonMtn Then
+                            ' Reads the screen's current answer, not a column of the row; Nothing
+                            ' counts as False.
+                            If ExisteProcPartComplete Then
+                                rapportDef = New Rapport("MaintienNouvelAffichageEmployeurSeulParticipation", configXML)
+                            Else
+                                rapportDef = New Rapport("MaintienNouvelAffichageEmployeurSeul", configXML)
+                            End If
                         End If
-                    End If
-                Case RealisationMaintient.RealisationMaintienLACEtat.comiteFormel
-                    If dossierNonMtn Then
-                        rapportDef = New Rapport("MaintienNouvelAffichageComite", configXML)
-                    Else
-                    End If
-                Case RealisationMaintient.RealisationMaintienLACEtat.employeurSeul
-                    If dossierNonMtn Then
-                        rapportDef = New Rapport("MaintienNouvelAffichageAssociation", configXML)
-                    Else
-                    End If
-            End Select
+                    Case RealisationMaintient.RealisationMaintienLACEtat.comiteFormel
+                        If dossierNonMtn Then
+                            rapportDef = New Rapport("MaintienNouvelAffichageComite", configXML)
+                        Else
+                        End If
+                    Case RealisationMaintient.RealisationMaintienLACEtat.employeurSeul
+                        If dossierNonMtn Then
+                            rapportDef = New Rapport("MaintienNouvelAffichageAssociation", configXML)
+                        Else
+                        End If
+                End Select
+            End If
         End If
         Return rapportDef
     End Function
