@@ -289,7 +289,7 @@ Public MustInherit Class ViewModelBase
             ' S'il y a des emplois non assignés à une catégorie
             If emploiBO.GetNombreEmploisNonAssignes(New EmploisCritere() With {.Sous_dossierID = Me.MainContext.SousDossierID}) > 0 Then
                 messageErreur.AppendLine(Me.GetDomaineValeurMessage("NAV-190000"))
-            ElseIf categorieEmploiBO.GetData(New Categorie_EmploiCritere()).Count = 0 Then
+            ElseIf categorieEmploiBO.GetData(New Categorie_EmploiCritere() With {.Sous_dossierID = Me.MainContext.SousDossierID}).Count = 0 Then
                 messageErreur.AppendLine(Me.GetDomaineValeurMessage("NAV-200000"))
             End If
 
