@@ -184,9 +184,12 @@ Public Class CalculDesEcartsChoixViewModel
 
     ''' <summary>
     ''' The result is a fraction, not a percent: a gap of 5000 on global pay of 50000 gives 0.1.
-    ''' Both values are Decimal, so a zero remunGlobale raises DivideByZeroException.
+    ''' A zero remunGlobale gives 0.
     ''' </summary>
     Private Function CalculEcartPourcen(ecart As Decimal, remunGlobale As Decimal) As Decimal
+        If remunGlobale = 0D Then
+            Return 0D
+        End If
         Return ecart / remunGlobale
     End Function
 
