@@ -35,41 +35,39 @@ Public Class CalculDesEcartsMethodeIndividuelleViewModel
     ''' field as it was, and AmorcerProprietes is what sets all the fields back to Nothing.
     ''' </summary>
     Protected Overrides Sub AssignerProprietesSpecifique()
-        If CategorieSelectionne Is Nothing Then
-            Return
-        End If
+        If Not CategorieSelectionne Is Nothing Then
+            _nomCategorie = CategorieSelectionne.categ_nom
+            ' The hourly pay is converted to Double with no null check, unlike the columns that
+            ' follow.
+            _tauxHoraire = CDbl(CategorieSelectionne.Renum_glob)
 
-        _nomCategorie = CategorieSelectionne.categ_nom
-        ' The hourly pay is converted to Double with no null check, unlike the columns that
-        ' follow.
-        _tauxHoraire = CDbl(CategorieSelectionne.Renum_glob)
+            If Not CategorieSelectionne.Iscateg_choix_mod_indNull Then
+                _choixModInd = CategorieSelectionne.categ_choix_mod_ind
+            End If
 
-        If Not CategorieSelectionne.Iscateg_choix_mod_indNull Then
-            _choixModInd = CategorieSelectionne.categ_choix_mod_ind
-        End If
+            If Not CategorieSelectionne.IsM_ind_pointNull Then
+                _tauxMetIndPoint = CategorieSelectionne.M_ind_point
+            End If
 
-        If Not CategorieSelectionne.IsM_ind_pointNull Then
-            _tauxMetIndPoint = CategorieSelectionne.M_ind_point
-        End If
+            If Not CategorieSelectionne.IsEcart_methd_inv_valPointNull Then
+                _ecartMetIndPoint = CategorieSelectionne.Ecart_methd_inv_valPoint
+            End If
 
-        If Not CategorieSelectionne.IsEcart_methd_inv_valPointNull Then
-            _ecartMetIndPoint = CategorieSelectionne.Ecart_methd_inv_valPoint
-        End If
+            If Not CategorieSelectionne.IsRegle_troisNull Then
+                _tauxMetIndRegleTrois = CategorieSelectionne.Regle_trois
+            End If
 
-        If Not CategorieSelectionne.IsRegle_troisNull Then
-            _tauxMetIndRegleTrois = CategorieSelectionne.Regle_trois
-        End If
+            If Not CategorieSelectionne.IsEcart_methd_inv_RegTroisNull Then
+                _ecartMetIndRegleTrois = CategorieSelectionne.Ecart_methd_inv_RegTrois
+            End If
 
-        If Not CategorieSelectionne.IsEcart_methd_inv_RegTroisNull Then
-            _ecartMetIndRegleTrois = CategorieSelectionne.Ecart_methd_inv_RegTrois
-        End If
+            If Not CategorieSelectionne.IscomparateurRegle3LongNull Then
+                _comparateursRegle3 = CategorieSelectionne.comparateurRegle3Long
+            End If
 
-        If Not CategorieSelectionne.IscomparateurRegle3LongNull Then
-            _comparateursRegle3 = CategorieSelectionne.comparateurRegle3Long
-        End If
-
-        If Not CategorieSelectionne.IscomparateurValPtLongNull Then
-            _comparateursValPt = CategorieSelectionne.comparateurValPtLong
+            If Not CategorieSelectionne.IscomparateurValPtLongNull Then
+                _comparateursValPt = CategorieSelectionne.comparateurValPtLong
+            End If
         End If
 
         ' The fields are written directly, bypassing the setters, so every bound property is
@@ -89,6 +87,8 @@ Public Class CalculDesEcartsMethodeIndividuelleViewModel
         OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs("IsNotPaire"))
         OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs("EstMethodeRegleTroisDisponible"))
         OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs("EstMethodeValeurUnPointDisponible"))
+        OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs("CategoriesValeurPoint"))
+        OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs("CategoriesRegle3"))
     End Sub
 
     Protected Overrides ReadOnly Property Domaine As String
