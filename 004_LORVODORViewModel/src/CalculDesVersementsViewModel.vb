@@ -311,7 +311,7 @@ Partial Public Class CalculDesVersementsViewModel
             ' A date that differs from the one stored on the sub-dossier goes to the preview event
             ' first, and listeners can cancel it. When the sub-dossier has no stored date, the new
             ' value is applied without any preview.
-            If Not _datePremierVersement.HasValue OrElse _datePremierVersement <> value Then
+            If Not _datePremierVersement.HasValue OrElse Not Nullable.Equals(_datePremierVersement, value) Then
                 Dim canChange = True
                 Dim previewArgs As PreviewPropertyChangedEventArgs
 
