@@ -746,8 +746,8 @@ Public Class CalculIndemniteViewModel
     End Function
     ''' <summary>
     ''' The calculation is cleared first. EvaluerSiModificationsEnCoursPourCategorieEmploi reads
-    ''' SelectionCategorieEmploi.NomCategorieEmploi whenever a calculation is selected, so clearing
-    ''' the category while a calculation is still selected would dereference Nothing.
+    ''' SelectionCategorieEmploi.NomCategorieEmploi whenever a calculation and a category are selected,
+    ''' so clearing the category while a calculation is still selected would report a change.
     ''' </summary>
     Public Sub DeselectionnerTitulaire()
         SelectionCalculIndemnite = Nothing
@@ -774,7 +774,7 @@ Public Class CalculIndemniteViewModel
     Private Sub EvaluerSiModificationsEnCoursPourCategorieEmploi()
         SetEstEtatChange(False)
         If SelectionCalculIndemnite IsNot Nothing Then
-            If SelectionCalculIndemnite.NomCategorieEmploi <> SelectionCategorieEmploi.NomCategorieEmploi Then
+            If SelectionCategorieEmploi Is Nothing OrElse SelectionCalculIndemnite.NomCategorieEmploi <> SelectionCategorieEmploi.NomCategorieEmploi Then
                 SetEstEtatChange(True)
             End If
         ElseIf SelectionCategorieEmploi IsNot Nothing Then
