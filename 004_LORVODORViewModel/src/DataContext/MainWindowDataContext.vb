@@ -769,7 +769,7 @@ Namespace DataContext
 
 
             ' Navigating to the current ID raises no preview and returns False.
-            If _iDEtapeCourante <> iDEtape Then
+            If Not String.IsNullOrEmpty(iDEtape) AndAlso _iDEtapeCourante <> iDEtape Then
 
                 Dim preview As New EtapeChangedArgs(GetEtape(iDEtape))
 
