@@ -330,7 +330,7 @@ Public MustInherit Class ViewModelBase
                     typeResultat = ResultatOperation.ResultatEnum.ErreurAucuneCategoriePredomM_Maintient
                 Else
                     messageErreur.AppendLine(Me.GetDomaineValeurMessage("NAV-220000"))
-                    typeResultat = ResultatOperation.ResultatEnum.ErreurConversionOutilDeCalcul
+                    typeResultat = ResultatOperation.ResultatEnum.ErreurAucuneCategoriePredomM
                 End If
             ElseIf categorieEmploiBO.GetNombreCategoriePredominance(New LORVODOR.Data.Entites.Categorie_EmploiCritere() With {.Categ_decis_predomin = LORVODOR.ViewModel.Enums.Sexe.SexeToString(LORVODOR.ViewModel.Enums.Sexe.SexeValeur.Feminin), .Sous_dossierID = Me.MainContext.SousDossierID}) = 0 Then
                 ' While an event is in progress, a different message replaces NAV-230000.

@@ -7,7 +7,7 @@ Public NotInheritable Class ResultatOperation
 
     ''' <summary>
     ''' Numbering is implicit from NonDefini = 0 up to ErreurConversionCategorieSansNom = 7 …
-    ''' ErreurConversionVersionFichier = 9. The explicit values 10, 15, 12 and 18 restart the count,
+    ''' ErreurConversionVersionFichier = 9. The explicit values 10, 15, 12, 19 and 18 restart the count,
     ''' so each following member is one more than the value before it. For example,
     ''' ErreurConversionDossierPDF = 16 and ErreurImportVersionIncompatible = 17.
     ''' </summary>
@@ -121,10 +121,10 @@ Public NotInheritable Class ResultatOperation
         SuccesAvecImpresionDocument
 
         ''' <summary>
-        ''' This member implicitly takes 15, the same number as ErreurConversionOutilDeCalcul.
-        ''' Comparing by value or by Select Case cannot tell the two apart.
+        ''' This member takes the explicit value 19, distinct from ErreurConversionOutilDeCalcul.
+        ''' Comparing by value or by Select Case tells the two apart.
         ''' </summary>
-        ErreurAucuneCategoriePredomM
+        ErreurAucuneCategoriePredomM = 19
 
         ''' <summary>
         ''' Dossier maintien effectué aucune catégorie de prédominance M
