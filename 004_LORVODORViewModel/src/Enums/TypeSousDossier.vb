@@ -76,9 +76,8 @@ Public NotInheritable Class TypeSousDossier
 
         ' Only MA and MNA types are parsed. Every other type returns 0.
         If EstDossierMaintient(typeSousDossier) Then
-            Dim regex As New Regex("[\d-]")
-            ' Only the first digit or hyphen is read: "M2A" gives 2, but "M12A" gives 1. A hyphen
-            ' found first makes Integer.Parse throw.
+            Dim regex As New Regex("\d+")
+            ' The first run of digits is read: "M2A" gives 2 and "M12A" gives 12.
             numeroMaintient = Integer.Parse(regex.Match(typeSousDossier).Value)
         End If
 
