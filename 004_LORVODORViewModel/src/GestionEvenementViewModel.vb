@@ -525,7 +525,15 @@ Partial Public Class GestionEvenementViewModel
             Return -1
         End If
 
-        If Date.Parse(DateEvnt) > sousDossierPartiels.FirstOrDefault(Function(a) a.TypeSousDossier = EnumTypeSousDossier.FICHE).DateDelaiRealisation Then
+        sdPrincipal = sousDossierPartiels.FirstOrDefault(Function(a) a.TypeSousDossier = EnumTypeSousDossier.FICHE)
+        If sdPrincipal Is Nothing Then
+            If activerMessage Then
+                AfficherMessageView(GetDomaineValeurMessage("NAV-180000"), MessageBoxButton.OK)
+            End If
+            Return -1
+        End If
+
+        If Date.Parse(DateEvnt) > sdPrincipal.DateDelaiRealisation Then
             If activerMessage Then
                 AfficherMessageView(GetDomaineValeurMessage("NAV-000108"), MessageBoxButton.OK)
             End If
