@@ -230,11 +230,17 @@ Partial Public Class HistoriqueViewModel
         Set(value As V_historiqueDataSet.V_historiqueRow)
             If value IsNot _sousDossierSelectionne Then
                 _sousDossierSelectionne = value
-                ChargerContexte(value.Sous_dossierID)
-                ' ChargerContexte must run first: ObtenirRapportsCourants reads
-                ' ContexteHistorique and may replace the detailed reports, which is why their
-                ' change is raised after this call.
-                _rapports = ObtenirRapportsCourants.ToArray()
+                _categoriesMasculine = Nothing
+                If value IsNot Nothing Then
+                    ChargerContexte(value.Sous_dossierID)
+                    ' ChargerContexte must run first: ObtenirRapportsCourants reads
+                    ' ContexteHistorique and may replace the detailed reports, which is why their
+                    ' change is raised after this call.
+                    _rapports = ObtenirRapportsCourants.ToArray()
+                Else
+                    _rapports = Nothing
+                End If
+                OnPropertyChanged(New PropertyChangedEventArgs("CategoriesMasculine"))
                 OnPropertyChanged(New PropertyChangedEventArgs("Rapports"))
                 OnPropertyChanged(New PropertyChangedEventArgs("RapportsDetaillesOutilCalculSommeForfaitaire"))
                 OnPropertyChanged(New PropertyChangedEventArgs("SousDossierSelectionne"))
@@ -320,6 +326,8 @@ Partial Public Class HistoriqueViewModel
                     AfficherRapportsOutilCalculSommeForfaitaire = False
 
             End Select
+        Else
+            AfficherRapportsOutilCalculSommeForfaitaire = False
         End If
 
         Dim requete As Text.StringBuilder = Nothing
