@@ -80,7 +80,7 @@ Public Class ModalitesViewModel
             Return _datePremierVersement
         End Get
         Set(ByVal value As Date?)
-            If Not Me._datePremierVersement.HasValue OrElse value <> Me._datePremierVersement Then
+            If Not Me._datePremierVersement.HasValue OrElse Not Nullable.Equals(value, Me._datePremierVersement) Then
                 Dim valid As Boolean = True
                 ' The preview event is raised only when the sub-file already holds a saved date
                 ' and the new value differs from that saved date. Changing the date while nothing
