@@ -342,7 +342,7 @@ Partial Public Class OutilDeCalculViewModel
 
         OnPropertyChanged(New PropertyChangedEventArgs("CategoriesAssignes"))
         OnPropertyChanged(New PropertyChangedEventArgs("CategoriesDisponibles"))
-        OnPropertyChanged(New PropertyChangedEventArgs("IsCategoriesAssigne"))
+        OnPropertyChanged(New PropertyChangedEventArgs("IsCategorieAssigne"))
 
     End Sub
     ''' <summary>
@@ -357,7 +357,7 @@ Partial Public Class OutilDeCalculViewModel
 
         OnPropertyChanged(New PropertyChangedEventArgs("CategoriesAssignes"))
         OnPropertyChanged(New PropertyChangedEventArgs("CategoriesDisponibles"))
-        OnPropertyChanged(New PropertyChangedEventArgs("IsCategoriesAssigne"))
+        OnPropertyChanged(New PropertyChangedEventArgs("IsCategorieAssigne"))
     End Sub
     ''' <summary>
     ''' Retourner FirstOrDefault categorie de la catégorie accepter le remplacement
@@ -488,10 +488,10 @@ Partial Public Class OutilDeCalculViewModel
                 Else
                     ' The comparison is case-insensitive through ToLower. For example, "Cadres"
                     ' and "cadres" count as the same name.
-                    Dim result1 = GroupesAvantages.Where(Function(grp) grp.nom_group_avantage.ToLower = NomGroupAvantage.ToLower)
+                    Dim result1 = GroupesAvantages.Where(Function(grp) grp.nom_group_avantage.ToLower = NomGroupAvantage.ToLower AndAlso grp.Groupe_avantage_id <> GroupeAvantageId)
                     If result1.Count > 0 Then
-                        ' The placeholder row carries the current sous-dossier id, so typing the
-                        ' NouveauGroupe name triggers OCC-000002 here and OCC-000003 below.
+                        ' Only groups of this sous-dossier count. The group being edited (for a new
+                        ' group, the placeholder, id 0) is left out above, so its own name passes.
                         Dim resultCOunt = result1.Where(Function(n) n.Sous_dossierID = MainContext.SousDossierID).Count
                         If resultCOunt > 0 Then
                             valeurMessages.AppendFormat("- {0}{1}", GetDomaineValeurMessage("OCC-000002"), Environment.NewLine)
