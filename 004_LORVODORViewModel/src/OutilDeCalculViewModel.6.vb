@@ -131,12 +131,14 @@ Partial Public Class OutilDeCalculViewModel
                     'On supprimer d'abord à partir de remun_flex_periode
                     Dim v_remunFlexPeriodeRow = (From rfpRow As V_remun_flex_periodeDataSet.V_remun_flex_periodeRow In RemunFlexPeriodeAutre
                                                  Where rfpRow.Remun_flex_periode_int <> Nothing Select rfpRow).FirstOrDefault()
-                    ' The period row is fetched again by Remun_flex_id, and that stored id is
-                    ' deleted instead of the one in the view row.
-                    Dim remunFlexPeriode = remunerationFlexiblePeriodeModel.GetData(New LORVODOR.Data.Entites.Remun_flex_periodeCritere With {.Remun_flex_id = v_remunFlexPeriodeRow.Remun_flex_id}).FirstOrDefault()
-                    remunerationFlexiblePeriodeModel.Delete(remunFlexPeriode.Remun_flex_periode_int)
-                    'On supprime ensuite à partir remun_flexible
-                    remunerationFlexibleModel.Delete(v_remunFlexPeriodeRow.Remun_flex_id)
+                    If v_remunFlexPeriodeRow IsNot Nothing Then
+                        ' The period row is fetched again by Remun_flex_id, and that stored id is
+                        ' deleted instead of the one in the view row.
+                        Dim remunFlexPeriode = remunerationFlexiblePeriodeModel.GetData(New LORVODOR.Data.Entites.Remun_flex_periodeCritere With {.Remun_flex_id = v_remunFlexPeriodeRow.Remun_flex_id}).FirstOrDefault()
+                        If remunFlexPeriode IsNot Nothing Then remunerationFlexiblePeriodeModel.Delete(remunFlexPeriode.Remun_flex_periode_int)
+                        'On supprime ensuite à partir remun_flexible
+                        remunerationFlexibleModel.Delete(v_remunFlexPeriodeRow.Remun_flex_id)
+                    End If
                 End If
 
                 AmorcerProprietesAutre()
@@ -418,7 +420,7 @@ Partial Public Class OutilDeCalculViewModel
             ' returns Nothing if no row has one.
             Dim v_avantageRow = (From avantageRowTemp As V_avantage_val_pecuniaireDataSet.V_avantage_val_pecuniaireRow In AvantagesValPecuniairesRTUserControl
                                  Where avantageRowTemp.avp_id <> Nothing Select avantageRowTemp).FirstOrDefault()
-            avantageValeurPecuniaireModel.Delete(v_avantageRow.avp_id)
+            If v_avantageRow IsNot Nothing Then avantageValeurPecuniaireModel.Delete(v_avantageRow.avp_id)
         End If
         _avantagesValPecuniairesRT = Nothing
         _avantagesValPecuniairesRTUserControl = Nothing
