@@ -450,7 +450,9 @@ Partial Public Class OutilDeCalculViewModel
                 ' Without a group row, only the first other-leave row whose day count is 365
                 ' is deleted.
                 Dim autreCongeDr As Autre_congeDataSet.Autre_congeRow = AutreConge.Where(Function(p) p.Autre_conge_nbr_jrs = 365).FirstOrDefault()
-                autreCongeMdl.Delete(autreCongeDr.Autre_conge_id)
+                If (autreCongeDr IsNot Nothing) Then
+                    autreCongeMdl.Delete(autreCongeDr.Autre_conge_id)
+                End If
             End If
             AmorcerProprietesAutreConge()
             AssignerProprietesAutreConge()
