@@ -102,7 +102,7 @@ Partial Public Class OutilDeCalculViewModel
         ' existing ids 35, 36 and 40 give 41 for the new row.
         Dim LastAvantHS As V_avantage_val_pecuniaireDataSet.V_avantage_val_pecuniaireRow
         'Récupérer le dernier assigné
-        LastAvantHS = avpDT.OrderBy(Function(avp) avp.Sous_type_avntg_id).LastOrDefault()
+        LastAvantHS = avpDT.Where(Function(avp) avp.RowState <> System.Data.DataRowState.Deleted).OrderBy(Function(avp) avp.Sous_type_avntg_id).LastOrDefault()
 
         If LastAvantHS IsNot Nothing Then
             newAvantHSRow.Sous_type_avntg_id = LastAvantHS.Sous_type_avntg_id + 1
