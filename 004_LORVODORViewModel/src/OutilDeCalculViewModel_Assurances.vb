@@ -206,9 +206,10 @@ Partial Public Class OutilDeCalculViewModel
         End Get
         Set(ByVal value As V_grp_avntg_ss_t_avntgDataSet.V_grp_avntg_ss_t_avntgRow)
             _avantageValPecuniaireAssSelectionne = value
-            ' A Nothing value leaves the sub-type selection as it was. Unlike the sub-type
-            ' setter, this keeps the detail table.
+            ' A Nothing value leaves the sub-type selection as it was. The detail table is
+            ' dropped only when the sub-type changes.
             If value IsNot Nothing Then
+                Dim ancienSousTypeAss = _sousTypeAvantageAssSelectionne
                 ' Master rows 23 to 27 all map to the single sub-type
                 ' SousTypeAvantage.SousTypeAvantageValeur.AssAutre01. 23 is also the first id given to a new
                 ' "other" row.
@@ -221,9 +222,14 @@ Partial Public Class OutilDeCalculViewModel
                 Else
                     _sousTypeAvantageAssSelectionne = SousTypesAvantagesAssurances.Where(Function(sta As V_sous_type_avantageDataSet.V_sous_type_avantageRow) sta.Sous_type_avntg_id = value.Sous_type_avntg_id).FirstOrDefault
                 End If
+                If ancienSousTypeAss Is Nothing OrElse _sousTypeAvantageAssSelectionne Is Nothing OrElse ancienSousTypeAss.Sous_type_avntg_id <> _sousTypeAvantageAssSelectionne.Sous_type_avntg_id Then
+                    _avantagesValPecuniairesAssUserControl = Nothing
+                End If
             End If
             OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs("AvantageValPecuniaireAssSelectionne"))
             OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs("SousTypeAvantageAssSelectionne"))
+            OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs("AvantagesValPecuniairesAssUserControl"))
+            OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs("IsTousAvantageAssAutreAssignee"))
             OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs("IsAvantageAssAutreSelectionnee"))
             SetEstEtatChange(False)
         End Set
