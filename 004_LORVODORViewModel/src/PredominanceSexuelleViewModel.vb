@@ -139,7 +139,7 @@ Public Class PredominanceSexuelleViewModel
             Return _nombreDHommes
         End Get
         Set(value As Integer?)
-            If Not _nombreDHommes.HasValue OrElse _nombreDHommes <> value Then
+            If Not _nombreDHommes.HasValue OrElse Not value.HasValue OrElse _nombreDHommes <> value Then
                 _nombreDHommes = value
                 OnPropertyChanged(New PropertyChangedEventArgs("NombreDHommes"))
                 ' SoixantePerc is computed from both counts, so it is refreshed whenever either
@@ -155,7 +155,7 @@ Public Class PredominanceSexuelleViewModel
             Return _nombreDFemmes
         End Get
         Set(value As Integer?)
-            If Not _nombreDFemmes.HasValue OrElse _nombreDFemmes <> value Then
+            If Not _nombreDFemmes.HasValue OrElse Not value.HasValue OrElse _nombreDFemmes <> value Then
                 _nombreDFemmes = value
                 OnPropertyChanged(New PropertyChangedEventArgs("NombreDFemmes"))
                 ' SoixantePerc is computed from both counts, so it is refreshed whenever either
