@@ -62,8 +62,8 @@ Public Class PropertyExceptionArgs
             ' as empty, giving "+Prenom".
             resultatFusionNomColonne = String.Format("{0}+{1}", e1.ColumnName, e2.ColumnName)
             rs = New PropertyExceptionArgs(resultatFusionMessage.ToString, resultatFusionNomColonne)
-            ' Keeps the bits set in exactly one of the two types.
-            rs.Type = (e1.Type Xor e2.Type)
+            ' Keeps the bits set in either of the two types.
+            rs.Type = (e1.Type Or e2.Type)
         ElseIf e1 IsNot Nothing Then
             rs = e1
         ElseIf e2 IsNot Nothing Then
