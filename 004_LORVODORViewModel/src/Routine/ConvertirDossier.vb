@@ -226,15 +226,16 @@ Namespace Routine
             ' colonne is concatenated into the SQL text, so only column names from this class may
             ' be passed. cat_id 0 is left out, as in the category conversion.
             Dim query As String = String.Format("SELECT cat_id, cat_num FROM Categories WHERE ({0} IS NULL OR {0} = '') " & " AND cat_id > 0", colonne)
-            Dim command As New OleDbCommand(query, connection)
-            Using reader As OleDbDataReader = command.ExecuteReader()
-                Trace.WriteLineIf(reader.HasRows, String.Format("Categorie {0} est nulle {1}-----------------------", Environment.NewLine, colonne))
-                While reader.Read()
-                    Trace.WriteLine(String.Format("cat_id {0}, cat_num {1}", reader(0), reader(1)))
-                End While
-                ' HasRows still reflects the result after the rows were read. True means every
-                ' category has a value in the column.
-                Return Not reader.HasRows
+            Using command As New OleDbCommand(query, connection)
+                Using reader As OleDbDataReader = command.ExecuteReader()
+                    Trace.WriteLineIf(reader.HasRows, String.Format("Categorie {0} est nulle {1}-----------------------", Environment.NewLine, colonne))
+                    While reader.Read()
+                        Trace.WriteLine(String.Format("cat_id {0}, cat_num {1}", reader(0), reader(1)))
+                    End While
+                    ' HasRows still reflects the result after the rows were read. True means every
+                    ' category has a value in the column.
+                    Return Not reader.HasRows
+                End Using
             End Using
         End Function
 
@@ -442,7 +443,7 @@ Namespace Routine
             Dim query As String = "SELECT COUNT(*) FROM tbljournal WHERE Description like '%évaluation du maintien%' {0} "
 
             If dateEffective <> DATE_NULL Then
-                dateCondition = String.Format("AND tblJournal.DateEvenement <= #{0}# AND tblJournal.DateEvenement <> #{1}#", dateEffective.Date, DATE_NULL.Date)
+                dateCondition = String.Format(System.Globalization.CultureInfo.InvariantCulture, "AND tblJournal.DateEvenement <= #{0:MM/dd/yyyy}# AND tblJournal.DateEvenement <> #{1:MM/dd/yyyy}#", dateEffective.Date, DATE_NULL.Date)
             End If
 
             Using command As New OleDbCommand(String.Format(query, dateCondition), connection)
@@ -853,9 +854,9 @@ Namespace Routine
                     dateMin = GetDateMinSousDossiers(sousDossierCourant.sdoss_date_effective, sousDossiers)
                     dateMax = sousDossierCourant.sdoss_date_effective
                 End If
-                ' BETWEEN includes both bounds, and .Date drops the time of day, including the
-                ' second added by GetDateMinSousDossiers.
-                commandEmploi.Parameters.AddWithValue("@dateMin", dateMin.Date)
+                ' BETWEEN includes both bounds; the second added by GetDateMinSousDossiers keeps
+                ' the lower bound exclusive, and .Date drops the time of day of the upper bound.
+                commandEmploi.Parameters.AddWithValue("@dateMin", dateMin)
                 commandEmploi.Parameters.AddWithValue("@dateMax", dateMax.Date)
                 Using readerEmplois As OleDbDataReader = commandEmploi.ExecuteReader()
                     While readerEmplois.Read()
