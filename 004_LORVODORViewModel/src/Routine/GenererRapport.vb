@@ -281,8 +281,9 @@ Namespace Routine
                     Select h).FirstOrDefault()
                 If historique IsNot Nothing Then
                     Trace.WriteLine("Le rapport est extrait à partir de l'historique")
-                    nomFichier = Path.Combine(RepertoiresLORVODOR.Rapports_Affichage, historique.histo_nom_pdf_rap_affich)
-                    If File.Exists(nomFichier) Then
+                    Dim cheminHistorique As String = Path.Combine(RepertoiresLORVODOR.Rapports_Affichage, historique.histo_nom_pdf_rap_affich)
+                    If File.Exists(cheminHistorique) Then
+                        nomFichier = cheminHistorique
                         Trace.WriteLine(nomFichier)
                         ' Add throws ArgumentException if this report ID was already recorded in
                         ' RapportGeneres.
@@ -1309,7 +1310,7 @@ Namespace Routine
             Dim positionsX As List(Of Double) = New List(Of Double) From {3.5, 4.75, 6.0, 7.25, 8.5, 9.75, 11.0}
 
             For index As Integer = 0 To entetes.Count - 1
-                AjouterColonneNouvelAffichage(index, rapport, positionsX(index), entetes(index).PremiereDateImpression, nomPageHeader, nomDetailHeader)
+                AjouterColonneNouvelAffichage((numeroPage - 1) * 7 + index, rapport, positionsX(index), entetes(index).PremiereDateImpression, nomPageHeader, nomDetailHeader)
             Next
 
             If inclureTotalEcart Then
@@ -1353,8 +1354,9 @@ Namespace Routine
             Dim boiteTexte As New TextBox()
             boiteTexte.Name = "EcartSalarial" & (numeroColonne + 1).ToString()
             boiteTexte.Text = "EcartSalarial" & (numeroColonne + 1).ToString()
-            ' Name, Text and DataField all use the column number on the page, from EcartSalarial1
-            ' up to EcartSalarial7.
+            ' Name, Text and DataField all use the column number across pages, which the caller
+            ' offsets by page: page 1 uses EcartSalarial1 to EcartSalarial7, page 2 starts at
+            ' EcartSalarial8.
             boiteTexte.DataField = "EcartSalarial" & (numeroColonne + 1).ToString()
             boiteTexte.Left = CSng(xPosition)
             boiteTexte.Top = CSng(yPositionBoiteTexte)
