@@ -264,13 +264,13 @@ Partial Public Class SousDossierViewModel
                                     ' It is also refused for M1A when the file has more than
                                     ' one sub-file and none whose type contains "V".
                                     If SousDossierSelectionne.sdoss_type = "M1NA" _
-                                        OrElse (SousDossierSelectionne.sdoss_type = "M1A" AndAlso SousDossiers.Count > 1 AndAlso Not (From sd As Sous_dossierDataSet.Sous_dossierRow In SousDossiers Where sd.sdoss_type.Contains("V")).Any AndAlso SousDossierSelectionne.sdoss_type = "M1A") Then
+                                        OrElse (SousDossierSelectionne.sdoss_type = "M1A" AndAlso SousDossiers.Count > 1 AndAlso Not (From sd As Sous_dossierDataSet.Sous_dossierRow In SousDossiers Where Not sd.Issdoss_typeNull AndAlso sd.sdoss_type.Contains("V")).Any AndAlso SousDossierSelectionne.sdoss_type = "M1A") Then
                                         estChangementValide = False
                                         OnPropertyException(New PropertyExceptionArgs(GetDomaineValeurMessage("NAV-120000")))
                                     Else
                                         ' Any sub-file whose type contains "V" blocks the
                                         ' switch to the initial exercise.
-                                        If (From sd As Sous_dossierDataSet.Sous_dossierRow In SousDossiers Where sd.sdoss_type.Contains("V")).Any Then
+                                        If (From sd As Sous_dossierDataSet.Sous_dossierRow In SousDossiers Where Not sd.Issdoss_typeNull AndAlso sd.sdoss_type.Contains("V")).Any Then
                                             estChangementValide = False
                                             OnPropertyException(New PropertyExceptionArgs(GetDomaineValeurMessage("NAV-000003")))
                                         Else
@@ -313,7 +313,7 @@ Partial Public Class SousDossierViewModel
                         ' This setter raises no notification; the
                         ' IsEnabledDateEvaluationMaintient notification below covers it.
                         IsEnabledDateEvaluationMaintient = False
-                        DateEvaluationMaintient = Nothing
+                        _dateEvaluationMaintient = Nothing
                     Else
 
                         IsEnabledDateEvaluationMaintient = True
