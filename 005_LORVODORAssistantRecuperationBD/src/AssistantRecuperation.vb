@@ -299,12 +299,13 @@ Public Class AssistantRecuperation
 
             ' On valide si le nom du fichier n'a aps déjà été recuperé 
             If nomFichier.StartsWith("LORVODOR") AndAlso Not nomFichiers.Contains(nomFichier) Then
+                nomFichiers.Add(nomFichier)
                 Dim nouveauFichier As New Fichier
                 nouveauFichier.Emplacement = IO.Path.GetFullPath(Chemin)
                 nouveauFichier.NomFichier = nomFichier
                 With nouveauFichier
                     ' Si un progiciel LORVODOR est disponible, on va chercher l'information d'un dossier pour avoir le nom de l'entreprise et groupe d'ou provien le fichier
-                    .DateDernierEnregistrement = IO.File.GetLastAccessTime(IO.Path.GetFullPath(Chemin))
+                    .DateDernierEnregistrement = IO.File.GetLastWriteTime(IO.Path.GetFullPath(Chemin))
                     ' Nothing when the history holds no recovery under this name.
                     .DateRecuperation = GetDateRecuperation(nomFichier)
 
@@ -510,6 +511,9 @@ Public Class AssistantRecuperation
     ''' database, gives False.
     ''' </summary>
     Public Function ValiderNomEntreprise() As Boolean
+        If Me.Dossiers Is Nothing Then
+            Return True
+        End If
         Dim entreprise As DossiersDataSet.DossiersRow =
         (From dossier In Me.Dossiers
         Where String.Compare(dossier.doss_nom_entreprise, Me.FichierSelection.NomEntreprise, True) = 0 AndAlso
