@@ -58,6 +58,9 @@ Public Class Patienter
     ''' </summary>
     Private Sub BackgroundWorker_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker.RunWorkerCompleted
         Me.Close()
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, Me.Title, MessageBoxButton.OK, MessageBoxImage.Error)
+        End If
     End Sub
 
 #End Region
