@@ -338,16 +338,17 @@ Public Class BD
                 Trace.WriteLine("Connexion à SQL SERVER")
                 Dim format As String = ConfigurationManager.ConnectionStrings("DB").ConnectionString
                 Dim connectionString As String = String.Format(format, GetNomSGBD(False), "Master", "sa", SA_PWD)
-                Dim connexion As SqlConnection = New SqlConnection(connectionString)
+                Using connexion As SqlConnection = New SqlConnection(connectionString)
 
-                Dim serverConnexion As ServerConnection = New ServerConnection(connexion)
-                Dim sqlServer As Server = New Server(serverConnexion)
-                ' The SMO name indexer gives Nothing for a missing database, so a database
-                ' absent from the full server is skipped.
-                If sqlServer IsNot Nothing AndAlso sqlServer.Databases(nomDb) IsNot Nothing Then
-                    Trace.WriteLine(String.Format("Set offline {0}", nomDb))
-                    sqlServer.Databases(nomDb).SetOffline()
-                End If
+                    Dim serverConnexion As ServerConnection = New ServerConnection(connexion)
+                    Dim sqlServer As Server = New Server(serverConnexion)
+                    ' The SMO name indexer gives Nothing for a missing database, so a database
+                    ' absent from the full server is skipped.
+                    If sqlServer IsNot Nothing AndAlso sqlServer.Databases(nomDb) IsNot Nothing Then
+                        Trace.WriteLine(String.Format("Set offline {0}", nomDb))
+                        sqlServer.Databases(nomDb).SetOffline()
+                    End If
+                End Using
 
             End If
 
@@ -408,19 +409,20 @@ Public Class BD
 
                         Dim format As String = ConfigurationManager.ConnectionStrings("DB").ConnectionString
                         Dim connectionString As String = String.Format(format, GetNomSGBD(False), "Master", "sa", SA_PWD)
-                        Dim connexion As SqlConnection = New SqlConnection(connectionString)
-                        Dim serverConnexion As ServerConnection = New ServerConnection(connexion)
-                        sqlServer = New Server(serverConnexion)
-                        Trace.WriteLine(String.Format("sqlServer.Databases.Count : {0}", sqlServer.Databases.Count))
-                        If sqlServer.Databases.Count > 0 Then
-                            For Each db As Database In sqlServer.Databases
-                                Trace.WriteLine(String.Format("db.Name : {0}", db.Name))
-                                If db.Name.StartsWith("LORVODOR") Then
-                                    result = True
-                                    Exit For
-                                End If
-                            Next
-                        End If
+                        Using connexion As SqlConnection = New SqlConnection(connectionString)
+                            Dim serverConnexion As ServerConnection = New ServerConnection(connexion)
+                            sqlServer = New Server(serverConnexion)
+                            Trace.WriteLine(String.Format("sqlServer.Databases.Count : {0}", sqlServer.Databases.Count))
+                            If sqlServer.Databases.Count > 0 Then
+                                For Each db As Database In sqlServer.Databases
+                                    Trace.WriteLine(String.Format("db.Name : {0}", db.Name))
+                                    If db.Name.StartsWith("LORVODOR") Then
+                                        result = True
+                                        Exit For
+                                    End If
+                                Next
+                            End If
+                        End Using
                         Trace.WriteLine(String.Format("migrationNecessaire : {0}", result))
                     Catch ex As Exception
                         Trace.WriteLine(String.Format("Erreur : {0}", ex.ToString()))
@@ -546,6 +548,7 @@ Public Class BD
                         cmd.Parameters.Add("@doss_user_nt", SqlDbType.VarChar, 50).Value = DBNull.Value
                         cmd.Parameters.Add("@doss_estDossierExemple", SqlDbType.Bit).Value = DBNull.Value
 
+                        If connexionServer.State <> ConnectionState.Open Then connexionServer.Open()
                         Using reader As SqlDataReader = cmd.ExecuteReader()
                             Trace.WriteLine("Obtention des informations du dossier à partir de SQLserver")
                             ' When several rows match the name, the values of the last row
@@ -565,9 +568,9 @@ Public Class BD
                             Loop
                         End Using
                     End Using
-                    ' If GetDossiers returned no row, usagerNT is still Nothing and Trim
-                    ' throws. The Catch below then ends the whole migration.
-                    appartienUsagerCourant = String.Compare(usagerNT.Trim(), usagerCourant, True) = 0
+                    ' If GetDossiers returned no row, usagerNT is still Nothing and the
+                    ' database is treated as not belonging to the current user.
+                    appartienUsagerCourant = String.Compare(If(usagerNT, "").Trim(), usagerCourant, True) = 0
 
                     If appartienUsagerCourant Then
                         Trace.WriteLine("Supression de tous les processus")
@@ -971,13 +974,14 @@ Public Class BD
             'Connexion au serveur local
             Trace.WriteLine("Connexion au serveur local")
             Trace.WriteLine(MasquerMotsDePasse(connectionString))
-            Dim connexion As SqlConnection = New SqlConnection(connectionString)
-            Dim serverConnexion As ServerConnection = New ServerConnection(connexion)
-            Dim sqlServer As Server = New Server(serverConnexion)
-            ' Reading Count forces SMO to connect. On failure the saved engine choice is
-            ' cleared.
-            Dim nb As Integer = sqlServer.Databases.Count
-            resultat = True
+            Using connexion As SqlConnection = New SqlConnection(connectionString)
+                Dim serverConnexion As ServerConnection = New ServerConnection(connexion)
+                Dim sqlServer As Server = New Server(serverConnexion)
+                ' Reading Count forces SMO to connect. On failure the saved engine choice is
+                ' cleared.
+                Dim nb As Integer = sqlServer.Databases.Count
+                resultat = True
+            End Using
         Catch ex As Exception
             My.Settings.EstLocalDB = Nothing
             My.Settings.Save()
