@@ -36,7 +36,9 @@ Public Module DataReaderExtension
         If structureEntite Is Nothing Then Throw New DataException("Vous devez avoir appelé « InitialiserTransfert » préalablement.")
         Dim bEstNouvelleInstance As Boolean = False
 
-        If structureEntite.IdSourceCle = -1 OrElse Not dataReader.IsDBNull(structureEntite.IdSourceCle) Then
+        If structureEntite.IdSourceCle = -1 Then
+            bEstNouvelleInstance = True
+        ElseIf Not dataReader.IsDBNull(structureEntite.IdSourceCle) Then
             If String.Compare(dataReader.GetValue(structureEntite.IdSourceCle).ToString, structureEntite.ValeurCle) <> 0 Then
                 bEstNouvelleInstance = True
             End If
@@ -276,7 +278,7 @@ Public Module DataReaderExtension
             While dataReader.Read
                 ' Only a key equal to the previous object's is skipped, so keys 1, 1, 2, 1 give
                 ' three objects; order the query by key to group.
-                If String.Compare(pStructure.ValeurCle, dataReader(pStructure.IdSourceCle).ToString) <> 0 Then
+                If pStructure.IdSourceCle = -1 OrElse String.Compare(pStructure.ValeurCle, dataReader(pStructure.IdSourceCle).ToString) <> 0 Then
                     Dim _instance As T = New T()
                     ' Only the root structure's properties are filled here; nested structures are
                     ' not read.
