@@ -13,6 +13,7 @@ Public Class DataRowView
         Dim drv = (From d As DataRow In dtOriginal
                   Where (Convert.ToString(d(ColonneCle)) = strValeurCle)
                   Select d).FirstOrDefault 'La base de données doit être à jour lors de la validation.
+        If drv Is Nothing Then Exit Sub
         For Each dc As DataColumn In dtOriginal.Columns
             If drv(dc.ColumnName) IsNot DBNull.Value Then
                 drvARestaurer(dc.ColumnName) = drv(dc.ColumnName)
