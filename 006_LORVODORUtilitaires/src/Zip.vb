@@ -107,8 +107,16 @@ Public Class Zip
 		fichierCreer.Close()
 		' An upper bound of Length - 1 gives exactly Length bytes. An empty part gives an
 		' empty array and an empty file.
-		Dim fSchema(CInt(contentFile.GetStream().Length - 1)) As Byte
-		contentFile.GetStream().Read(fSchema, 0, fSchema.Length)
-		File.WriteAllBytes(filename, fSchema)
+		Using partStream As Stream = contentFile.GetStream()
+			Dim fSchema(CInt(partStream.Length - 1)) As Byte
+			Dim total As Integer = 0
+			Dim lu As Integer
+			Do While total < fSchema.Length
+				lu = partStream.Read(fSchema, total, fSchema.Length - total)
+				If lu = 0 Then Exit Do
+				total += lu
+			Loop
+			File.WriteAllBytes(filename, fSchema)
+		End Using
 	End Sub
 End Class
