@@ -20,24 +20,26 @@ Partial Public Class MainWindow
     ''' </summary>
     Private Sub MainWindow_ContentRendered(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ContentRendered
         Dim resultCode As Integer = 0
+        Dim fs As FileStream = Nothing
+        Dim listener As TextWriterTraceListener = Nothing
         Try
             ' The log name has one-second resolution, and FileMode.Create overwrites a log from
             ' the same second.
-            Using fs As New FileStream(Path.Combine(RepertoiresLORVODOR.Tempo, String.Format("migration{0}.log", DateTime.Now.ToString("yyyyMMddHHmmss"))), FileMode.Create, FileAccess.Write)
-                'Add a text writer listener on the trace object
-                Trace.Listeners.Add(New TextWriterTraceListener(fs))
-                'With auto-flush option
-                Trace.AutoFlush = True
-                'Migrate the folders
-                Dim bdMigration As New Utilitaires.BD
-                bdMigration.MigrerDossiers()
+            fs = New FileStream(Path.Combine(RepertoiresLORVODOR.Tempo, String.Format("migration{0}.log", DateTime.Now.ToString("yyyyMMddHHmmss"))), FileMode.Create, FileAccess.Write)
+            'Add a text writer listener on the trace object
+            listener = New TextWriterTraceListener(fs)
+            Trace.Listeners.Add(listener)
+            'With auto-flush option
+            Trace.AutoFlush = True
+            'Migrate the folders
+            Dim bdMigration As New Utilitaires.BD
+            bdMigration.MigrerDossiers()
 
-                System.Diagnostics.Trace.WriteLine("Initialisation du délais d'attente")
-                ' The sleep stays inside Using so the last trace lines reach the log before the
-                ' file closes.
-                System.Threading.Thread.Sleep(10000)
-                System.Diagnostics.Trace.WriteLine("Fin.")
-            End Using
+            System.Diagnostics.Trace.WriteLine("Initialisation du délais d'attente")
+            ' The sleep stays inside the Try so the last trace lines reach the log before the
+            ' file closes.
+            System.Threading.Thread.Sleep(10000)
+            System.Diagnostics.Trace.WriteLine("Fin.")
             txtbMessage.Text = "Toutes les opérations sont complétés"
             btnFermer.Visibility = Windows.Visibility.Visible
             imgProgress.Visibility = Windows.Visibility.Collapsed
@@ -51,6 +53,12 @@ Partial Public Class MainWindow
             End If
             ' A nonzero exit code reports failure to the calling process; success leaves 0.
             resultCode = 1000
+        Finally
+            If listener IsNot Nothing Then
+                Trace.Listeners.Remove(listener)
+                listener.Dispose()
+            End If
+            If fs IsNot Nothing Then fs.Dispose()
         End Try
         Me.Close()
 
