@@ -141,7 +141,7 @@ Partial Public Class CalculDesEcarts
                     Throw New ArgumentException
             End Select
             'Vérifier si la page a été afficher pour éviter de le caster en ILorvodorPage comme sa soulèvera une erreur
-            If CType(F.Content, Page).IsLoaded Then
+            If F.Content IsNot Nothing AndAlso CType(F.Content, Page).IsLoaded Then
                 Return CType(F.Content, ILorvodorPage).Contexte
             Else
                 ' Nothing when the active tab's page has not loaded yet; callers must handle it.

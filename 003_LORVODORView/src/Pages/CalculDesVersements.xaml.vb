@@ -9,6 +9,7 @@ Partial Public Class CalculDesVersements
 
 #Region "PageLoaded/UnLoaded"
     Private Sub CalculDesVersements_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
+        RemoveHandler CalculDesVersementsVM.AfficherMessageRequete, AddressOf CalculDesVersements_AfficherMessageRequete
         AddHandler CalculDesVersementsVM.AfficherMessageRequete, AddressOf CalculDesVersements_AfficherMessageRequete
         Me.DataContext = CalculDesVersementsVM
 

@@ -31,6 +31,7 @@ Public Class ChoixMethode
 
     Private Sub emplois_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
         Me.DataContext = ChoixMethodeVM
+        RemoveHandler ChoixMethodeVM.AfficherMessageRequete, AddressOf ChoixMethode_AfficherMessageRequete
         AddHandler ChoixMethodeVM.AfficherMessageRequete, AddressOf ChoixMethode_AfficherMessageRequete
     End Sub
 

@@ -50,6 +50,7 @@ Public Class Modalites
 
     Private Sub Modalites_Loaded(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles Me.Loaded
 
+        RemoveHandler ModalitesVM.AfficherMessageRequete, AddressOf Modalites_AfficherMessageRequete
         AddHandler ModalitesVM.AfficherMessageRequete, AddressOf Modalites_AfficherMessageRequete
         Me.DataContext = ModalitesVM
 

@@ -184,6 +184,7 @@ Partial Public Class Rapport
     Private Sub Rapport_Unloaded(sender As Object, e As RoutedEventArgs) Handles Me.Unloaded
         ' This uses the field directly; it is set by the Loaded handler through RapportVM.
         _rapportVM.Dispose()
+        _rapportVM = Nothing
     End Sub
 
     Public Function OverrideUriCibleAidePage() As Uri Implements ILorvodorPage.OverrideUriCibleAidePage

@@ -101,6 +101,7 @@ Partial Public Class RemunerationGlobale
 
     Private Sub RemunerationGlobale_Unloaded(sender As System.Object, e As System.Windows.RoutedEventArgs) Handles Me.Unloaded
         _remunerationGlobaleVM.Dispose()
+        _remunerationGlobaleVM = Nothing
     End Sub
 
     Private Sub btnOutilRemun_Click(sender As Object, e As System.Windows.RoutedEventArgs) Handles btnOutilRemun.Click

@@ -158,7 +158,7 @@ Namespace Routine
                 With Trace.Listeners
                     .Clear()
                     'Chargement du fichier où sera enregistré le log de l'impression
-                    Using journal = New System.IO.FileStream(Path.Combine(RepertoiresLORVODOR.Tempo, $"rapport_{DateTime.Now.ToString("yyyy-MM-dd_hhmmss")}.log"), System.IO.FileMode.Create, System.IO.FileAccess.Write)
+                    Using journal = New System.IO.FileStream(Path.Combine(RepertoiresLORVODOR.Tempo, $"rapport_{DateTime.Now.ToString("yyyy-MM-dd_HHmmss")}.log"), System.IO.FileMode.Create, System.IO.FileAccess.Write)
                         .Add(New TextWriterTraceListener(journal))
                         ' AutoFlush writes every line through at once, so the log already holds
                         ' everything written before an exception ends the run.
@@ -305,7 +305,7 @@ Namespace Routine
             Dim exportPDF As Export.Pdf.Section.PdfExport = New Export.Pdf.Section.PdfExport()
 
             'Exportation du dossier en cours
-            Dim nomFichier As String = Path.Combine(RepertoiresLORVODOR.Tempo, $"{identifiantFichier}_{DateTime.Now.ToString("yyyy-MM-dd_hhmmss")}.pdf")
+            Dim nomFichier As String = Path.Combine(RepertoiresLORVODOR.Tempo, $"{identifiantFichier}_{DateTime.Now.ToString("yyyy-MM-dd_HHmmss")}.pdf")
             exportPDF.Export(documentRapport, nomFichier)
             ' The key is the report ID, or "Rapports" for the combined document, and Add throws on
             ' a repeated key. The value is the full path under RepertoiresLORVODOR.Tempo, stamped to
