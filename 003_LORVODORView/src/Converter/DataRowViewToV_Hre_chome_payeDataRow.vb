@@ -13,10 +13,14 @@ Public Class DataRowViewToV_Hre_chome_payeDataRow
         Dim retour As DataRowView = Nothing
         If TypeOf value Is LORVODOR.Data.Entites.V_Hre_chome_payeDataSet.V_Hre_chome_payeRow Then
             Dim row As LORVODOR.Data.Entites.V_Hre_chome_payeDataSet.V_Hre_chome_payeRow = CType(value, LORVODOR.Data.Entites.V_Hre_chome_payeDataSet.V_Hre_chome_payeRow)
-            ' The row's position in Table.Rows is reused as its DefaultView position. It is the
-            ' same row only while the default view has no sort or filter and hides no deleted
-            ' rows.
-            retour = row.Table.DefaultView.Item(row.Table.Rows.IndexOf(row))
+            ' The DataRowView of DefaultView that wraps this row is returned. If the default
+            ' view hides the row, the result is Nothing.
+            For Each drv As DataRowView In row.Table.DefaultView
+                If drv.Row Is row Then
+                    retour = drv
+                    Exit For
+                End If
+            Next
         End If
         Return retour
     End Function

@@ -13,9 +13,14 @@ Public Class DataRowViewToV_categ_ResltRow
         Dim retour As DataRowView = Nothing
         If TypeOf value Is LORVODOR.Data.Entites.V_categ_ResltDataSet.V_categ_ResltRow Then
             Dim row As LORVODOR.Data.Entites.V_categ_ResltDataSet.V_categ_ResltRow = CType(value, LORVODOR.Data.Entites.V_categ_ResltDataSet.V_categ_ResltRow)
-            ' The index in Table.Rows is reused in DefaultView. That picks the right row only
-            ' while the default view has no sort or filter and hides no deleted rows.
-            retour = row.Table.DefaultView.Item(row.Table.Rows.IndexOf(row))
+            ' The DataRowView of DefaultView that wraps this row is returned. If the default
+            ' view hides the row, the result is Nothing.
+            For Each drv As DataRowView In row.Table.DefaultView
+                If drv.Row Is row Then
+                    retour = drv
+                    Exit For
+                End If
+            Next
         End If
         Return retour
     End Function

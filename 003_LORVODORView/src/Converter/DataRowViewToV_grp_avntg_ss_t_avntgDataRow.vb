@@ -13,9 +13,14 @@ Public Class DataRowViewToV_grp_avntg_ss_t_avntgDataRow
         Dim retour As DataRowView = Nothing
         If TypeOf value Is LORVODOR.Data.Entites.V_grp_avntg_ss_t_avntgDataSet.V_grp_avntg_ss_t_avntgRow Then
             Dim row As LORVODOR.Data.Entites.V_grp_avntg_ss_t_avntgDataSet.V_grp_avntg_ss_t_avntgRow = CType(value, LORVODOR.Data.Entites.V_grp_avntg_ss_t_avntgDataSet.V_grp_avntg_ss_t_avntgRow)
-            ' The row's position in Table.Rows is used as its DefaultView position. The two line
-            ' up only while the default view is unsorted, unfiltered and hides no deleted rows.
-            retour = row.Table.DefaultView.Item(row.Table.Rows.IndexOf(row))
+            ' The DataRowView of DefaultView that wraps this row is returned. If the default
+            ' view hides the row, the result is Nothing.
+            For Each drv As DataRowView In row.Table.DefaultView
+                If drv.Row Is row Then
+                    retour = drv
+                    Exit For
+                End If
+            Next
         End If
         Return retour
     End Function

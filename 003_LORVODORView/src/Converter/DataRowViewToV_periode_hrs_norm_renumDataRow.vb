@@ -13,9 +13,14 @@ Public Class DataRowViewToV_periode_hrs_norm_renumDataRow
         Dim retour As DataRowView = Nothing
         If TypeOf value Is LORVODOR.Data.Entites.V_periode_hrs_norm_renumDataSet.V_periode_hrs_norm_renumRow Then
             Dim row As LORVODOR.Data.Entites.V_periode_hrs_norm_renumDataSet.V_periode_hrs_norm_renumRow = CType(value, LORVODOR.Data.Entites.V_periode_hrs_norm_renumDataSet.V_periode_hrs_norm_renumRow)
-            ' The index in Table.Rows is used as the index in DefaultView. The two agree only
-            ' while the default view is unsorted, unfiltered and hides no deleted rows.
-            retour = row.Table.DefaultView.Item(row.Table.Rows.IndexOf(row))
+            ' The DataRowView of DefaultView that wraps this row is returned. If the default
+            ' view hides the row, the result is Nothing.
+            For Each drv As DataRowView In row.Table.DefaultView
+                If drv.Row Is row Then
+                    retour = drv
+                    Exit For
+                End If
+            Next
         End If
         Return retour
     End Function
