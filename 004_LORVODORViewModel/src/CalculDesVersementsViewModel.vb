@@ -69,30 +69,29 @@ Partial Public Class CalculDesVersementsViewModel
             ' The mode carried on the category row takes precedence over the lazy fallback in the
             ' ModeVersement getter.
             If (Not Me.CategorieSelectionne.Issdoss_mode_versementNull()) Then _modeVersement = Me.CategorieSelectionne.sdoss_mode_versement
-
-
-            Me.OnPropertyChanged(New PropertyChangedEventArgs("NomCategorie"))
-            Me.OnPropertyChanged(New PropertyChangedEventArgs("DatePremierVersement"))
-            Me.OnPropertyChanged(New PropertyChangedEventArgs("ModeVersement"))
-            Me.OnPropertyChanged(New PropertyChangedEventArgs("EcartCalcDollar"))
-            Me.OnPropertyChanged(New PropertyChangedEventArgs("EcartCalcPourcen"))
-            Me.OnPropertyChanged(New PropertyChangedEventArgs("NbrVersement"))
-            Me.OnPropertyChanged(New PropertyChangedEventArgs("IsTypeSousDossierExercice"))
-            Me.OnPropertyChanged(New PropertyChangedEventArgs("IsTypeSousDossierMaintien"))
-            Me.OnPropertyChanged(New PropertyChangedEventArgs("IsModeVersementDollarSelectionne"))
-            Me.OnPropertyChanged(New PropertyChangedEventArgs("IsModeVersementPourcSelectionne"))
-            Me.OnPropertyChanged(New PropertyChangedEventArgs("IsEcartCategorieDefined"))
-            Me.OnPropertyChanged(New PropertyChangedEventArgs("DateVersement1"))
-            Me.OnPropertyChanged(New PropertyChangedEventArgs("DateVersement2"))
-            Me.OnPropertyChanged(New PropertyChangedEventArgs("DateVersement3"))
-            Me.OnPropertyChanged(New PropertyChangedEventArgs("DateVersement4"))
-            Me.OnPropertyChanged(New PropertyChangedEventArgs("DateVersement5"))
-            Me.OnPropertyChanged(New PropertyChangedEventArgs("IsDateVersement1Visible"))
-            Me.OnPropertyChanged(New PropertyChangedEventArgs("IsDateVersement2Visible"))
-            Me.OnPropertyChanged(New PropertyChangedEventArgs("IsDateVersement3Visible"))
-            Me.OnPropertyChanged(New PropertyChangedEventArgs("IsDateVersement4Visible"))
-            Me.OnPropertyChanged(New PropertyChangedEventArgs("IsDateVersement5Visible"))
         End If
+
+        Me.OnPropertyChanged(New PropertyChangedEventArgs("NomCategorie"))
+        Me.OnPropertyChanged(New PropertyChangedEventArgs("DatePremierVersement"))
+        Me.OnPropertyChanged(New PropertyChangedEventArgs("ModeVersement"))
+        Me.OnPropertyChanged(New PropertyChangedEventArgs("EcartCalcDollar"))
+        Me.OnPropertyChanged(New PropertyChangedEventArgs("EcartCalcPourcen"))
+        Me.OnPropertyChanged(New PropertyChangedEventArgs("NbrVersement"))
+        Me.OnPropertyChanged(New PropertyChangedEventArgs("IsTypeSousDossierExercice"))
+        Me.OnPropertyChanged(New PropertyChangedEventArgs("IsTypeSousDossierMaintien"))
+        Me.OnPropertyChanged(New PropertyChangedEventArgs("IsModeVersementDollarSelectionne"))
+        Me.OnPropertyChanged(New PropertyChangedEventArgs("IsModeVersementPourcSelectionne"))
+        Me.OnPropertyChanged(New PropertyChangedEventArgs("IsEcartCategorieDefined"))
+        Me.OnPropertyChanged(New PropertyChangedEventArgs("DateVersement1"))
+        Me.OnPropertyChanged(New PropertyChangedEventArgs("DateVersement2"))
+        Me.OnPropertyChanged(New PropertyChangedEventArgs("DateVersement3"))
+        Me.OnPropertyChanged(New PropertyChangedEventArgs("DateVersement4"))
+        Me.OnPropertyChanged(New PropertyChangedEventArgs("DateVersement5"))
+        Me.OnPropertyChanged(New PropertyChangedEventArgs("IsDateVersement1Visible"))
+        Me.OnPropertyChanged(New PropertyChangedEventArgs("IsDateVersement2Visible"))
+        Me.OnPropertyChanged(New PropertyChangedEventArgs("IsDateVersement3Visible"))
+        Me.OnPropertyChanged(New PropertyChangedEventArgs("IsDateVersement4Visible"))
+        Me.OnPropertyChanged(New PropertyChangedEventArgs("IsDateVersement5Visible"))
     End Sub
 
     Protected Overrides ReadOnly Property Domaine() As String
