@@ -34,10 +34,10 @@ Public NotInheritable Class TypeSousDossier
 
         ' Fallback: digits and hyphens are stripped and the key is uppercased, and the number is
         ' inserted into the message as {0}. For example, "M2A" gives key "MA" and argument "2".
-        ' Match returns only the first such character, so "M12A" passes "1". A type with no digit
-        ' passes "".
+        ' Match returns the first run of such characters, so "M12A" passes "12". A type with no
+        ' digit passes "".
         If String.IsNullOrEmpty(sousDossierCompleteDescriptif) Then
-            Dim regex As New Regex("[\d-]")
+            Dim regex As New Regex("[\d-]+")
 
             Dim numeroSousDossier As String = regex.Match(nomTypeSousDossier).Value
 

@@ -501,7 +501,7 @@ $$;
 CREATE OR REPLACE FUNCTION dbo.calc_type_desc(p_textes jsonb, p_type varchar)
 RETURNS varchar LANGUAGE sql IMMUTABLE AS $$
     SELECT coalesce(p_textes ->> p_type, replace(p_textes ->> upper(regexp_replace(p_type, '[0-9-]', '', 'g')), '{0}',
-                                                 coalesce(substring(p_type FROM '[0-9-]'), '')), p_type);
+                                                 coalesce(substring(p_type FROM '[0-9-]+'), '')), p_type);
 $$;
 
 -- Chart of the global method: the categories (pay and points, split by predominance) and the male line at their points.
