@@ -133,6 +133,7 @@ Partial Public Class OutilDeCalculViewModel
 
             If Not _avantageValPecuniaireRTSelectionne Is Nothing Then
 
+                Dim ancienSousTypeRT = _sousTypeAvantageRTSelectionne
                 ' Sub-type ids 30 to 34 are looked up by their own id. AjouterRetraite numbers
                 ' "Autres" rows from 30 upward. Every other row is looked up by its benefit
                 ' type.
@@ -153,11 +154,16 @@ Partial Public Class OutilDeCalculViewModel
                                                     Where sta.Type_avantage_id = _avantageValPecuniaireRTSelectionne.Type_avantage_id).FirstOrDefault
 
                 End If
+                If ancienSousTypeRT Is Nothing OrElse _sousTypeAvantageRTSelectionne Is Nothing OrElse ancienSousTypeRT.Sous_type_avntg_id <> _sousTypeAvantageRTSelectionne.Sous_type_avntg_id Then
+                    _avantagesValPecuniairesRTUserControl = Nothing
+                End If
 
             End If
 
             OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs("AvantageValPecuniaireRTSelectionne"))
             OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs("SousTypeAvantageRTSelectionne"))
+            OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs("AvantagesValPecuniairesRTUserControl"))
+            OnPropertyChanged(New System.ComponentModel.PropertyChangedEventArgs("IsTousAvantageRTAutreAssignee"))
             SetEstEtatChange(False)
 
         End Set
@@ -195,7 +201,7 @@ Partial Public Class OutilDeCalculViewModel
         avpDR.Groupe_avantage_id = GroupAvantageSelectionne.Groupe_avantage_id
 
         If sousTypeAvtgDR.Sous_type_avntg_id = AutresID Then
-            Dim lastAvpDR As V_avantage_val_pecuniaireDataSet.V_avantage_val_pecuniaireRow = (From avp In avpDT
+            Dim lastAvpDR As V_avantage_val_pecuniaireDataSet.V_avantage_val_pecuniaireRow = (From avp In avpDT Where avp.RowState <> System.Data.DataRowState.Deleted
                                                                                                     Order By avp.Sous_type_avntg_id).LastOrDefault
 
             If Not lastAvpDR Is Nothing Then

@@ -254,7 +254,7 @@ Partial Public Class OutilDeCalculViewModel
         ' give 25.
         If sousTypeAvtgDR.Sous_type_avntg_id = AutresID Then
             ' Trouver le mot-clé du dernier ajouté
-            Dim lastAutreAvantage = avpDT.OrderBy(Function(avp As V_avantage_val_pecuniaireDataSet.V_avantage_val_pecuniaireRow) avp.Sous_type_avntg_id).LastOrDefault
+            Dim lastAutreAvantage = avpDT.Where(Function(avp As V_avantage_val_pecuniaireDataSet.V_avantage_val_pecuniaireRow) avp.RowState <> System.Data.DataRowState.Deleted).OrderBy(Function(avp As V_avantage_val_pecuniaireDataSet.V_avantage_val_pecuniaireRow) avp.Sous_type_avntg_id).LastOrDefault
 
             If lastAutreAvantage IsNot Nothing Then
                 newAssurance.Sous_type_avntg_id = lastAutreAvantage.Sous_type_avntg_id + 1
