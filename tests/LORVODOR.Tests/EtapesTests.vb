@@ -259,14 +259,15 @@ Public Class EtapesTests
         Assert.Equal(3, New V_Sommaire_Remun_AVP(_id).GetData(New V_Sommaire_Remun_AVPCritere With {.Groupe_avantage_id = g}).Count)
     End Sub
 
-    ''' <summary>J31, insurance tab: a life insurance added and saved as the tab does, read back in its detail and master grids.</summary>
+    ''' <summary>J31, insurance tab: a life insurance added and saved as the tab does, read back in its detail and master grids;
+    ''' then the group tab: the category assigned to the group, which keeps its name, is saved.</summary>
     <Fact>
     Public Sub OutilDeCalcul_AssuranceAjouteeRelueParSesGrilles()
         Dim groupe = New Groupe_avantageDataSet.Groupe_avantageDataTable().NewGroupe_avantageRow()
         groupe.nom_group_avantage = "Bureau"
         groupe.Sous_dossierID = _sd
         Call New Groupe_avantage(_id, _sd).Insert(groupe)
-        Categorie("Commis")
+        Dim commis = Categorie("Commis")
         Dim vm As New OutilDeCalculViewModel(New MainWindowDataContext("3.1.2.0") With {.DossiersID = _id})
         vm.TabAffiche = OutilDeCalculViewModel.Tabs.TabAssurances
         vm.GroupAvantageSelectionne = groupe
@@ -284,6 +285,13 @@ Public Class EtapesTests
         Assert.True(vie.avp_id > 0)
         Assert.Equal(2.5D, vie.avp_valeur)
         Assert.Equal(20, vm.AvantagesValPecuniairesAss.Single().Sous_type_avntg_id)
+
+        ' The group keeps its own name: it is no duplicate of itself (OCC-000002).
+        vm.TabAffiche = OutilDeCalculViewModel.Tabs.TabGroupeVise
+        vm.GroupAvantageSelectionne = vm.GroupesAvantages.Single(Function(g) g.nom_group_avantage = "Bureau")
+        vm.AssignerCategorie(commis.categ_empl_ID)
+        Assert.True(vm.Sauvegarder())
+        Assert.Equal(groupe.Groupe_avantage_id, New Categorie_Emploi(_id).GetData(New Categorie_EmploiCritere With {.Sous_dossierID = _sd}).Single().groupe_avantage_id)
     End Sub
 
     ''' <summary>J37: the posting page saves who carried out the maintenance and the committee it names, replacing the sub-file's.</summary>
