@@ -257,6 +257,9 @@ Public Class EtapesTests
         Assert.Equal("Pauses", heures.Single(Function(h) h.Sous_type_avntg_id = 5).Grp_avntg_ss_t_avntg_Desc)
         Assert.Equal(15D, heures.Single(Function(h) h.Sous_type_avntg_id = 6).Nb_hres)
         Assert.Equal(3, New V_Sommaire_Remun_AVP(_id).GetData(New V_Sommaire_Remun_AVPCritere With {.Groupe_avantage_id = g}).Count)
+
+        ' "Supprimer" with "Autres" still chosen, when no other-leave row counts 365 days.
+        Assert.True(outil.Supprimer())
     End Sub
 
     ''' <summary>J31, insurance tab: a life insurance added and saved as the tab does, read back in its detail and master grids;
