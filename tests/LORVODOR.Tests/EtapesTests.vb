@@ -263,7 +263,8 @@ Public Class EtapesTests
     End Sub
 
     ''' <summary>J31, insurance tab: a life insurance added and saved as the tab does, read back in its detail and master grids;
-    ''' then the group tab: the category assigned to the group, which keeps its name, is saved.</summary>
+    ''' the retirement tab's "Autres" deleted with nothing stored; the group tab: the category assigned to the group, which
+    ''' keeps its name, is saved.</summary>
     <Fact>
     Public Sub OutilDeCalcul_AssuranceAjouteeRelueParSesGrilles()
         Dim groupe = New Groupe_avantageDataSet.Groupe_avantageDataTable().NewGroupe_avantageRow()
@@ -288,6 +289,12 @@ Public Class EtapesTests
         Assert.True(vie.avp_id > 0)
         Assert.Equal(2.5D, vie.avp_valeur)
         Assert.Equal(20, vm.AvantagesValPecuniairesAss.Single().Sous_type_avntg_id)
+
+        ' The retirement tab: "Supprimer" on "Autres" when no retirement is stored.
+        vm.TabAffiche = OutilDeCalculViewModel.Tabs.TabRetraite
+        vm.SousTypeAvantageRTSelectionne = vm.SousTypesAvantagesRetraite.Single(Function(s) s.Sous_type_avntg_id < 0)
+        Assert.Empty(vm.AvantagesValPecuniairesRTUserControl)
+        Assert.True(vm.Supprimer())
 
         ' The group keeps its own name: it is no duplicate of itself (OCC-000002).
         vm.TabAffiche = OutilDeCalculViewModel.Tabs.TabGroupeVise
