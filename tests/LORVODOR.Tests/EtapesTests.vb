@@ -360,7 +360,8 @@ Public Class EtapesTests
         Assert.True(New GestionEvenementViewModel(New MainWindowDataContext("3.1.2.0") With {.DossiersID = _id}).EstModeEvenement)
     End Sub
 
-    ''' <summary>J40: holders of the categories, a lump-sum calculation kept and removed, the gaps of the events by category.</summary>
+    ''' <summary>J40: holders of the categories, a lump-sum calculation kept and removed, the gaps of the events by category; a kept
+    ''' calculation with no result yet calculated.</summary>
     <Fact>
     Public Sub CalculIndemnite_TitulairesCalculsEtEcartsDesEvenements()
         Dim commis = Categorie("Commis", "F")
@@ -385,6 +386,11 @@ Public Class EtapesTests
 
         service.SupprimerCalculIndemnite(New IntrantSupprimerCalculIndemnite With {.IdIndemnite = calcul.IndemniteID.Value})
         Assert.Empty(service.ObtenirCalculIndemnite(New IntrantObtenirCalculIndemnite With {.IdSousDossier = _sd}).ListeCalculIndemnite)
+
+        ' A calculation kept with no result yet (no XML) gives no result when calculated.
+        service.EnregistrerCalculIndemnite(New IntrantEnregistrerCalculIndemnite With {.CalculIndemnite = New CalculIndemnite With {.SousDossierID = _sd, .NumeroCategorieEmploi = 1, .NomTitulaire = "Tremblay"}})
+        Dim sansResultat = service.ObtenirCalculIndemnite(New IntrantObtenirCalculIndemnite With {.IdSousDossier = _sd}).ListeCalculIndemnite.Single()
+        Assert.Null(service.CalculerIndemnite(New IntrantCalculerIndemnite With {.IdSousDossier = _sd, .IdIndemnite = sansResultat.IndemniteID.Value, .DatePremierVersement = New Date(2022, 1, 1), .ModeVersement = "$"}).ResultatCalculerIndemnite)
     End Sub
 
     ''' <summary>Step checks of J18 on the gap steps: points not entered (NAV-350000), modality missing (NAV-360000), gap not computed.</summary>
