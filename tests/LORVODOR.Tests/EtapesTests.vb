@@ -70,7 +70,8 @@ Public Class EtapesTests
         Return service.ObtenirListeEvenement(New IntrantObtenirListeEvenement With {.SousDossierMaintienID = _sd}).ListeEvenements.Single(Function(e) e.TitreEvenement = titre)
     End Function
 
-    ''' <summary>J22 and the first step check: jobs are numbered in their sub-file; a job without category blocks (NAV-190000).</summary>
+    ''' <summary>J22 and the first step check: jobs are numbered in their sub-file; a job without category blocks (NAV-190000),
+    ''' and so does a sub-file without category, whatever the other sub-files hold (NAV-200000).</summary>
     <Fact>
     Public Sub Emplois_NumerotesEtNonAssignesComptes()
         Dim commis = Categorie("Commis")
@@ -85,6 +86,18 @@ Public Class EtapesTests
         Assert.Equal(0, emplois.GetNombreEmploisNonAssignes(New EmploisCritere With {.Sous_dossierID = _sd}))
         emplois.Delete(premier.empl_id)
         Assert.Equal("Aide", emplois.GetData(New EmploisCritere With {.Sous_dossierID = _sd}).Single().empl_titre)
+
+        ' The check of the method-choice step: with no category left in the sub-file, those of another sub-file (an
+        ' event's) do not count (NAV-200000).
+        emplois.Delete(second.empl_id)
+        Call New Categorie_Emploi(_id).Delete(commis.categ_empl_ID)
+        Categorie("Commis", sd:=Evenement("Hausse", New Date(2021, 5, 1)).SousDossierID)
+        Dim sousDossier As New Sous_dossier(_id)
+        Dim sd = sousDossier.GetData(New Sous_dossierCritere With {.Sous_dossierID = _sd}).Single()
+        sd.sdoss_taille_entreprise = 1 : sd.sdoss_date_delai_real = New Date(2021, 12, 31)
+        sousDossier.Update(sd)
+        Dim page As New ChoixMethodeViewModel(New MainWindowDataContext("3.1.2.0") With {.DossiersID = _id})
+        Assert.Equal(page.GetDomaineValeurMessage("NAV-200000"), page.ValiderEtape(Nothing).Message.Trim())
     End Sub
 
     ''' <summary>J23: categories are numbered; deleting one frees its jobs.</summary>
