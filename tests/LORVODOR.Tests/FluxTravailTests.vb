@@ -117,6 +117,12 @@ Public Class FluxTravailTests
         Assert.Equal("4_5", contexte.IDEtapeAffichage)
         Assert.Equal("4_2_3", contexte.GetEtapeIDParTabIdUri("TabChoix", New Uri("Pages/CalculDesEcarts.xaml", UriKind.Relative)))
 
+        ' The posting is the last step: there is no next one, so the move fails and the step stays.
+        Assert.True(contexte.NaviguerAEtapeAffichage())
+        Assert.Null(contexte.IDEtapeSuivante)
+        Assert.False(contexte.PasserAEtapeSuivante())
+        Assert.Equal("4_5", contexte.IDEtapeCourante)
+
         ' As MainWindow: the page of the target step validates it, and a message cancels the move.
         contexte.PreviewEtapeChangedHandler = Sub(s, e)
                                                   If e.Etape.Uri.ToString() = "Pages/predominancesexuelle.xaml" Then
