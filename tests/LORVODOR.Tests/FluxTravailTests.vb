@@ -261,6 +261,10 @@ Public Class FluxTravailTests
         Dim routine As New GenererRapport(contexte) With {.ListeRapport = {archive}, .ValiderAvecHistorique = True, .SousDossierID = contexte.SousDossierID}
         routine.Executer()
         Assert.Equal(Path.Combine(RepertoiresLORVODOR.Rapports_Affichage, nom), routine.RapportGeneres("10_49Affichage"))
+
+        ' The grid clearing its selection leaves no reports.
+        historique.SousDossierSelectionne = Nothing
+        Assert.Null(historique.Rapports)
     End Sub
 
 End Class
