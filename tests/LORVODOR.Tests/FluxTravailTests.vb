@@ -262,6 +262,12 @@ Public Class FluxTravailTests
         routine.Executer()
         Assert.Equal(Path.Combine(RepertoiresLORVODOR.Rapports_Affichage, nom), routine.RapportGeneres("10_49Affichage"))
 
+        ' Once the archived PDF is gone, the posting is generated again.
+        File.Delete(Path.Combine(RepertoiresLORVODOR.Rapports_Affichage, nom))
+        routine = New GenererRapport(contexte) With {.ListeRapport = {archive}, .ValiderAvecHistorique = True, .SousDossierID = contexte.SousDossierID}
+        routine.Executer()
+        Assert.StartsWith(RepertoiresLORVODOR.Tempo, routine.RapportGeneres("10_49Affichage"))
+
         ' The grid clearing its selection leaves no reports.
         historique.SousDossierSelectionne = Nothing
         Assert.Null(historique.Rapports)
