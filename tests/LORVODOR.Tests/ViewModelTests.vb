@@ -18,4 +18,13 @@ Public Class ViewModelTests
         Assert.Equal(etat, New ContexteHistorique(ligne).EtatApplication)
     End Sub
 
+    ''' <summary>The maintenance number is read whole from the sub-file type, from the tenth on too.</summary>
+    <Theory>
+    <InlineData("M2A", 2)>
+    <InlineData("M12A", 12)>
+    <InlineData("M10NA", 10)>
+    Public Sub GetNbMaintient_NumeroEntier(type As String, numero As Integer)
+        Assert.Equal(numero, TypeSousDossier.GetNbMaintient(type))
+    End Sub
+
 End Class
