@@ -115,6 +115,7 @@ Public Class BaseDeDonneesTests
         Dim contexte = BaseDeDonneesTests.Contexte()
         Assert.Equal("Le traitement est terminé.", New MiseAJourBDProgiciel(contexte).TraitementCompleteDescription)
         Assert.Equal("Évaluation du maintien 2 – affichage", Enums.TypeSousDossier.DescriptionSousDossier("M2A", contexte, False))
+        Assert.Equal("Évaluation du maintien 12 – affichage", Enums.TypeSousDossier.DescriptionSousDossier("M12A", contexte, False))
         Assert.Contains(New DomaineValeur().GetData(New DomaineValeurCritere With {.Domaine = "categorie_emploi"}), Function(m) m.ID = "OUV-000007")
         Assert.Contains(New DomaineValeur().GetData(New DomaineValeurCritere With {.Domaine = "Categorie_Emploi"}), Function(m) m.ID = "OUV-000007")
     End Sub

@@ -134,12 +134,13 @@ Public Class CalculsTests
         Assert.Equal(3.0, f.Ecart_methd_inv_paire)
     End Sub
 
-    ''' <summary>J33: an exercise pays a gap of 3.00 $/h (10 %) in 4 yearly payments of 0.75; a maintenance pays its gap once.</summary>
+    ''' <summary>J33: an exercise pays a gap of 3.00 $/h (10 %) in 4 yearly payments of 0.75; a maintenance (the twelfth) pays its
+    ''' gap once, and its report data names it by its whole number.</summary>
     <Fact>
     Public Sub CalculDesVersements_ExerciceEnVersementsEgauxMaintienEnUn()
         Dim e As Integer = _d.SousDossier("EA", {1, 20, "F", 300})
         _d.Sql("UPDATE dbo.categorie_emploi SET categ_ecart_calc_dollar = 3, categ_ecart_calc_pourcen = 0.1, categ_nbr_versement = 4 WHERE sous_dossierid = @p0", e)
-        Dim m As Integer = _d.SousDossier("M1A", {1, 20, "F", 300})
+        Dim m As Integer = _d.SousDossier("M12A", {1, 20, "F", 300})
         _d.Sql("UPDATE dbo.categorie_emploi SET categ_ecart_calc_dollar = 2 WHERE sous_dossierid = @p0", m)
 
         Dim exercice = New V_categ_CalculDesVersements(_id).GetData(New V_categ_CalculDesVersementsCritere With {.Sous_dossierID = e}).Single()
@@ -151,6 +152,8 @@ Public Class CalculsTests
         Dim maintien = New V_categ_CalculDesVersements(_id).GetData(New V_categ_CalculDesVersementsCritere With {.Sous_dossierID = m}).Single()
         Assert.Equal(1, maintien.categ_nbr_versement)
         Assert.Equal(2D, maintien.Versement_1)
+        Dim affichage = New Rapports(New LORVODOR.BD.Entreprise(_id)).GetData("GetV_AffichageSousDossier", {New SqlParameter("@sous_dossierID", SqlDbType.Int) With {.Value = m}})
+        Assert.Equal("Évaluation du maintien 12 – affichage", affichage.Rows(0)("sdoss_type_desc"))
     End Sub
 
     ''' <summary>J36/J38: an event of 2022-01-15 under a maintenance whose exercise paid from 2020-06-01; the exercise gap
