@@ -380,6 +380,18 @@ Public Class EtapesTests
         commis.categ_valeur_pontg = 300 : commis.categ_choix_mod_ind = 1 : commis.categ_ecart_calc_dollar = 0.5D
         categories.Update(commis)
         Assert.Equal({1, 0, 0}, {categories.GetNbPonderationNullMethodeAutreSousDossier(_sd), categories.GetNbCategorieChoixModaliteNulle(_sd), categories.GetNbCategorieEcartNull(_sd)})
+
+        ' The saved first payment date cleared on the modality and payment pages: it stays empty and the modality page does not save.
+        Dim contexte As New MainWindowDataContext("3.1.2.0") With {.DossiersID = _id}
+        contexte.SousDossier.sdoss_date_premier_versement = New Date(2024, 6, 1)
+        Call New Sous_dossier(_id).Update(contexte.SousDossier)
+        Dim modalites As New ModalitesViewModel(contexte)
+        modalites.DatePremierVersement = Nothing
+        Assert.Null(modalites.DatePremierVersement)
+        Assert.False(modalites.Sauvegarder())
+        Dim versements As New CalculDesVersementsViewModel(contexte)
+        versements.DatePremierVersement = Nothing
+        Assert.Null(versements.DatePremierVersement)
     End Sub
 
 End Class
