@@ -117,6 +117,12 @@ Public Class FluxTravailTests
         Assert.Equal("4_5", contexte.IDEtapeAffichage)
         Assert.Equal("4_2_3", contexte.GetEtapeIDParTabIdUri("TabChoix", New Uri("Pages/CalculDesEcarts.xaml", UriKind.Relative)))
 
+        ' The posting is the last step: there is no next one, so the move fails and the step stays.
+        Assert.True(contexte.NaviguerAEtapeAffichage())
+        Assert.Null(contexte.IDEtapeSuivante)
+        Assert.False(contexte.PasserAEtapeSuivante())
+        Assert.Equal("4_5", contexte.IDEtapeCourante)
+
         ' As MainWindow: the page of the target step validates it, and a message cancels the move.
         contexte.PreviewEtapeChangedHandler = Sub(s, e)
                                                   If e.Etape.Uri.ToString() = "Pages/predominancesexuelle.xaml" Then
@@ -255,6 +261,16 @@ Public Class FluxTravailTests
         Dim routine As New GenererRapport(contexte) With {.ListeRapport = {archive}, .ValiderAvecHistorique = True, .SousDossierID = contexte.SousDossierID}
         routine.Executer()
         Assert.Equal(Path.Combine(RepertoiresLORVODOR.Rapports_Affichage, nom), routine.RapportGeneres("10_49Affichage"))
+
+        ' Once the archived PDF is gone, the posting is generated again.
+        File.Delete(Path.Combine(RepertoiresLORVODOR.Rapports_Affichage, nom))
+        routine = New GenererRapport(contexte) With {.ListeRapport = {archive}, .ValiderAvecHistorique = True, .SousDossierID = contexte.SousDossierID}
+        routine.Executer()
+        Assert.StartsWith(RepertoiresLORVODOR.Tempo, routine.RapportGeneres("10_49Affichage"))
+
+        ' The grid clearing its selection leaves no reports.
+        historique.SousDossierSelectionne = Nothing
+        Assert.Null(historique.Rapports)
     End Sub
 
 End Class
