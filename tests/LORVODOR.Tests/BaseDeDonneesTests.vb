@@ -360,22 +360,27 @@ Public Class BaseDeDonneesTests
 
     ''' <summary>
     ''' J42: BD.MigrerDossiers goes through every LORVODOR database of the server; one whose dossier belongs to another
-    ''' Windows account stays where it is, with its catalog row. (A dossier of the current account would be moved, which
-    ''' needs Windows file ACLs: not under Mono.)
+    ''' Windows account stays where it is, with its catalog row, and so does one that has no catalog row. (A dossier of
+    ''' the current account would be moved, which needs Windows file ACLs: not under Mono.)
     ''' </summary>
     <Fact>
     Public Sub MigrerDossiers_LaisseLeDossierDUnAutreCompte()
         Dim dossier = CreerDossier()
+        Dim sansInscription = CreerDossier()
         Try
             dossier.doss_user_nt = "AUTRE\usager"
             Call New Dossiers().Update(dossier)
+            ' A database without its catalog row has no known owner: it is passed over and the run goes on.
+            Call New Dossiers().Delete(sansInscription.DossiersID)
             Using bd As New Utilitaires.BD()
                 bd.MigrerDossiers()
                 Assert.True(bd.EstBdExistante(dossier.doss_Nom_BD))
+                Assert.True(bd.EstBdExistante(sansInscription.doss_Nom_BD))
             End Using
             Dim apres = New Dossiers().GetData(New DossiersCritere With {.DossiersID = dossier.DossiersID}).Single()
             Assert.Equal({dossier.doss_Nom_BD, "AUTRE\usager"}, {apres.doss_Nom_BD, apres.doss_user_nt})
         Finally
+            SupprimerDossier(sansInscription)
             SupprimerDossier(dossier)
         End Try
     End Sub
