@@ -41,11 +41,16 @@ Public Class RecuperationTests
 
     <Fact>
     Public Sub Rechercher_GardeLesFichiersLORVODOR()
-        For Each f In {"u/Dossiers/LORVODOR1.mdf", "v/LORVODOR2.mdf", "v/Autre.mdf"}
+        ' The same name in two users' folders is listed once; each file was saved in 2020 and read since.
+        For Each f In {"u/Dossiers/LORVODOR1.mdf", "v/LORVODOR1.mdf", "v/LORVODOR2.mdf", "v/Autre.mdf"}
             Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(_racine, f)))
             File.WriteAllText(Path.Combine(_racine, f), "")
+            File.SetLastWriteTime(Path.Combine(_racine, f), #2020-01-02#)
+            File.SetLastAccessTime(Path.Combine(_racine, f), #2024-05-06#)
         Next
-        Assert.Equal({"LORVODOR1", "LORVODOR2"}, Rechercher().Fichiers.Select(Function(f) f.NomFichier).OrderBy(Function(n) n).ToArray())
+        Dim fichiers = Rechercher().Fichiers
+        Assert.Equal({"LORVODOR1", "LORVODOR2"}, fichiers.Select(Function(f) f.NomFichier).OrderBy(Function(n) n).ToArray())
+        Assert.All(fichiers, Sub(f) Assert.Equal(#2020-01-02#, f.DateDernierEnregistrement))
     End Sub
 
     ''' <summary>
