@@ -290,7 +290,8 @@ Public Class BaseDeDonneesTests
     ''' <summary>
     ''' J21: the sub-file page saves edited company information through CreerDossier in update mode; an empty name is
     ''' refused and so is a new size for a maintenance sub-file (NAV-140000); a new name is confirmed first (NAV-170000), and
-    ''' the reload after the save keeps the sub-file's own steps. (On an initial exercise sub-file the page
+    ''' the reload after the save keeps the sub-file's own steps. Switching to the initial exercise clears the evaluation
+    ''' date, and is refused beside a sub-file without a type (NAV-120000). (On an initial exercise sub-file the page
     ''' reaches a setter whose signature holds WPF's MessageBoxButton, which does not load under Mono.)
     ''' </summary>
     <Fact>
@@ -329,6 +330,21 @@ Public Class BaseDeDonneesTests
             Assert.Equal(dossier.doss_nom_entreprise & " inc.", modifie.doss_nom_entreprise)
             Assert.Equal(dossier.doss_Nom_BD, modifie.doss_Nom_BD)
             Assert.Equal("M1A", SousDossiers(dossier.DossiersID).Single().sdoss_type)
+
+            ' Switching the maintenance to the initial exercise clears its evaluation date.
+            Assert.Equal(Date.Today, page.DateEvaluationMaintient.Value)
+            page.ActiviteARealiser = Enums.ActiviteARealiser.ActiviteARealiserEnum.ExerciceInitial
+            Assert.Null(page.DateEvaluationMaintient)
+            ' Beside a closed sub-file without a type, the M1A sub-file is refused that switch (NAV-120000).
+            Dim sansType = New Sous_dossier(dossier.DossiersID).DupliquerSousDossier(SousDossiers(dossier.DossiersID).Single().Sous_dossierID, fermerSousDossierSource:=False)
+            sansType.Setsdoss_typeNull()
+            sansType.sdoss_date_effective = Date.Today
+            Call New Sous_dossier(dossier.DossiersID).Update(sansType)
+            page = New SousDossierViewModel(BaseDeDonneesTests.Contexte(dossier.DossiersID), Nothing)
+            Dim refus As New List(Of String)
+            AddHandler page.PropertyException, Sub(s, e) refus.Add(e.Message)
+            page.ActiviteARealiser = Enums.ActiviteARealiser.ActiviteARealiserEnum.ExerciceInitial
+            Assert.Equal({page.GetDomaineValeurMessage("NAV-120000")}, refus)
         Finally
             SupprimerDossier(dossier)
         End Try
