@@ -124,7 +124,7 @@ Public Class AssistantRecuperation
                 Me._estInfoProgicielDisponible = IO.File.Exists(PathCopieXmlProgicielLORVODOR)
                 Try
                     ' On verifie si la DB Progiciel LORVODOR est instancié
-                    Utilitaires.BD.GetNoVersionBDProgiciLORVODOR()
+                    Utilitaires.BD.GetNoVersionBDProgicielLORVODOR()
                     Me._estInfoProgicielDisponible = True
                     Me.EstBDProgicielLORVODORDisponible = True
                 Catch ex As Exception

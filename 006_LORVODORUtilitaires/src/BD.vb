@@ -946,7 +946,7 @@ Public Class BD
         Return result > 0
     End Function
 
-    Public Shared Function GetNoVersionBDProgiciLORVODOR() As String
+    Public Shared Function GetNoVersionBDProgicielLORVODOR() As String
         Dim result As String = Nothing
         Using connexion As New SqlConnection(GetConnectionString("ProgicielLORVODOR"))
             connexion.Open()
@@ -994,7 +994,7 @@ Public Class BD
     ''' The delete and the insert are not in one transaction, so a failed insert leaves no
     ''' VERSION row.
     ''' </summary>
-    Public Shared Function UpdateNoVersionBDProgiciLORVODOR(ByVal noVersion As String) As Boolean
+    Public Shared Function UpdateNoVersionBDProgicielLORVODOR(ByVal noVersion As String) As Boolean
         Dim result As Integer
         Using connexion As New SqlConnection(GetConnectionString("ProgicielLORVODOR"))
             connexion.Open()

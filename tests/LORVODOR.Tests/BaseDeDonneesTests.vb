@@ -101,7 +101,7 @@ Public Class BaseDeDonneesTests
         End Try
         Assert.True(Utilitaires.BD.TesterConnexion())
         Assert.Contains(_fixture.Resultat, {Utilitaires.BD.ResultatValidationConfiguration.BdCrees, Utilitaires.BD.ResultatValidationConfiguration.Reussis})
-        Assert.Equal("3.1.2.0", Utilitaires.BD.GetNoVersionBDProgiciLORVODOR())
+        Assert.Equal("3.1.2.0", Utilitaires.BD.GetNoVersionBDProgicielLORVODOR())
         Assert.Equal(Utilitaires.BD.DEFAULT_COLLATION, Utilitaires.BD.GetCollation("ProgicielLORVODOR"))
         Assert.True(New MiseAJourBDProgiciel(Contexte()).EstAJour)
         ' A second start finds everything in place.

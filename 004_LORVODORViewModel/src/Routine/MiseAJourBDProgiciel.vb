@@ -21,12 +21,12 @@ Public Class MiseAJourBDProgiciel
 
     Public ReadOnly Property EstAJour() As Boolean
         Get
-            Return Utilitaires.BD.GetNoVersionBDProgiciLORVODOR = NoVersionRequis
+            Return Utilitaires.BD.GetNoVersionBDProgicielLORVODOR = NoVersionRequis
         End Get
     End Property
 
     Public Overrides Sub Executer()
-        Dim version As String = Utilitaires.BD.GetNoVersionBDProgiciLORVODOR
+        Dim version As String = Utilitaires.BD.GetNoVersionBDProgicielLORVODOR
 
         If version <> NoVersionRequis Then
             Dim modele As New List(Of String)(Directory.GetDirectories(Path.Combine(RepertoiresLORVODOR.Main, "progicielLORVODOR")))
@@ -40,7 +40,7 @@ Public Class MiseAJourBDProgiciel
 
                 version = Path.GetFileName(modele(j))
                 j += 1
-                Utilitaires.BD.UpdateNoVersionBDProgiciLORVODOR(version)
+                Utilitaires.BD.UpdateNoVersionBDProgicielLORVODOR(version)
             End While
         End If
 
