@@ -1,11 +1,11 @@
 Public Class Entreprise
     Inherits Base.BDBase
 
-    Private _nomBaseDeDonnes As String
+    Private _nomBaseDeDonnees As String
 
     Protected Overrides ReadOnly Property Catalog() As String
         Get
-            Return NomBaseDeDonnes
+            Return NomBaseDeDonnees
         End Get
     End Property
 
@@ -18,16 +18,16 @@ Public Class Entreprise
         Me.DossierID = dossierID
     End Sub
 
-    Public ReadOnly Property NomBaseDeDonnes As String
+    Public ReadOnly Property NomBaseDeDonnees As String
         Get
             ' Cached after the first lookup; changing DossierID later does not refresh it, and
             ' an empty answer is queried again.
-            If String.IsNullOrEmpty(_nomBaseDeDonnes) Then
+            If String.IsNullOrEmpty(_nomBaseDeDonnees) Then
                 Dim mainBd As New Main()
-                _nomBaseDeDonnes = mainBd.GetDossierNomBd(Me.DossierID)
+                _nomBaseDeDonnees = mainBd.GetDossierNomBd(Me.DossierID)
             End If
 
-            Return _nomBaseDeDonnes
+            Return _nomBaseDeDonnees
         End Get
     End Property
 End Class
