@@ -21,7 +21,7 @@ Public Class BD
     Public Const DEFAULT_COLLATION As String = "French_CI_AS"
 
     Public Const EXTENSION_FICHIER As String = "lorvodor"
-    Public Const NOM_FICHIER_META_DONNESS As String = "dossier.xml"
+    Public Const NOM_FICHIER_META_DONNEES As String = "dossier.xml"
     Public Const NOM_FICHIER_VERSION As String = "Version"
 
     Public Const LOCALDB_UTILITY_PATH As String = "C:\Program Files\Microsoft SQL Server\110\Tools\Binn\SqlLocalDB.exe"
