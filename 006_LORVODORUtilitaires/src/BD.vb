@@ -325,7 +325,7 @@ Public Class BD
     ''' An absent database is attached from its .mdf alone. An attached one is cycled through
     ''' single-user, offline, online and multi-user.
     ''' </summary>
-    Public Function AttachDB(ByVal nomDb As String, ByVal source As String, ByVal verifierApptnceASqlServer As Boolean) As Boolean
+    Public Function AttachDB(ByVal nomDb As String, ByVal source As String, ByVal verifierAppartenanceASqlServer As Boolean) As Boolean
         Trace.WriteLine("Début AttachDB")
         Trace.Indent()
         Trace.WriteLine(String.Format("Me.Serveur.Databases.Contains({0}) : {1}", nomDb, Serveur.Databases.Contains(nomDb)))
@@ -333,8 +333,8 @@ Public Class BD
             Dim filecol As New System.Collections.Specialized.StringCollection()
             filecol.Add(source)
 
-            Trace.WriteLine(String.Format("verifierApptnceASqlServer : {0}", verifierApptnceASqlServer))
-            If verifierApptnceASqlServer Then
+            Trace.WriteLine(String.Format("verifierApptnceASqlServer : {0}", verifierAppartenanceASqlServer))
+            If verifierAppartenanceASqlServer Then
                 Trace.WriteLine("Connexion à SQL SERVER")
                 Dim format As String = ConfigurationManager.ConnectionStrings("DB").ConnectionString
                 Dim connectionString As String = String.Format(format, GetNomSGBD(False), "Master", "sa", SA_PWD)
