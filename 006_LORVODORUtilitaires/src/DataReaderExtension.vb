@@ -243,12 +243,12 @@ Public Module DataReaderExtension
     ''' <summary>
     ''' Convertie le PropertyInfo en MetaProprieté.
     ''' </summary>
-    ''' <param name="pPropieteInfo">La propriété à convertir.</param>
+    ''' <param name="pProprieteInfo">La propriété à convertir.</param>
     ''' <returns>Une MetaProprieté.</returns>
-    Private Function ObtenirMeta(ByVal pPropieteInfo As PropertyInfo) As MetaPropriete
+    Private Function ObtenirMeta(ByVal pProprieteInfo As PropertyInfo) As MetaPropriete
         Dim accessoire As MetaPropriete = New MetaPropriete
-        If pPropieteInfo.GetCustomAttributes(GetType(NomChampAttribute), False).Any Then
-            Dim champ As NomChampAttribute = DirectCast(pPropieteInfo.GetCustomAttributes(GetType(NomChampAttribute), False)(0), NomChampAttribute)
+        If pProprieteInfo.GetCustomAttributes(GetType(NomChampAttribute), False).Any Then
+            Dim champ As NomChampAttribute = DirectCast(pProprieteInfo.GetCustomAttributes(GetType(NomChampAttribute), False)(0), NomChampAttribute)
 
             If champ.EstExclus Then
                 Return Nothing
@@ -260,7 +260,7 @@ Public Module DataReaderExtension
             accessoire.EstCle = champ.EstCle
             accessoire.Prefixe = champ.Prefixe
         Else
-            accessoire.Nom = pPropieteInfo.Name
+            accessoire.Nom = pProprieteInfo.Name
         End If
         Return accessoire
     End Function
