@@ -114,8 +114,8 @@ Namespace Fichiers
             If Directory.Exists(pRepertoireSource) Then
                 ValiderDossier(pRepertoireDestination)
                 Dim fichier As FileInfo
-                For Each nomFIchier As String In Directory.GetFiles(pRepertoireSource)
-                    fichier = New FileInfo(nomFIchier)
+                For Each nomFichier As String In Directory.GetFiles(pRepertoireSource)
+                    fichier = New FileInfo(nomFichier)
                     ' Files already in the destination are kept and never overwritten, so running
                     ' again only adds what is missing.
                     If Not (File.Exists(Path.Combine(pRepertoireDestination, fichier.Name))) Then
