@@ -33,13 +33,13 @@ Public Class Historique_Affichage
     ''' the procedure's declaration exactly, spelling included. Renaming one here alone breaks the
     ''' call.
     ''' </summary>
-    Public Sub DupliquerHistorique(ByVal sous_dossierIDSource As Integer, ByVal sous_dossierIDDestinaton As Integer)
+    Public Sub DupliquerHistorique(ByVal sous_dossierIDSource As Integer, ByVal sous_dossierIDDestination As Integer)
         Using Connection As SqlConnection = Connexion
             Connection.Open()
             Using Command As SqlCommand = New SqlCommand("dbo.DupliquerHistorique", Connection)
                 Command.CommandType = CommandType.StoredProcedure
                 Command.Parameters.Add("@Sous_dossierIDSource", SqlDbType.Int).Value = sous_dossierIDSource
-                Command.Parameters.Add("@Sous_dossierIDDestinaton", SqlDbType.Int).Value = sous_dossierIDDestinaton
+                Command.Parameters.Add("@Sous_dossierIDDestinaton", SqlDbType.Int).Value = sous_dossierIDDestination
                 Command.ExecuteNonQuery()
             End Using
             Connection.Close()
