@@ -13,7 +13,7 @@ Public Class Categ_reslt_calcl
     ''' </summary>
     Public Function GetIsMethodeGlobaleDispo(ByVal sous_dossierID As Integer) As Boolean
 
-        Dim varCountisMethodeGlobaleDispo As Integer = 0
+        Dim nombre As Integer = 0
 
         ''####     L'utilisation de la méthode globale ne s'applique que pour un étalement non linéaire
         Dim objV_categ_Reslt As New V_categ_Reslt(Me.DossierID)
@@ -27,7 +27,7 @@ Public Class Categ_reslt_calcl
                 cmd.CommandType = CommandType.StoredProcedure
                 cmd.Parameters.Add("@sous_dossierID", SqlDbType.Int).Value = sous_dossierID
 
-                varCountisMethodeGlobaleDispo = CType(cmd.ExecuteScalar(), Integer)
+                nombre = CType(cmd.ExecuteScalar(), Integer)
 
             End Using
 
@@ -35,7 +35,7 @@ Public Class Categ_reslt_calcl
 
         End Using
 
-        Return varCountisMethodeGlobaleDispo > 0
+        Return nombre > 0
     End Function
 
 #Region "Traitements des données avec procédures STOCKÉES"
