@@ -281,15 +281,15 @@ Public Class AssistantRecuperation
         Dim modelDossiers As Model.Dossiers = Nothing
         Dim dossiersProgiciel As DossiersDataSet.DossiersDataTable = Nothing
         Dim utilitairebd As Utilitaires.BD = Nothing
-        Dim listeNomBDMimiDeSrvSQL As List(Of String) = Nothing
+        Dim listeNomsBDServeur As List(Of String) = Nothing
         If Me.EstBDProgicielLORVODORDisponible Then
             modelDossiers = New Model.Dossiers
             dossiersProgiciel = modelDossiers.GetData(New DossiersCritere)
-            listeNomBDMimiDeSrvSQL = New List(Of String)
+            listeNomsBDServeur = New List(Of String)
             utilitairebd = New Utilitaires.BD
-            listeNomBDMimiDeSrvSQL.AddRange(utilitairebd.ObtenirListeBD)
+            listeNomsBDServeur.AddRange(utilitairebd.ObtenirListeBD)
             For Each row In dossiersProgiciel
-                If listeNomBDMimiDeSrvSQL.Contains(row.doss_Nom_BD) Then
+                If listeNomsBDServeur.Contains(row.doss_Nom_BD) Then
                 End If
             Next
         End If
