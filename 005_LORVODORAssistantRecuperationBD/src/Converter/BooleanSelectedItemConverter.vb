@@ -10,30 +10,30 @@ Public Class BooleanSelectedItemConverter
     ''' a selection exists.
     ''' </summary>
     Public Function Convert(ByVal value As Object, ByVal targetType As Type, ByVal parameter As Object, ByVal culture As CultureInfo) As Object Implements IValueConverter.Convert
-        Dim selectionned As Boolean = True
+        Dim estSelectionne As Boolean = True
 
         If value Is Nothing Then
-            selectionned = False
+            estSelectionne = False
         Else
-            selectionned = True
+            estSelectionne = True
         End If
 
-        Return selectionned
+        Return estSelectionne
     End Function
 
     ''' <summary>
     ''' Applies the same null test to the value coming back.
     ''' </summary>
     Public Function ConvertBack(value As Object, targetType As Type, parameter As Object, culture As CultureInfo) As Object Implements IValueConverter.ConvertBack
-        Dim selectionned As Boolean = True
+        Dim estSelectionne As Boolean = True
 
         If value Is Nothing Then
-            selectionned = False
+            estSelectionne = False
         Else
-            selectionned = True
+            estSelectionne = True
         End If
 
-        Return selectionned
+        Return estSelectionne
     End Function
 End Class
 End Namespace
