@@ -10,30 +10,14 @@ Public Class BooleanSelectedItemConverter
     ''' a selection exists.
     ''' </summary>
     Public Function Convert(ByVal value As Object, ByVal targetType As Type, ByVal parameter As Object, ByVal culture As CultureInfo) As Object Implements IValueConverter.Convert
-        Dim estSelectionne As Boolean = True
-
-        If value Is Nothing Then
-            estSelectionne = False
-        Else
-            estSelectionne = True
-        End If
-
-        Return estSelectionne
+        Return value IsNot Nothing
     End Function
 
     ''' <summary>
     ''' Applies the same null test to the value coming back.
     ''' </summary>
     Public Function ConvertBack(value As Object, targetType As Type, parameter As Object, culture As CultureInfo) As Object Implements IValueConverter.ConvertBack
-        Dim estSelectionne As Boolean = True
-
-        If value Is Nothing Then
-            estSelectionne = False
-        Else
-            estSelectionne = True
-        End If
-
-        Return estSelectionne
+        Return value IsNot Nothing
     End Function
 End Class
 End Namespace

@@ -310,9 +310,7 @@ Namespace Fichiers
 
                 ' This path is not passed through ValiderDossier; callers create their own
                 ' subfolders.
-                Dim appData As String = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData
-
-                Return appData
+                Return My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData
 
             End Get
         End Property
