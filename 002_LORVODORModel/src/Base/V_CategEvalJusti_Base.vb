@@ -48,7 +48,7 @@ Namespace Base
 
             ' Unlike the other services, this view is ordered by categ_empl_ID. Rows of the same
             ' category stay grouped, but their relative order is not fixed.
-            CType(sourceDataset.V_CategEvalJusti, DataTable).DefaultView.Sort = "categ_empl_ID ASC"
+            sourceDataset.V_CategEvalJusti.DefaultView.Sort = "categ_empl_ID ASC"
 
         End Sub
 

@@ -79,7 +79,7 @@ Namespace Base
 
             ' Sorting the DefaultView only orders bound views; the table's Rows collection keeps
             ' fetch order. The column name must exist in the table, or this assignment throws.
-            CType(sourceDataset.V_categ_Reslt, DataTable).DefaultView.Sort = "categ_num ASC"
+            sourceDataset.V_categ_Reslt.DefaultView.Sort = "categ_num ASC"
 
         End Sub
 

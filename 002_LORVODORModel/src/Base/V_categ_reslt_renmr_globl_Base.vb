@@ -57,7 +57,7 @@ Namespace Base
 
             ' Display order by categ_num applies to the DefaultView only, not to the Rows
             ' collection.
-            CType(sourceDataset.V_categ_reslt_renmr_globl, DataTable).DefaultView.Sort = "categ_num ASC"
+            sourceDataset.V_categ_reslt_renmr_globl.DefaultView.Sort = "categ_num ASC"
 
         End Sub
 

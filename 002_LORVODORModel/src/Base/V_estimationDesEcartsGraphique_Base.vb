@@ -60,7 +60,7 @@ Partial Public MustInherit Class V_estimationDesEcartsGraphique_Base
         End Using
 
         ' Only the DefaultView is sorted by categ_num; the Rows collection keeps fetch order.
-        CType(sourceDataset.V_estimationDesEcartsGraphique, DataTable).DefaultView.Sort = "categ_num ASC"
+        sourceDataset.V_estimationDesEcartsGraphique.DefaultView.Sort = "categ_num ASC"
 
     End Sub
 
