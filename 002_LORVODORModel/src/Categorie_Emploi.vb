@@ -335,7 +335,6 @@ Public Class Categorie_Emploi
                 sqlCommand.Parameters.Add("@categ_ecart_calc_exercice", SqlDbType.Decimal).Value = If(newElement.Iscateg_ecart_calc_exerciceNull = False, CObj(newElement.categ_ecart_calc_exercice), DBNull.Value)
                 sqlCommand.Parameters.Add("@categ_nbr_versement_exercice", SqlDbType.Int).Value = If(newElement.Iscateg_nbr_versement_exerciceNull = False, CObj(newElement.categ_nbr_versement_exercice), DBNull.Value)
                 'Changement de type à la demande du générateur
-                'Ex ticket 1133 - 25042012
                 sqlCommand.Parameters.Add("@categ_ecart_saisi_exercice", SqlDbType.Decimal).Value = If(newElement.Iscateg_taux_compar_exerciceNull = False, CObj(newElement.categ_ecart_saisi_exercice), DBNull.Value)
 
                 ' Unlike Insert, this path keeps categ_num as supplied and never calls

@@ -27,7 +27,7 @@ Public Class Groupe_avantage
         ' use the ID that the insert gives it.
         MyBase.Insert(newElement)
 
-        'Assigner le numéro du groupe avantage - Bogue 283
+        'Assigner le numéro du groupe avantage
         Using Connection As SqlConnection = Connexion
             Connection.Open()
             Using Command As New SqlCommand("dbo.UpdateGroupe_avantageNum", Connection)

@@ -77,7 +77,7 @@ Partial Public Class Historique
             aGenRapport.TextR2 = calculeR2()
             MainWindow.ExecuterRoutine(aGenRapport)
         Else
-            '#4172 toujours rester centré sur la tâche à réaliser
+            'toujours rester centré sur la tâche à réaliser
             txtbErreur.Text = HistoriqueVM.GetDomaineValeurMessage("NAV-000001")
         End If
 
