@@ -39,7 +39,7 @@ Public Class BaseDeDonneesTests
         Return New DataContext.MainWindowDataContext("3.1.2.0") With {.DossiersID = dossiersID}
     End Function
 
-    ''' <summary>J1: the routine CreerDossier with a new dossier and its first sub-file, as the sub-file page gives them.</summary>
+    ''' <summary>The routine CreerDossier with a new dossier and its first sub-file, as the sub-file page gives them.</summary>
     Private Shared Function CreerDossier(Optional type As String = "EA") As DossiersDataSet.DossiersRow
         Dim dossier = New DossiersDataSet.DossiersDataTable().NewDossiersRow()
         dossier.DossiersID = -1
@@ -73,7 +73,7 @@ Public Class BaseDeDonneesTests
     End Function
 
     ''' <summary>
-    ''' J0, start-up: LocalDB is found; the loader's routine Migrer makes no 3.0 folder where 3.0 never was, and asks the
+    ''' Start-up: LocalDB is found; the loader's routine Migrer makes no 3.0 folder where 3.0 never was, and asks the
     ''' migration question only when the check finds dossiers to move and "ne plus demander" is off (asking shows the
     ''' window, whose PresentationFramework Mono lacks); then the main window's validation.
     ''' </summary>
@@ -139,7 +139,7 @@ Public Class BaseDeDonneesTests
         End Try
     End Sub
 
-    ''' <summary>J2 and J16: opening a dossier of an earlier version runs the scripts of Main\modele\3.1.2.0 on it.</summary>
+    ''' <summary>Opening a dossier of an earlier version runs the scripts of Main\modele\3.1.2.0 on it.</summary>
     <Fact>
     Public Sub OuvrirDossier_MetAJourUnDossierAnterieur()
         Dim dossier = CreerDossier()
@@ -156,7 +156,7 @@ Public Class BaseDeDonneesTests
         End Try
     End Sub
 
-    ''' <summary>J5 then J4: the exported .lorvodor of a dossier with a closed sub-file comes back, over the dossier of the same name only when asked.</summary>
+    ''' <summary>The exported .lorvodor of a dossier with a closed sub-file comes back, over the dossier of the same name only when asked.</summary>
     <Fact>
     Public Sub ExporterPuisImporter_RemplaceLeDossierDemande()
         Dim dossier = CreerDossier()
@@ -205,7 +205,7 @@ Public Class BaseDeDonneesTests
         End Try
     End Sub
 
-    ''' <summary>J6: SupprimerDossier drops the dossier's database and its catalog row.</summary>
+    ''' <summary>SupprimerDossier drops the dossier's database and its catalog row.</summary>
     <Fact>
     Public Sub SupprimerDossier_RetireBaseEtInscription()
         Dim dossier = CreerDossier()
@@ -260,7 +260,7 @@ Public Class BaseDeDonneesTests
     End Sub
 
     ''' <summary>
-    ''' J8: closing the sub-file archives its posting report (Rapports_Affichage and the display history), opens the next
+    ''' Closing the sub-file archives its posting report (Rapports_Affichage and the display history), opens the next
     ''' sub-file and saves a backup .lorvodor (the workflow file and layouts are read from the current directory).
     ''' </summary>
     <Fact>
@@ -289,7 +289,7 @@ Public Class BaseDeDonneesTests
     End Sub
 
     ''' <summary>
-    ''' J21: the sub-file page saves edited company information through CreerDossier in update mode; an empty name is
+    ''' The sub-file page saves edited company information through CreerDossier in update mode; an empty name is
     ''' refused and so is a new size for a maintenance sub-file (NAV-140000); a new name is confirmed first (NAV-170000), and
     ''' the reload after the save keeps the sub-file's own steps. Switching to the initial exercise clears the evaluation
     ''' date, and is refused beside a sub-file without a type (NAV-120000). (On an initial exercise sub-file the page
@@ -352,7 +352,7 @@ Public Class BaseDeDonneesTests
     End Sub
 
     ''' <summary>
-    ''' J0: at start-up an empty catalog gets back, from the backup XML, the dossiers whose database still exists, with
+    ''' At start-up an empty catalog gets back, from the backup XML, the dossiers whose database still exists, with
     ''' their sub-files attached to the new catalog row; a dossier whose database is gone stays out.
     ''' </summary>
     <Fact>
@@ -376,7 +376,7 @@ Public Class BaseDeDonneesTests
     End Sub
 
     ''' <summary>
-    ''' J42: BD.MigrerDossiers goes through every LORVODOR database of the server; one whose dossier belongs to another
+    ''' BD.MigrerDossiers goes through every LORVODOR database of the server; one whose dossier belongs to another
     ''' Windows account stays where it is, with its catalog row, and so does one that has no catalog row. (A dossier of
     ''' the current account would be moved, which needs Windows file ACLs: not under Mono.)
     ''' </summary>

@@ -64,7 +64,7 @@ Public Class CalculsTests
         _id = fixture.Dossier.DossiersID
     End Sub
 
-    ''' <summary>J30/J31: 8 h x 5 d x 50 wk = 2000 h (8 h a day, 40 h a week). Vacations 2 wk = 80 h (4 %), 5 holidays = 40 h
+    ''' <summary>8 h x 5 d x 50 wk = 2000 h (8 h a day, 40 h a week). Vacations 2 wk = 80 h (4 %), 5 holidays = 40 h
     ''' (2 %), breaks 30 min on (2000 - 120) / 8 = 235 days worked = 117.5 h (5.875 %), a bonus of 1000 $ = 0.50 $/h, life
     ''' insurance 5 % and RRSP 0.40 $/h. At 20 $/h: flexible 0.50, benefits 20 x 11.875 % + 1.00 + 0.40 = 3.775 -> 3.78,
     ''' global pay 20 + 0.50 + 3.78 - 0.25 allowed = 24.03.</summary>
@@ -93,7 +93,7 @@ Public Class CalculsTests
         Assert.Equal(4D, sommaire.Single(Function(l) l.Description = "Vacances").Pourcentage)
     End Sub
 
-    ''' <summary>J32, LORVODOR evaluation method (points from the evaluation: formation and experience weighted 35, 50 points
+    ''' <summary>LORVODOR evaluation method (points from the evaluation: formation and experience weighted 35, 50 points
     ''' a level, at levels 3, 3, 4 and 5): female 300 points at 26 $/h; male (300, 29), (400, 33), (500, 39). Male line: m = 1000 / 20000 = 0.05,
     ''' b = 101/3 - 0.05 x 400 = 13.6667, so 28.6667 at 300 points (gap 2.67); pair 29 (gap 3); point value
     ''' 300 x 101 / 1200 = 25.25 (no gap, "-"); rule of three with the closest male category 29 x 300 / 300 = 29.</summary>
@@ -134,7 +134,7 @@ Public Class CalculsTests
         Assert.Equal(3.0, f.Ecart_methd_inv_paire)
     End Sub
 
-    ''' <summary>J33: an exercise pays a gap of 3.00 $/h (10 %) in 4 yearly payments of 0.75; a maintenance (the twelfth) pays its
+    ''' <summary>An exercise pays a gap of 3.00 $/h (10 %) in 4 yearly payments of 0.75; a maintenance (the twelfth) pays its
     ''' gap once, and its report data names it by its whole number.</summary>
     <Fact>
     Public Sub CalculDesVersements_ExerciceEnVersementsEgauxMaintienEnUn()
@@ -156,7 +156,7 @@ Public Class CalculsTests
         Assert.Equal("Évaluation du maintien 12 – affichage", affichage.Rows(0)("sdoss_type_desc"))
     End Sub
 
-    ''' <summary>J36/J38: an event of 2022-01-15 under a maintenance whose exercise paid from 2020-06-01; the exercise gap
+    ''' <summary>An event of 2022-01-15 under a maintenance whose exercise paid from 2020-06-01; the exercise gap
     ''' of 1.00 $/h in 3 payments is 0.33, 0.33, 0.34 due 2020-06-01, 2021-06-01, 2022-06-01: only the last one is
     ''' still to pay at the event; the page refuses 0 payments for it (OUV-090200). A category of the maintenance is associated
     ''' again to the event (V2_DupliqueCategorie).</summary>
@@ -196,7 +196,7 @@ Public Class CalculsTests
         Assert.True(relue.categ_resp_semb)
     End Sub
 
-    ''' <summary>J37 (gap tables of the reports): a maintenance with events of 2021-01-15 and 2022-01-15. Category 1 has
+    ''' <summary>Gap tables of the reports: a maintenance with events of 2021-01-15 and 2022-01-15. Category 1 has
     ''' a gap of 1.50 $ at the second event only and 3.00 $ at the maintenance; category 2 never has one. The first event
     ''' and category 2 are left out: one row (1), one event column EcartSalarial1 = "1.50 $", EcartSalarialTotal = "3.00 $".</summary>
     <Fact>

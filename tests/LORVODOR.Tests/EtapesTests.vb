@@ -70,7 +70,7 @@ Public Class EtapesTests
         Return service.ObtenirListeEvenement(New IntrantObtenirListeEvenement With {.SousDossierMaintienID = _sd}).ListeEvenements.Single(Function(e) e.TitreEvenement = titre)
     End Function
 
-    ''' <summary>J22 and the first step check: jobs are numbered in their sub-file; a job without category blocks (NAV-190000),
+    ''' <summary>Jobs and the first step check: jobs are numbered in their sub-file; a job without category blocks (NAV-190000),
     ''' and so does a sub-file without category, whatever the other sub-files hold (NAV-200000).</summary>
     <Fact>
     Public Sub Emplois_NumerotesEtNonAssignesComptes()
@@ -100,7 +100,7 @@ Public Class EtapesTests
         Assert.Equal(page.GetDomaineValeurMessage("NAV-200000"), page.ValiderEtape(Nothing).Message.Trim())
     End Sub
 
-    ''' <summary>J23: categories are numbered; deleting one frees its jobs.</summary>
+    ''' <summary>Categories are numbered; deleting one frees its jobs.</summary>
     <Fact>
     Public Sub Categories_NumeroteesEtSuppressionLibereEmplois()
         Dim categories As New Categorie_Emploi(_id)
@@ -115,7 +115,7 @@ Public Class EtapesTests
     End Sub
 
     ''' <summary>
-    ''' J23 in an event: the categories of the maintenance missing from the event's sub-file (a new category does not take
+    ''' In an event: the categories of the maintenance missing from the event's sub-file (a new category does not take
     ''' their number), and a rename reaching both sub-files.
     ''' </summary>
     <Fact>
@@ -135,7 +135,7 @@ Public Class EtapesTests
         Assert.Equal(2, categories.GetData(New Categorie_EmploiCritere With {.Categ_nom = "Commis principal"}).Count)
     End Sub
 
-    ''' <summary>J24 and its check: undecided categories block (NAV-210000), then the count of each decision (NAV-220000 when none is M).</summary>
+    ''' <summary>Sex predominance and its check: undecided categories block (NAV-210000), then the count of each decision (NAV-220000 when none is M).</summary>
     <Fact>
     Public Sub Predominance_CategoriesSansDecisionPuisParSexe()
         Dim categories As New Categorie_Emploi(_id)
@@ -151,7 +151,7 @@ Public Class EtapesTests
         Assert.Equal(0, categories.GetNombreCategoriePredominance(New Categorie_EmploiCritere With {.Sous_dossierID = _sd, .Categ_decis_predomin = "N"}))
     End Sub
 
-    ''' <summary>J26 to J28: levels, weights and the points they give; an incomplete evaluation fails its check (NAV-250000).</summary>
+    ''' <summary>Levels, weights and the points they give; an incomplete evaluation fails its check (NAV-250000).</summary>
     <Fact>
     Public Sub Evaluation_PonderationEtPointsDesCategories()
         Dim commis = Categorie("Commis", "F")
@@ -193,7 +193,7 @@ Public Class EtapesTests
     End Sub
 
     ''' <summary>
-    ''' J26 as the page drives it: the level list follows the sub-factor chosen, and a level picked in the quick entry by
+    ''' The evaluation as the page drives it: the level list follows the sub-factor chosen, and a level picked in the quick entry by
     ''' category is the one stored.
     ''' </summary>
     <Fact>
@@ -212,7 +212,7 @@ Public Class EtapesTests
         Assert.Equal(4, stocke.evaluation_just_valeur)
     End Sub
 
-    ''' <summary>The checks before a save: weights missing or not totalling 100 (J27), no end-of-event choice (J39), an authorised gap without justification (J30).</summary>
+    ''' <summary>The checks before a save: weights missing or not totalling 100, no end-of-event choice, an authorised gap without justification.</summary>
     <Fact>
     Public Sub Validations_PonderationFinEvenementEcartAutorise()
         Categorie("Commis", "F")
@@ -233,7 +233,7 @@ Public Class EtapesTests
         Assert.False(remuneration.Sauvegarder())
     End Sub
 
-    ''' <summary>J31: a benefit group, its normal hours entered in the tool's inputs, and its paid hours not worked (holidays,
+    ''' <summary>A benefit group, its normal hours entered in the tool's inputs, and its paid hours not worked (holidays,
     ''' breaks, other leave entered in its grid) as hours a year.</summary>
     <Fact>
     Public Sub OutilDeCalcul_HeuresChomeesPayeesDuGroupe()
@@ -275,7 +275,7 @@ Public Class EtapesTests
         Assert.True(outil.Supprimer())
     End Sub
 
-    ''' <summary>J31, insurance tab: a life insurance added and saved as the tab does, read back in its detail and master grids;
+    ''' <summary>Insurance tab: a life insurance added and saved as the tab does, read back in its detail and master grids;
     ''' the retirement tab's "Autres" deleted with nothing stored; the group tab: the category assigned to the group, which
     ''' keeps its name, is saved.</summary>
     <Fact>
@@ -317,7 +317,7 @@ Public Class EtapesTests
         Assert.Equal(groupe.Groupe_avantage_id, New Categorie_Emploi(_id).GetData(New Categorie_EmploiCritere With {.Sous_dossierID = _sd}).Single().groupe_avantage_id)
     End Sub
 
-    ''' <summary>J37: the posting page saves who carried out the maintenance and the committee it names, replacing the sub-file's.</summary>
+    ''' <summary>The posting page saves who carried out the maintenance and the committee it names, replacing the sub-file's.</summary>
     <Fact>
     Public Sub Comite_RemplaceDuSousDossier()
         Dim comite As New Comite(_id)
@@ -336,7 +336,7 @@ Public Class EtapesTests
         Assert.Equal(2, New Sous_dossier(_id).GetData(New Sous_dossierCritere With {.Sous_dossierID = _sd}).Single().sdoss_maintien_realise_par)
     End Sub
 
-    ''' <summary>J38, J39, J25: events get the next code, end (Fermé) with their end date, carry their method, and are deleted.</summary>
+    ''' <summary>Events get the next code, end (Fermé) with their end date, carry their method, and are deleted.</summary>
     <Fact>
     Public Sub Evenements_CodeFinMethodeEtSuppression()
         Dim service As New ServiceGestionEvenement(_id)
@@ -373,7 +373,7 @@ Public Class EtapesTests
         Assert.True(New GestionEvenementViewModel(New MainWindowDataContext("3.1.2.0") With {.DossiersID = _id}).EstModeEvenement)
     End Sub
 
-    ''' <summary>J40: holders of the categories, a lump-sum calculation kept and removed, the gaps of the events by category; a kept
+    ''' <summary>Holders of the categories, a lump-sum calculation kept and removed, the gaps of the events by category; a kept
     ''' calculation with no result yet calculated.</summary>
     <Fact>
     Public Sub CalculIndemnite_TitulairesCalculsEtEcartsDesEvenements()
@@ -406,7 +406,7 @@ Public Class EtapesTests
         Assert.Null(service.CalculerIndemnite(New IntrantCalculerIndemnite With {.IdSousDossier = _sd, .IdIndemnite = sansResultat.IndemniteID.Value, .DatePremierVersement = New Date(2022, 1, 1), .ModeVersement = "$"}).ResultatCalculerIndemnite)
     End Sub
 
-    ''' <summary>Step checks of J18 on the gap steps: points not entered (NAV-350000), modality missing (NAV-360000), gap not computed.</summary>
+    ''' <summary>Step checks on the gap steps: points not entered (NAV-350000), modality missing (NAV-360000), gap not computed.</summary>
     <Fact>
     Public Sub VerificationsEtapes_PointsModaliteEtEcart()
         Dim categories As New Categorie_Emploi(_id)

@@ -77,7 +77,7 @@ Public Class FluxTravailTests
         Return XDocument.Load(rapport.Uri.ToString()).Descendants("Control").First(Function(c) CStr(c.Attribute("FontSize")) = "14").Attribute("Text").Value
     End Function
 
-    ''' <summary>J19: with no dossier the menu is the home page, whose buttons lead to the hidden steps 1_2 to 1_5.</summary>
+    ''' <summary>With no dossier the menu is the home page, whose buttons lead to the hidden steps 1_2 to 1_5.</summary>
     <Fact>
     Public Sub Accueil_BoutonsVersLesEtapesCachees()
         Dim contexte As New MainWindowDataContext("3.1.2.0")
@@ -90,7 +90,7 @@ Public Class FluxTravailTests
         Next
     End Sub
 
-    ''' <summary>J20: opening an example imports Main\Exemple*.lorvodor as an example dossier and opens it at its first step.</summary>
+    ''' <summary>Opening an example imports Main\Exemple*.lorvodor as an example dossier and opens it at its first step.</summary>
     <Theory>
     <InlineData(Enums.ExempleAOuvrirEnum.ExerciceInitial, "EA", "3_0")>
     <InlineData(Enums.ExempleAOuvrirEnum.EvaluationMaintien, "M1A", "5_0")>
@@ -107,7 +107,7 @@ Public Class FluxTravailTests
         Assert.Equal(etape, contexte.IDEtapeSuivante)
     End Sub
 
-    ''' <summary>J18: the menu of the exercise of 10 to 49 employees, its tabs, and a move refused by the check of the next page.</summary>
+    ''' <summary>The menu of the exercise of 10 to 49 employees, its tabs, and a move refused by the check of the next page.</summary>
     <Fact>
     Public Sub Menu_EtapesDeLExerciceEtControleAvantDePasser()
         Dim contexte = CreerDossier(emploiSansCategorie:=True)
@@ -143,7 +143,7 @@ Public Class FluxTravailTests
     End Sub
 
     ''' <summary>
-    ''' J14 (and J12, J41): every step has its page help as MainWindow looks it up, as have the Rapports and Historique pages
+    ''' Every step has its page help as MainWindow looks it up, as have the Rapports and Historique pages
     ''' opened at that step, and the PDFs it links or opens exist.
     ''' </summary>
     <Fact>
@@ -167,7 +167,7 @@ Public Class FluxTravailTests
     End Sub
 
     ''' <summary>
-    ''' J9: every report the Reports page offers for this exercise, and those it offers once the weighting is done (ecartAcessible),
+    ''' Every report the Reports page offers for this exercise, and those it offers once the weighting is done (ecartAcessible),
     ''' comes out as a PDF with its title and the dossier's data.
     ''' </summary>
     <Fact>
@@ -204,7 +204,7 @@ Public Class FluxTravailTests
         Next
     End Sub
 
-    ''' <summary>J29: the evaluation check report, named by the page, lists the categories with their points.</summary>
+    ''' <summary>The evaluation check report, named by the page, lists the categories with their points.</summary>
     <Fact>
     Public Sub VerificationEvaluation_PointsDesCategories()
         Dim contexte = CreerDossier()
@@ -216,7 +216,7 @@ Public Class FluxTravailTests
         Assert.Contains("Total", texte)
     End Sub
 
-    ''' <summary>J37: the posting and notice reports of the sub-file, with the female categories and the signatures; the report of the changes.</summary>
+    ''' <summary>The posting and notice reports of the sub-file, with the female categories and the signatures; the report of the changes.</summary>
     <Fact>
     Public Sub Affichage_RapportsDAffichageEtDAvis()
         Dim contexte = CreerDossier()
@@ -241,7 +241,7 @@ Public Class FluxTravailTests
         Assert.Contains("Modifications", TextePdf(routine.RapportGeneres("RapportDesModifications")))
     End Sub
 
-    ''' <summary>J10: an archived posting is listed under its sub-file with its label, and printing it takes the archived PDF.</summary>
+    ''' <summary>An archived posting is listed under its sub-file with its label, and printing it takes the archived PDF.</summary>
     <Fact>
     Public Sub Historique_AffichageArchiveReutilise()
         Dim contexte = CreerDossier()

@@ -9,7 +9,7 @@ Imports LORVODOR.ViewModel.Routine
 Imports Xunit
 
 ''' <summary>
-''' J43, the recovery assistant without its window: the search for .mdf files, the .lorvodor archive and
+''' The recovery assistant without its window: the search for .mdf files, the .lorvodor archive and
 ''' the history file assistantRecuperation.xml (read and written in the current directory). Each test works in
 ''' its own folder, made the current directory, and gives back the current directory and XDG_DATA_HOME.
 ''' </summary>
@@ -54,7 +54,7 @@ Public Class RecuperationTests
     End Sub
 
     ''' <summary>
-    ''' The export packs the .mdf, Version and dossier.xml, removes the two temporary files and records the success; Importer (J4)
+    ''' The export packs the .mdf, Version and dossier.xml, removes the two temporary files and records the success; Importer
     ''' takes the archive's version and goes as far as attaching the .mdf, which needs Windows file ACLs (not under Mono).
     ''' </summary>
     <Fact>
