@@ -74,7 +74,7 @@ Partial Public Class Historique
             aGenRapport.ValiderAvecHistorique = True
             ' The R² text is computed at click time from the current male categories and handed to
             ' the report routine.
-            aGenRapport.TextR2 = calculeR2()
+            aGenRapport.TextR2 = CalculerR2()
             MainWindow.ExecuterRoutine(aGenRapport)
         Else
             'toujours rester centré sur la tâche à réaliser
@@ -93,7 +93,7 @@ Partial Public Class Historique
         ' viewing.
         aGenRapport.ExecuterImpression = True
         aGenRapport.ValiderAvecHistorique = True
-        aGenRapport.TextR2 = calculeR2()
+        aGenRapport.TextR2 = CalculerR2()
         MainWindow.ExecuterRoutine(aGenRapport)
 
     End Sub
@@ -236,7 +236,7 @@ Partial Public Class Historique
     ''' Fits the male categories' global pay against their points with MoindreCarre. The result is
     ''' returned as text, or as an empty string when that text does not parse as a decimal.
     ''' </summary>
-    Public Function calculeR2() As String
+    Public Function CalculerR2() As String
         Dim CategoriesMasculine As V_categ_reslt_renmr_globlDataSet.V_categ_reslt_renmr_globlRow
         Dim renumerationGlobale As Decimal
         Dim pointage As Integer

@@ -16,7 +16,7 @@ Partial Public Class Rapport
     ''' <summary>
     ''' Calcule le R2 de la distribution des données
     ''' </summary>
-    Public Function calcutleR2() As String
+    Public Function CalculerR2() As String
         Dim listeDeDatas As New ObservableCollection(Of Graphique.IntegerDecimalDataPoint)
         Dim result As String = Nothing
 
@@ -117,7 +117,7 @@ Partial Public Class Rapport
         If nbRapportSelectionnes = 1 Then
 
             ' R2 is recomputed on every click, so it reflects the current categories.
-            MainWindow.ExecuterRoutine(New GenererRapport(MainWindow.DataContext) With {.ListeRapport = RapportVM.RapportSelectionnes, .TextR2 = calcutleR2})
+            MainWindow.ExecuterRoutine(New GenererRapport(MainWindow.DataContext) With {.ListeRapport = RapportVM.RapportSelectionnes, .TextR2 = CalculerR2})
         Else
             txtbErreur.Text = RapportVM.GetDomaineValeurMessage("NAV-000001")
         End If
@@ -127,7 +127,7 @@ Partial Public Class Rapport
     Private Sub btnImprimer_Click(sender As Object, e As RoutedEventArgs) Handles btnImprimer.Click
         txtbErreur.Text = ""
         ' Printing passes the whole selection with no count check.
-        MainWindow.ExecuterRoutine(New GenererRapport(MainWindow.DataContext) With {.ListeRapport = RapportVM.RapportSelectionnes, .ExecuterImpression = True, .TextR2 = calcutleR2})
+        MainWindow.ExecuterRoutine(New GenererRapport(MainWindow.DataContext) With {.ListeRapport = RapportVM.RapportSelectionnes, .ExecuterImpression = True, .TextR2 = CalculerR2})
     End Sub
 
     Private Sub btnFermer_Click(sender As Object, e As RoutedEventArgs) Handles btnFermer.Click

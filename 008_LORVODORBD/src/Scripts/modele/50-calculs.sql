@@ -114,7 +114,7 @@ RETURNS numeric LANGUAGE sql IMMUTABLE AS $$
 $$;
 
 -- Fills categ_reslt_calcl (one row per category) and the comparators of catgr_calcl_compr for the sub-file.
--- Global method: least squares over the male-predominant categories, x = points (NULL as 0, as Rapport.calcutleR2),
+-- Global method: least squares over the male-predominant categories, x = points (NULL as 0, as Rapport.CalculerR2),
 -- y = global pay, with the sums of Graphique/MoindreCarre: m = (Sxy - Sx.Sy/n) / (Sxx - Sx^2/n), b = (Sy - m.Sx) / n;
 -- none when fewer than 2 of them or all on the same points. methd_globl_taux_calcl = m.points + b.
 -- Individual method, female-predominant categories with points, against male ones: pair (modality 3) = the average
