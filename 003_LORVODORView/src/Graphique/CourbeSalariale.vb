@@ -17,7 +17,7 @@ Public Class CourbeSalariale
         Dim points As New ObservableCollection(Of IntegerDecimalDataPoint)
         For Each cat In categories
             Dim pointage As Integer = If(cat.Iscateg_valeur_pontgNull, 0, cat.categ_valeur_pontg)
-            Dim salaire As Decimal = CalculDesEcartsMethodeGlobale.CalculerRenumerationGlobale(cat)
+            Dim salaire As Decimal = CalculDesEcartsMethodeGlobale.CalculerRemunerationGlobale(cat)
             points.Add(New IntegerDecimalDataPoint(pointage, salaire, CalculDesEcartsMethodeGlobale.FormatterTag(cat.categ_nom, pointage, salaire)))
         Next
         Return points

@@ -40,7 +40,7 @@ Partial Public Class CalculDesEcartsMethodeGlobale
     ''' Overall hourly pay is the rate plus flexible pay and advantages, minus the authorised gap.
     ''' Null parts count as zero. E.g. 20.00 + 1.50 + 0.75 - 0.25 = 22.00.
     ''' </summary>
-    Public Shared Function CalculerRenumerationGlobale(cat As V_categ_reslt_renmr_globlDataSet.V_categ_reslt_renmr_globlRow) As Decimal
+    Public Shared Function CalculerRemunerationGlobale(cat As V_categ_reslt_renmr_globlDataSet.V_categ_reslt_renmr_globlRow) As Decimal
         Dim remuneration As Decimal = cat.categ_taux_horaire
 
         If Not cat.Iscateg_remun_flexibleNull() Then

@@ -246,7 +246,7 @@ Partial Public Class Historique
             ' Reset for each category so that a null score counts as 0 instead of reusing the
             ' previous value.
             pointage = 0
-            renumerationGlobale = Me.CalculerRenumerationGlobale(CategoriesMasculine)
+            renumerationGlobale = Me.CalculerRemunerationGlobale(CategoriesMasculine)
 
             If Not CategoriesMasculine.Iscateg_valeur_pontgNull Then
                 pointage = CategoriesMasculine.categ_valeur_pontg
@@ -270,7 +270,7 @@ Partial Public Class Historique
     ''' optional fields that are null. Example: 20.00 + 1.50 + 0.25 - 0.75 = 21.00. A null
     ''' categ_taux_horaire makes the typed row throw.
     ''' </summary>
-    Public Shared Function CalculerRenumerationGlobale(ByVal cat As V_categ_reslt_renmr_globlDataSet.V_categ_reslt_renmr_globlRow) As Decimal
+    Public Shared Function CalculerRemunerationGlobale(ByVal cat As V_categ_reslt_renmr_globlDataSet.V_categ_reslt_renmr_globlRow) As Decimal
         Dim renumerationGlobale As Decimal = cat.categ_taux_horaire
         If Not cat.Iscateg_remun_flexibleNull Then
             renumerationGlobale += cat.categ_remun_flexible

@@ -22,7 +22,7 @@ Partial Public Class Rapport
 
         For Each cat In RapportVM.CategoriesMasculine
             Dim pointage As Integer = 0
-            Dim salaire As Decimal = CalculerRenumerationGlobale(cat)
+            Dim salaire As Decimal = CalculerRemunerationGlobale(cat)
 
             ' A category with no points is still plotted, at 0 points, rather than being
             ' dropped.
@@ -52,7 +52,7 @@ Partial Public Class Rapport
     ''' A null component counts as zero. Example: 20.00 + 1.50 + 0.25 - 0.75 = 21.00. The hourly
     ''' rate is read without a null check.
     ''' </summary>
-    Public Shared Function CalculerRenumerationGlobale(cat As Data.Entites.V_categ_reslt_renmr_globlDataSet.V_categ_reslt_renmr_globlRow) As Decimal
+    Public Shared Function CalculerRemunerationGlobale(cat As Data.Entites.V_categ_reslt_renmr_globlDataSet.V_categ_reslt_renmr_globlRow) As Decimal
         Dim salaire As Decimal = cat.categ_taux_horaire
 
         If Not cat.Iscateg_remun_flexibleNull Then

@@ -4,7 +4,7 @@
 -- Paid hours not worked (vacations, holidays, sick and other leaves, paid breaks) are a percentage of HNR;
 -- flexible pay in dollars is its yearly amount / HNR; a pecuniary benefit is a percentage of the hourly rate
 -- (avp_typedonnees 1) or dollars an hour (2). Global pay ($/h) = categ_taux_horaire + categ_remun_flexible
--- + categ_avantage_pecun - categ_ecart_autorise, as CalculDesEcartsMethodeGlobale.CalculerRenumerationGlobale reads it.
+-- + categ_avantage_pecun - categ_ecart_autorise, as CalculDesEcartsMethodeGlobale.CalculerRemunerationGlobale reads it.
 -- grp_avntg_ss_t_avntg keeps one row per (group, sub-type) with data: typedonnee 1 percentage (valeur = % of the
 -- hourly rate, valeur_afich = hours a year for paid hours not worked, else the %), 2 rate (valeur = $/h,
 -- valeur_afich = the yearly amount for flexible pay, else the $/h), 3 both (valeur = %, valeur_afich = $/h).
