@@ -238,7 +238,7 @@ Partial Public Class Historique
     ''' </summary>
     Public Function CalculerR2() As String
         Dim CategoriesMasculine As V_categ_reslt_renmr_globlDataSet.V_categ_reslt_renmr_globlRow
-        Dim renumerationGlobale As Decimal
+        Dim remunerationGlobale As Decimal
         Dim pointage As Integer
         Dim r2 As String = Nothing
         Dim donneesEquationDroite = New ObservableCollection(Of IntegerDecimalDataPoint)
@@ -246,13 +246,13 @@ Partial Public Class Historique
             ' Reset for each category so that a null score counts as 0 instead of reusing the
             ' previous value.
             pointage = 0
-            renumerationGlobale = Me.CalculerRemunerationGlobale(CategoriesMasculine)
+            remunerationGlobale = Me.CalculerRemunerationGlobale(CategoriesMasculine)
 
             If Not CategoriesMasculine.Iscateg_valeur_pontgNull Then
                 pointage = CategoriesMasculine.categ_valeur_pontg
             End If
 
-            donneesEquationDroite.Add(New IntegerDecimalDataPoint(pointage, renumerationGlobale, FormatterTag(CategoriesMasculine.categ_nom, pointage, renumerationGlobale)))
+            donneesEquationDroite.Add(New IntegerDecimalDataPoint(pointage, remunerationGlobale, FormatterTag(CategoriesMasculine.categ_nom, pointage, remunerationGlobale)))
         Next
 
         r2 = LORVODOR.View.Graphique.MoindreCarre.Calculer(donneesEquationDroite.ToArray()).ToString()
@@ -271,18 +271,18 @@ Partial Public Class Historique
     ''' categ_taux_horaire makes the typed row throw.
     ''' </summary>
     Public Shared Function CalculerRemunerationGlobale(ByVal cat As V_categ_reslt_renmr_globlDataSet.V_categ_reslt_renmr_globlRow) As Decimal
-        Dim renumerationGlobale As Decimal = cat.categ_taux_horaire
+        Dim remunerationGlobale As Decimal = cat.categ_taux_horaire
         If Not cat.Iscateg_remun_flexibleNull Then
-            renumerationGlobale += cat.categ_remun_flexible
+            remunerationGlobale += cat.categ_remun_flexible
         End If
         If Not cat.Isavant_pecnNull Then
-            renumerationGlobale += cat.avant_pecn
+            remunerationGlobale += cat.avant_pecn
         End If
         If Not cat.IsEcart_autoriseNull Then
-            renumerationGlobale -= cat.Ecart_autorise
+            remunerationGlobale -= cat.Ecart_autorise
         End If
 
-        Return renumerationGlobale
+        Return remunerationGlobale
     End Function
 
     ''' <summary>
