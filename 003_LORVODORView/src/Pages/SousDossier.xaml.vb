@@ -68,7 +68,7 @@ Public Class SousDossier
 
     Private Sub btnCommencer_Click(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles btnCommencer.Click
         EstModeCreation = True
-        Enregister(True)
+        Enregistrer(True)
     End Sub
 
     Private Sub SousDossier_Loaded(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles Me.Loaded
@@ -120,7 +120,7 @@ Public Class SousDossier
     ''' An empty form only shows a message. Unchanged data is not saved again, and the step advances
     ''' only when saving succeeds and advancing was requested.
     ''' </summary>
-    Private Sub Enregister(ByVal passerAEtapeSuivante As Boolean)
+    Private Sub Enregistrer(ByVal passerAEtapeSuivante As Boolean)
         If Not SousDossierVM.EstVide Then
             If SousDossierVM.EstEtatChange Then
                 If SousDossierVM.Sauvegarder Then
@@ -137,7 +137,7 @@ Public Class SousDossier
         End If
     End Sub
     Private Sub btnEnregistrer_Click(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles btnEnregistrer.Click
-        Enregister(False)
+        Enregistrer(False)
         txtNomEntreprise.Focus()
     End Sub
     ''' <summary>
