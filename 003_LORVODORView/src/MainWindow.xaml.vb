@@ -169,7 +169,7 @@ Public Class MainWindow
 
         treeItem = New TreeViewItem
         treeItem.Header = etape.Libelle
-        ' SelectionnneMenuEtapeCourante finds items by this name, for example ID 12 gives
+        ' SelectionnerMenuEtapeCourante finds items by this name, for example ID 12 gives
         ' "etape_12". WPF rejects a Name that is not a valid identifier, so step IDs may only hold
         ' identifier characters.
         treeItem.Name = FormatNomEtapeItem(etape.EtapeID)
@@ -219,7 +219,7 @@ Public Class MainWindow
         Return If(itemName.StartsWith(prefixe), itemName.Substring(prefixe.Length), itemName)
     End Function
 
-    Private Sub SelectionnneMenuEtapeCourante()
+    Private Sub SelectionnerMenuEtapeCourante()
         ' The current step ID is turned into its menu item name, then that item is selected.
         Dim nomItem As String = FormatNomEtapeItem(MainWindowDataContext.IDEtapeCourante)
 
@@ -510,7 +510,7 @@ Public Class MainWindow
         'si on veut permettre les boutons avant et arrière, il suffit de commenter la ligne de removeBackEntry
         If frmPrincipal.NavigationService.CanGoBack Then frmPrincipal.NavigationService.RemoveBackEntry()
 
-        SelectionnneMenuEtapeCourante()
+        SelectionnerMenuEtapeCourante()
         ' With no control given, AfficherAide shows the page-level help for the new page.
         AfficherAide(Nothing)
 
@@ -555,7 +555,7 @@ Public Class MainWindow
                 MainWindowDataContext.Naviguer(etapeID)
 
                 'Sélection du menu de l'étape courante
-                SelectionnneMenuEtapeCourante()
+                SelectionnerMenuEtapeCourante()
 
                 AfficherAide(Nothing)
 
@@ -607,7 +607,7 @@ Public Class MainWindow
 
         ' The menu selection is resynchronised in every branch, including when nothing was
         ' reloaded.
-        SelectionnneMenuEtapeCourante()
+        SelectionnerMenuEtapeCourante()
 
     End Sub
 
