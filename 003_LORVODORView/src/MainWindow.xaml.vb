@@ -1232,15 +1232,15 @@ Public Class MainWindow
     End Sub
 
     Public Sub ConvertirFichier()
-        Dim OpenFileDialog1 As New OpenFileDialog() With {.DefaultExt = String.Format(".{0}", "lorvodor"),
+        Dim dialogueOuvrir As New OpenFileDialog() With {.DefaultExt = String.Format(".{0}", "lorvodor"),
                                                           .Filter = String.Format("Ficiers LORVODOR (.{0})|*.{0}", "lorvodor"),
                                                           .InitialDirectory = ConvertirDossier.RepertoireInitial}
 
-        Dim bresult As Boolean? = OpenFileDialog1.ShowDialog()
+        Dim bresult As Boolean? = dialogueOuvrir.ShowDialog()
         If bresult IsNot Nothing AndAlso bresult Then
             Dim operation As New ConvertirDossier(MainWindowDataContext) With {
-                                                    .Chemin = Path.GetDirectoryName(OpenFileDialog1.FileName),
-                                                    .NomFichier = Path.GetFileName(OpenFileDialog1.FileName)
+                                                    .Chemin = Path.GetDirectoryName(dialogueOuvrir.FileName),
+                                                    .NomFichier = Path.GetFileName(dialogueOuvrir.FileName)
                                                     }
 
             ExecuterRoutine(operation)
@@ -1252,17 +1252,17 @@ Public Class MainWindow
         e.Handled = True
         FermerMenu()
 
-        Dim OpenFileDialog1 As New OpenFileDialog() With {
+        Dim dialogueOuvrir As New OpenFileDialog() With {
                     .InitialDirectory = ImporterDossier.RepertoireInitial,
                     .DefaultExt = String.Format(".{0}", "lorvodor"),
                     .Filter = String.Format("Ficiers LORVODOR (.{0})|*.{0}", "lorvodor")
                     }
 
-        Dim bresult As Boolean? = OpenFileDialog1.ShowDialog()
+        Dim bresult As Boolean? = dialogueOuvrir.ShowDialog()
         If bresult IsNot Nothing AndAlso bresult Then
             Dim operation As New ImporterDossier(MainWindowDataContext) With {
-                            .Chemin = Path.GetDirectoryName(OpenFileDialog1.FileName),
-                            .NomFichier = Path.GetFileName(OpenFileDialog1.FileName)
+                            .Chemin = Path.GetDirectoryName(dialogueOuvrir.FileName),
+                            .NomFichier = Path.GetFileName(dialogueOuvrir.FileName)
                 }
 
             ExecuterRoutine(operation)
@@ -1282,17 +1282,17 @@ Public Class MainWindow
         If SauvegarderChangementEnCours() Then
 
             Dim operation As New ExporterDossier(MainWindowDataContext)
-            Dim OpenFileDialog1 As New SaveFileDialog With {
+            Dim dialogueEnregistrer As New SaveFileDialog With {
                             .InitialDirectory = ExporterDossier.RepertoireInitial,
                             .FileName = operation.NomFichier,
                             .DefaultExt = String.Format(".{0}", "lorvodor"),
                             .Filter = String.Format("Ficiers LORVODOR (.{0})|*.{0}", "lorvodor")
                         }
 
-            Dim bresult As Boolean? = OpenFileDialog1.ShowDialog()
+            Dim bresult As Boolean? = dialogueEnregistrer.ShowDialog()
             If bresult IsNot Nothing AndAlso bresult Then
-                operation.Chemin = Path.GetDirectoryName(OpenFileDialog1.FileName)
-                operation.NomFichier = Path.GetFileName(OpenFileDialog1.FileName)
+                operation.Chemin = Path.GetDirectoryName(dialogueEnregistrer.FileName)
+                operation.NomFichier = Path.GetFileName(dialogueEnregistrer.FileName)
 
                 ExecuterRoutine(operation)
             End If
