@@ -136,7 +136,7 @@ Public Class MainWindow
     ''' Charge le menu en fonction des étapes relatives aux scénarios
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub ChargerMenu2()
+    Private Sub ChargerMenuSansAfficherEtape()
         ' This is the same rebuild as ChargerMenu, but it does not call AfficherEtapeCourante. The
         ' frame and help keep their current page, and no item is reselected.
         m_nePasValider = True
@@ -697,7 +697,7 @@ Public Class MainWindow
             Case "Scenarios", "EstDossierCharge"
                 ChargerMenu()
             Case "Scenarios2"
-                ChargerMenu2()
+                ChargerMenuSansAfficherEtape()
         End Select
 
     End Sub
