@@ -77,7 +77,7 @@ Public Class CalculDesEcartsChoix
 
     End Sub
 
-    Private Sub RadioButtonGloba_Select(sender As Object, e As RoutedEventArgs) Handles RadioButtonGlobal.Checked
+    Private Sub RadioButtonGlobal_Select(sender As Object, e As RoutedEventArgs) Handles RadioButtonGlobal.Checked
         btnEnregistrer.IsEnabled = True
     End Sub
     

@@ -41,7 +41,7 @@ Public Class ChoixMethode
         e.resultat = MainWindow.AfficherMessage(e.message, e.messageBoutons)
     End Sub
 
-    Private Sub btnEnregistrer_Click_1(sender As Object, e As RoutedEventArgs) Handles btnEnregistrer.Click
+    Private Sub btnEnregistrer_Click(sender As Object, e As RoutedEventArgs) Handles btnEnregistrer.Click
         ChoixMethodeVM.Sauvegarder()
     End Sub
 
