@@ -18,7 +18,7 @@ Partial Public Class EcartEtalement
     ''' Set by Loaded so the next read of EcartEtalementVM builds a fresh view model; that read
     ''' clears it again.
     ''' </summary>
-    Private estDeclancherParLoad As Boolean = False
+    Private estDeclencheParLoad As Boolean = False
 
     Private ReadOnly Property MainWindow() As MainWindow
         Get
@@ -36,11 +36,11 @@ Partial Public Class EcartEtalement
 
             ' Rebuilds on first use and on the first read after each Loaded, so returning to the
             ' page reloads its data instead of keeping the old instance.
-            If _ecartEtalementVM Is Nothing Or estDeclancherParLoad Then
+            If _ecartEtalementVM Is Nothing Or estDeclencheParLoad Then
                 _ecartEtalementVM = New EcartEtalementViewModel(CType(Window.GetWindow(Me).DataContext, MainWindowDataContext), True)
             End If
 
-            estDeclancherParLoad = False
+            estDeclencheParLoad = False
 
             Return _ecartEtalementVM
         End Get
@@ -50,7 +50,7 @@ Partial Public Class EcartEtalement
 
 #Region "Gestion des évènements"
     Private Sub gestionEvenements_Loaded(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles Me.Loaded
-        estDeclancherParLoad = True
+        estDeclencheParLoad = True
         ' This read consumes the flag and creates the new view model.
         Me.DataContext = EcartEtalementVM
 

@@ -14,7 +14,7 @@ Partial Public Class Emplois
     ''' <summary>
     ''' Set by Loaded so the next read of EmploisVM builds a fresh view model.
     ''' </summary>
-    Private estDeclancherParLoad As Boolean = False
+    Private estDeclencheParLoad As Boolean = False
 
     Private ReadOnly Property MainWindow() As MainWindow
         Get
@@ -27,11 +27,11 @@ Partial Public Class Emplois
         Get
             ' Rebuilds on first use and on the first read after each Loaded; the flag is cleared
             ' on every read.
-            If _emploisVM Is Nothing Or estDeclancherParLoad Then
+            If _emploisVM Is Nothing Or estDeclencheParLoad Then
                 _emploisVM = New EmploisViewModel(CType(Window.GetWindow(Me).DataContext, MainWindowDataContext))
             End If
 
-            estDeclancherParLoad = False
+            estDeclencheParLoad = False
             Return _emploisVM
         End Get
     End Property
@@ -41,7 +41,7 @@ Partial Public Class Emplois
 #Region "Gestion des évènements"
 
     Private Sub emplois_Loaded(ByVal sender As Object, ByVal e As System.Windows.RoutedEventArgs) Handles Me.Loaded
-        estDeclancherParLoad = True
+        estDeclencheParLoad = True
         Me.DataContext = EmploisVM
         ' Starts with no selected job so the form opens empty.
         dtgEmplois.SelectedItem = Nothing

@@ -6,7 +6,7 @@ Public Class FinEvenement
     Implements ILorvodorPage
     Implements ComponentModel.INotifyPropertyChanged
 
-    Private estDeclancherParLoad As Boolean = False
+    Private estDeclencheParLoad As Boolean = False
 
     Private _finEvenementsVM As FinEvenementViewModel
     Private ReadOnly Property FinEvenementsVM As FinEvenementViewModel
@@ -14,10 +14,10 @@ Public Class FinEvenement
             ' Loaded sets the flag, so each load builds a fresh view model from the window's data
             ' context. The flag then clears, so later reads reuse that instance. This needs the
             ' page to be inside a window.
-            If _finEvenementsVM Is Nothing Or estDeclancherParLoad Then
+            If _finEvenementsVM Is Nothing Or estDeclencheParLoad Then
                 _finEvenementsVM = New FinEvenementViewModel(CType(Window.GetWindow(Me).DataContext, DataContext.MainWindowDataContext))
             End If
-            estDeclancherParLoad = False
+            estDeclencheParLoad = False
             Return _finEvenementsVM
         End Get
     End Property
@@ -35,7 +35,7 @@ Public Class FinEvenement
     Private Sub finEvenements_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
         ' Set before the first read so that line gets a new view model and the AddHandler line
         ' reuses the same one.
-        estDeclancherParLoad = True
+        estDeclencheParLoad = True
         Me.DataContext = FinEvenementsVM
         AddHandler FinEvenementsVM.AfficherMessageRequete, AddressOf FinEvenement_AfficherMessageRequete
     End Sub

@@ -7,7 +7,7 @@ Public Class GestionEvenement
     Implements ILorvodorPage
     Implements ComponentModel.INotifyPropertyChanged
 
-    Private estDeclancherParLoad As Boolean = False
+    Private estDeclencheParLoad As Boolean = False
     Private _gestionEvenementsVM As GestionEvenementViewModel
 
     Public Sub New()
@@ -24,10 +24,10 @@ Public Class GestionEvenement
         Get
             ' A new view model is built on each load, when the flag is set. Later reads reuse it
             ' until the next load.
-            If _gestionEvenementsVM Is Nothing Or estDeclancherParLoad Then
+            If _gestionEvenementsVM Is Nothing Or estDeclencheParLoad Then
                 _gestionEvenementsVM = New GestionEvenementViewModel(CType(Window.GetWindow(Me).DataContext, DataContext.MainWindowDataContext))
             End If
-            estDeclancherParLoad = False
+            estDeclencheParLoad = False
             Return _gestionEvenementsVM
         End Get
     End Property
@@ -39,7 +39,7 @@ Public Class GestionEvenement
     Private Sub gestionEvenements_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
         ' This must come before the first read below. The AddHandler line then gets the same
         ' instance.
-        estDeclancherParLoad = True
+        estDeclencheParLoad = True
         Me.DataContext = GestionEvenementsVM
         AddHandler GestionEvenementsVM.AfficherMessageRequete, AddressOf GestionEvenement_AfficherMessageRequete
     End Sub
