@@ -24,12 +24,12 @@ Public Class CategorieEmploisAjout
         End Get
     End Property
 
-    Sub New(ByVal mainWindoww As MainWindow)
+    Sub New(ByVal fenetrePrincipale As MainWindow)
         ' Cet appel est requis par le concepteur.
         InitializeComponent()
         ' Must be assigned before anything reads CategorieEmploisAjoutVM, because the lazy view
         ' model is built from this window's DataContext.
-        MainWindow = mainWindoww
+        MainWindow = fenetrePrincipale
 
     End Sub
 
