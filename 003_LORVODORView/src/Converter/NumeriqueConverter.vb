@@ -13,7 +13,7 @@ Public Class NumeriqueConverter
     ''' <summary>
     ''' Valeur de base pour estimer si la valeur est nulle
     ''' </summary>
-    Public Property ValeurNule As Decimal?
+    Public Property ValeurNulle As Decimal?
 
 
 #End Region
@@ -37,11 +37,11 @@ Public Class NumeriqueConverter
             value IsNot DBNull.Value Then
 
             'Si le paramètre de la valeur de base pour savoir si la valeur est nulle
-            If ValeurNule IsNot Nothing Then
+            If ValeurNulle IsNot Nothing Then
 
                 'Si la valeur est comparer avec la valeur de base
-                If ValeurNule.Value = CDec(value) Then
-                    ' With ValeurNule = 0 a stored 0 shows as a blank field. An unset ValeurNule
+                If ValeurNulle.Value = CDec(value) Then
+                    ' With ValeurNulle = 0 a stored 0 shows as a blank field. An unset ValeurNulle
                     ' leaves every value as is, and the value must be numeric for CDec.
                     aResultat = Nothing
                 End If
