@@ -237,22 +237,22 @@ Partial Public Class Historique
     ''' returned as text, or as an empty string when that text does not parse as a decimal.
     ''' </summary>
     Public Function CalculerR2() As String
-        Dim CategoriesMasculine As V_categ_reslt_renmr_globlDataSet.V_categ_reslt_renmr_globlRow
+        Dim categorieMasculine As V_categ_reslt_renmr_globlDataSet.V_categ_reslt_renmr_globlRow
         Dim remunerationGlobale As Decimal
         Dim pointage As Integer
         Dim r2 As String = Nothing
         Dim donneesEquationDroite = New ObservableCollection(Of IntegerDecimalDataPoint)
-        For Each CategoriesMasculine In HistoriqueVM.CategoriesMasculine
+        For Each categorieMasculine In HistoriqueVM.CategoriesMasculine
             ' Reset for each category so that a null score counts as 0 instead of reusing the
             ' previous value.
             pointage = 0
-            remunerationGlobale = Me.CalculerRemunerationGlobale(CategoriesMasculine)
+            remunerationGlobale = Me.CalculerRemunerationGlobale(categorieMasculine)
 
-            If Not CategoriesMasculine.Iscateg_valeur_pontgNull Then
-                pointage = CategoriesMasculine.categ_valeur_pontg
+            If Not categorieMasculine.Iscateg_valeur_pontgNull Then
+                pointage = categorieMasculine.categ_valeur_pontg
             End If
 
-            donneesEquationDroite.Add(New IntegerDecimalDataPoint(pointage, remunerationGlobale, FormatterTag(CategoriesMasculine.categ_nom, pointage, remunerationGlobale)))
+            donneesEquationDroite.Add(New IntegerDecimalDataPoint(pointage, remunerationGlobale, FormatterTag(categorieMasculine.categ_nom, pointage, remunerationGlobale)))
         Next
 
         r2 = LORVODOR.View.Graphique.MoindreCarre.Calculer(donneesEquationDroite.ToArray()).ToString()
