@@ -18,7 +18,7 @@ Public Class MiseAJour
         Close()
     End Sub
 
-    Private Sub Button1_Click(sender As System.Object, e As System.Windows.RoutedEventArgs) Handles Button1.Click
+    Private Sub btnTelecharger_Click(sender As System.Object, e As System.Windows.RoutedEventArgs) Handles btnTelecharger.Click
         ' Surrounding whitespace is trimmed before the address goes to the shell. The window stays
         ' open afterwards.
         Process.Start(UrlTelechargement.Trim)

@@ -8,7 +8,7 @@ Public Class VersionComplete
 		Process.Start("https://www.logiciels-publics.example/fr/applications-outils/telechargement#telecharger")
 	End Sub
 
-	Private Sub Button1_Click(sender As Object, e As System.Windows.RoutedEventArgs) Handles Button1.Click
+	Private Sub btnOk_Click(sender As Object, e As System.Windows.RoutedEventArgs) Handles btnOk.Click
 		Me.DialogResult = True
 		Me.Close()
 	End Sub

@@ -13,7 +13,7 @@ Partial Public Class EcartRemuneration
         System.Diagnostics.Process.Start("https://www.cnesst.gouv.qc.ca/fr/demarches-formulaires/employeur/connaitre-realiser-ses-obligations-dequite/maintenir-lequite-salariale/calculer-ecarts-salariaux")
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As RoutedEventArgs) Handles Button1.Click
+    Private Sub btnFermer_Click(sender As Object, e As RoutedEventArgs) Handles btnFermer.Click
         Me.Close()
     End Sub
 End Class

@@ -5,7 +5,7 @@ Public Class PredominanceMasc
     Private Sub Hyperlink1_Click(sender As Object, e As RoutedEventArgs) Handles Hyperlink1.Click
         System.Diagnostics.Process.Start("https://www.cnesst.gouv.qc.ca/fr/organisation/documentation/formulaires-publications/equite-salariale-dans-entreprises-sans-categories")
     End Sub
-    Private Sub Button1_Click(sender As Object, e As RoutedEventArgs) Handles Button1.Click
+    Private Sub btnPoursuivre_Click(sender As Object, e As RoutedEventArgs) Handles btnPoursuivre.Click
         ' Only this button makes ShowDialog return True. Any other way of closing gives False.
         Me.DialogResult = True
         Me.Close()
