@@ -3,7 +3,7 @@
 ''' </summary>
 Public Class VersionComplete
 
-	Private Sub Hyperlink1_Click(sender As Object, e As System.Windows.RoutedEventArgs) Handles Hyperlink1.Click
+	Private Sub lienTelechargement_Click(sender As Object, e As System.Windows.RoutedEventArgs) Handles lienTelechargement.Click
 		' Opens the link with the shell's default handler, normally the browser.
 		Process.Start("https://www.logiciels-publics.example/fr/applications-outils/telechargement#telecharger")
 	End Sub

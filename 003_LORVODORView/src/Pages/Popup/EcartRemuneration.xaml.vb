@@ -9,7 +9,7 @@ Partial Public Class EcartRemuneration
     ''' Process.Start passes the URL to the shell, which opens the default browser. The dialog stays
     ''' open.
     ''' </summary>
-    Private Sub Hyperlink1_Click(sender As Object, e As RoutedEventArgs) Handles Hyperlink1.Click
+    Private Sub lienCalculEcarts_Click(sender As Object, e As RoutedEventArgs) Handles lienCalculEcarts.Click
         System.Diagnostics.Process.Start("https://www.cnesst.gouv.qc.ca/fr/demarches-formulaires/employeur/connaitre-realiser-ses-obligations-dequite/maintenir-lequite-salariale/calculer-ecarts-salariaux")
     End Sub
 

@@ -2,7 +2,7 @@ Imports System.Windows
 
 Public Class PredominanceMasc
 
-    Private Sub Hyperlink1_Click(sender As Object, e As RoutedEventArgs) Handles Hyperlink1.Click
+    Private Sub lienSansPredominanceMasculine_Click(sender As Object, e As RoutedEventArgs) Handles lienSansPredominanceMasculine.Click
         System.Diagnostics.Process.Start("https://www.cnesst.gouv.qc.ca/fr/organisation/documentation/formulaires-publications/equite-salariale-dans-entreprises-sans-categories")
     End Sub
     Private Sub btnPoursuivre_Click(sender As Object, e As RoutedEventArgs) Handles btnPoursuivre.Click
