@@ -127,7 +127,7 @@ Namespace UserControl
         ''' <summary>
         ''' Marque comme traité le changement de sélection dans la liste déroulante des types de pas de paye.
         ''' </summary>
-        Private Sub ComboBox1_SelectionChanged(sender As System.Object, e As System.Windows.Controls.SelectionChangedEventArgs) Handles ComboBox1.SelectionChanged
+        Private Sub cboTypePeriode_SelectionChanged(sender As System.Object, e As System.Windows.Controls.SelectionChangedEventArgs) Handles cboTypePeriode.SelectionChanged
 
             ' SelectionChanged bubbles up the tree. Marking it handled keeps ancestors that handle
             ' SelectionChanged from reacting to this combo box, unless they listen with
