@@ -92,7 +92,7 @@ Namespace UserControl
             e.Handled = True
         End Sub
 
-        Private Sub SousTypeAvantageAVP1_AjouterAutre(sender As Object, e As RoutedEventArgs) Handles SousTypeAvantageAVP1.AjouterAutre
+        Private Sub ucSousTypeAvantageAVP_AjouterAutre(sender As Object, e As RoutedEventArgs) Handles ucSousTypeAvantageAVP.AjouterAutre
             OutilDeCalculVM.AjouterAssurance()
         End Sub
 

@@ -74,7 +74,7 @@ Namespace UserControl
                 OutilDeCalculVM.Supprimer()
             End If
         End Sub
-        Private Sub SousTypeAvantageAVP1_AjouterAutre(sender As Object, e As RoutedEventArgs) Handles SousTypeAvantageAVP1.AjouterAutre
+        Private Sub ucSousTypeAvantageAVP_AjouterAutre(sender As Object, e As RoutedEventArgs) Handles ucSousTypeAvantageAVP.AjouterAutre
             OutilDeCalculVM.AjouterAutresAvantagesHorsSalaire()
         End Sub
 

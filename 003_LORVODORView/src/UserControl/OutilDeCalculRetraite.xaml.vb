@@ -93,7 +93,7 @@ Namespace UserControl
       e.Handled = True
     End Sub
 
-    Private Sub SousTypeAvantageAVP1_AjouterAutre(ByVal sender As Object, ByVal e As RoutedEventArgs) Handles SousTypeAvantageAVP1.AjouterAutre
+    Private Sub ucSousTypeAvantageAVP_AjouterAutre(ByVal sender As Object, ByVal e As RoutedEventArgs) Handles ucSousTypeAvantageAVP.AjouterAutre
       OutilDeCalculVM.AjouterRetraite()
     End Sub
 
