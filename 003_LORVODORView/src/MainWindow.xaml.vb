@@ -1473,8 +1473,4 @@ Public Class MainWindow
         End If
 
     End Sub
-
-    Private Sub Image2_ImageFailed(sender As Object)
-
-    End Sub
 End Class
