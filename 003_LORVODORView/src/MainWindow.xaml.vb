@@ -313,7 +313,7 @@ Public Class MainWindow
                             ' PreviewEtapeChanged cancels it. The item is then deselected so the
                             ' menu never highlights a step that isn't displayed.
                             If MainWindowDataContext.Naviguer(etapeID) Then
-                                Me.DernierItemClique = CType(item, TreeViewItem)
+                                Me.DernierItemClique = item
 
                                 'Garde en mémoire l'item du menu cliqué pour revenir à celui-ci au besoin
                                 If item.IsSelected Then

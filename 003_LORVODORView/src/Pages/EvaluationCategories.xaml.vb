@@ -300,7 +300,7 @@ Partial Public Class EvaluationCategories : Inherits System.Windows.Controls.Pag
 
     Public ReadOnly Property Contexte() As ViewModel.Base.ViewModelBase Implements ILorvodorPage.Contexte
         Get
-            Return CType(Me.EvaluationCategoriesVM, Base.ViewModelBase)
+            Return Me.EvaluationCategoriesVM
         End Get
     End Property
 

@@ -50,12 +50,12 @@ Partial Public Class Ponderation : Inherits System.Windows.Controls.Page : Imple
 
         ' Subscribed on Loaded and removed on Unloaded. These must stay paired, or each reload
         ' adds another handler and the message is shown more than once.
-        AddHandler DirectCast(PonderationVM, LORVODOR.ViewModel.Base.ViewModelBase).AfficherMessageRequete, AddressOf Me.Ponderation_AfficherMessageRequete
+        AddHandler PonderationVM.AfficherMessageRequete, AddressOf Me.Ponderation_AfficherMessageRequete
     End Sub
 
     Private Sub Page_Unloaded(sender As System.Object, e As System.Windows.RoutedEventArgs) Handles Me.Unloaded
 
-        RemoveHandler DirectCast(PonderationVM, LORVODOR.ViewModel.Base.ViewModelBase).AfficherMessageRequete, AddressOf Me.Ponderation_AfficherMessageRequete
+        RemoveHandler PonderationVM.AfficherMessageRequete, AddressOf Me.Ponderation_AfficherMessageRequete
     End Sub
 
     Public Sub Ponderation_AfficherMessageRequete(sender As Object, e As LORVODOR.ViewModel.AfficherMessageEventArgs)
@@ -75,7 +75,7 @@ Partial Public Class Ponderation : Inherits System.Windows.Controls.Page : Imple
         If dtgPonderation.SelectedItem IsNot Nothing Then
             ' Each item must be a DataRowView with a String in "criter_titre_facteur". DBNull or
             ' another type makes the cast throw.
-            facteurSelectionne = DirectCast(DirectCast(DirectCast(dtgPonderation.SelectedItem, DataRowView).Row, System.Data.DataRow).Item("criter_titre_facteur"), String)
+            facteurSelectionne = DirectCast(DirectCast(dtgPonderation.SelectedItem, DataRowView).Row.Item("criter_titre_facteur"), String)
         End If
 
         ' Nothing when no row is selected.
