@@ -246,7 +246,7 @@ Partial Public Class Historique
             ' Reset for each category so that a null score counts as 0 instead of reusing the
             ' previous value.
             pointage = 0
-            remunerationGlobale = Me.CalculerRemunerationGlobale(categorieMasculine)
+            remunerationGlobale = CalculerRemunerationGlobale(categorieMasculine)
 
             If Not categorieMasculine.Iscateg_valeur_pontgNull Then
                 pointage = categorieMasculine.categ_valeur_pontg
