@@ -8,18 +8,14 @@ Public Class BooleanSelectedItemConverter
     ''' Returns True whenever a value is present, for example while an item is selected.
     ''' </summary>
     Public Function Convert(ByVal value As Object, ByVal targetType As Type, ByVal parameter As Object, ByVal culture As System.Globalization.CultureInfo) As Object Implements System.Windows.Data.IValueConverter.Convert
-        Dim val As Boolean = True
-        val = Not value Is Nothing
-        Return val
+        Return value IsNot Nothing
     End Function
 
     ''' <summary>
     ''' Applies the same null test. The original item is never given back.
     ''' </summary>
     Public Function ConvertBack(ByVal value As Object, ByVal targetType As Type, ByVal parameter As Object, ByVal culture As System.Globalization.CultureInfo) As Object Implements System.Windows.Data.IValueConverter.ConvertBack
-        Dim val As Boolean = True
-        val = Not value Is Nothing
-        Return val
+        Return value IsNot Nothing
     End Function
 End Class
 End Namespace
