@@ -488,12 +488,12 @@ Partial Public Class OutilDeCalculViewModel
                 Else
                     ' The comparison is case-insensitive through ToLower. For example, "Cadres"
                     ' and "cadres" count as the same name.
-                    Dim result1 = GroupesAvantages.Where(Function(grp) grp.nom_group_avantage.ToLower = NomGroupAvantage.ToLower AndAlso grp.Groupe_avantage_id <> GroupeAvantageId)
-                    If result1.Count > 0 Then
+                    Dim groupesMemeNom = GroupesAvantages.Where(Function(grp) grp.nom_group_avantage.ToLower = NomGroupAvantage.ToLower AndAlso grp.Groupe_avantage_id <> GroupeAvantageId)
+                    If groupesMemeNom.Count > 0 Then
                         ' Only groups of this sous-dossier count. The group being edited (for a new
                         ' group, the placeholder, id 0) is left out above, so its own name passes.
-                        Dim resultCOunt = result1.Where(Function(n) n.Sous_dossierID = MainContext.SousDossierID).Count
-                        If resultCOunt > 0 Then
+                        Dim nombreDansSousDossier = groupesMemeNom.Where(Function(n) n.Sous_dossierID = MainContext.SousDossierID).Count
+                        If nombreDansSousDossier > 0 Then
                             valeurMessages.AppendFormat("- {0}{1}", GetDomaineValeurMessage("OCC-000002"), Environment.NewLine)
                         End If
 
