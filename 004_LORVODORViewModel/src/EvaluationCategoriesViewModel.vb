@@ -270,7 +270,7 @@ Partial Public Class EvaluationCategoriesViewModel
         Set(ByVal value As String)
             If _nomCategorie <> value Then
                 _nomCategorie = value
-                EstValeurChangerParUtisaleur = True
+                EstValeurChangeeParUtilisateur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("NomCategorie"))
             End If
         End Set
@@ -306,7 +306,7 @@ Partial Public Class EvaluationCategoriesViewModel
         Set(ByVal value As Integer)
             If Formation <> value Then
                 SetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Formation, value)
-                EstValeurChangerParUtisaleur = True
+                EstValeurChangeeParUtilisateur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("Formation"))
             End If
         End Set
@@ -320,7 +320,7 @@ Partial Public Class EvaluationCategoriesViewModel
         Set(ByVal Value As String)
             If FormationJustification <> Value Then
                 SetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Formation, Value)
-                EstValeurChangerParUtisaleur = True
+                EstValeurChangeeParUtilisateur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("FormationJustification"))
             End If
         End Set
@@ -335,7 +335,7 @@ Partial Public Class EvaluationCategoriesViewModel
         Set(ByVal value As Integer)
             If Experience <> value Then
                 SetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Experience, value)
-                EstValeurChangerParUtisaleur = True
+                EstValeurChangeeParUtilisateur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("Experience"))
             End If
         End Set
@@ -348,7 +348,7 @@ Partial Public Class EvaluationCategoriesViewModel
         Set(ByVal Value As String)
             If ExperienceJustification <> Value Then
                 SetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Experience, Value)
-                EstValeurChangerParUtisaleur = True
+                EstValeurChangeeParUtilisateur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("ExperienceJustification"))
             End If
         End Set
@@ -362,7 +362,7 @@ Partial Public Class EvaluationCategoriesViewModel
         Set(ByVal value As Integer)
             If Dexterite <> value Then
                 SetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Dexterite, value)
-                EstValeurChangerParUtisaleur = True
+                EstValeurChangeeParUtilisateur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("Dexterite"))
             End If
         End Set
@@ -375,7 +375,7 @@ Partial Public Class EvaluationCategoriesViewModel
         Set(ByVal Value As String)
             If DexteriteJustification <> Value Then
                 SetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Dexterite, Value)
-                EstValeurChangerParUtisaleur = True
+                EstValeurChangeeParUtilisateur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("DexteriteJustification"))
             End If
         End Set
@@ -391,7 +391,7 @@ Partial Public Class EvaluationCategoriesViewModel
         Set(ByVal value As Integer)
             If Decision <> value Then
                 SetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Imputabilite, value)
-                EstValeurChangerParUtisaleur = True
+                EstValeurChangeeParUtilisateur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("Decision"))
             End If
         End Set
@@ -404,7 +404,7 @@ Partial Public Class EvaluationCategoriesViewModel
         Set(ByVal Value As String)
             If DecisionJustification <> Value Then
                 SetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Imputabilite, Value)
-                EstValeurChangerParUtisaleur = True
+                EstValeurChangeeParUtilisateur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("DecisionJustification"))
             End If
         End Set
@@ -418,7 +418,7 @@ Partial Public Class EvaluationCategoriesViewModel
         Set(ByVal value As Integer)
             If Communication <> value Then
                 SetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Communication, value)
-                EstValeurChangerParUtisaleur = True
+                EstValeurChangeeParUtilisateur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("Communication"))
             End If
         End Set
@@ -431,7 +431,7 @@ Partial Public Class EvaluationCategoriesViewModel
         Set(ByVal Value As String)
             If CommunicationJustification <> Value Then
                 SetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Communication, Value)
-                EstValeurChangerParUtisaleur = True
+                EstValeurChangeeParUtilisateur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("CommunicationJustification"))
             End If
         End Set
@@ -445,7 +445,7 @@ Partial Public Class EvaluationCategoriesViewModel
         Set(ByVal value As Integer)
             If Supervision <> value Then
                 SetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Supervision, value)
-                EstValeurChangerParUtisaleur = True
+                EstValeurChangeeParUtilisateur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("Supervision"))
             End If
         End Set
@@ -458,7 +458,7 @@ Partial Public Class EvaluationCategoriesViewModel
         Set(ByVal Value As String)
             If SupervisionJustification <> Value Then
                 SetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Supervision, Value)
-                EstValeurChangerParUtisaleur = True
+                EstValeurChangeeParUtilisateur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("SupervisionJustification"))
             End If
         End Set
@@ -472,7 +472,7 @@ Partial Public Class EvaluationCategoriesViewModel
         Set(ByVal value As Integer)
             If EffortIntellectuel <> value Then
                 SetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.EffortIntellectuel, value)
-                EstValeurChangerParUtisaleur = True
+                EstValeurChangeeParUtilisateur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("EffortIntellectuel"))
             End If
         End Set
@@ -485,7 +485,7 @@ Partial Public Class EvaluationCategoriesViewModel
         Set(ByVal Value As String)
             If EffortIntellectuelJustification <> Value Then
                 SetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.EffortIntellectuel, Value)
-                EstValeurChangerParUtisaleur = True
+                EstValeurChangeeParUtilisateur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("EffortIntellectuelJustification"))
             End If
         End Set
@@ -499,7 +499,7 @@ Partial Public Class EvaluationCategoriesViewModel
         Set(ByVal value As Integer)
             If Concentration <> value Then
                 SetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Concentration, value)
-                EstValeurChangerParUtisaleur = True
+                EstValeurChangeeParUtilisateur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("Concentration"))
             End If
         End Set
@@ -512,7 +512,7 @@ Partial Public Class EvaluationCategoriesViewModel
         Set(ByVal Value As String)
             If ConcentrationJustification <> Value Then
                 SetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Concentration, Value)
-                EstValeurChangerParUtisaleur = True
+                EstValeurChangeeParUtilisateur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("ConcentrationJustification"))
             End If
         End Set
@@ -526,7 +526,7 @@ Partial Public Class EvaluationCategoriesViewModel
         Set(ByVal value As Integer)
             If EffortPhysique <> value Then
                 SetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.EffortPhysique, value)
-                EstValeurChangerParUtisaleur = True
+                EstValeurChangeeParUtilisateur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("EffortPhysique"))
             End If
         End Set
@@ -539,7 +539,7 @@ Partial Public Class EvaluationCategoriesViewModel
         Set(ByVal Value As String)
             If EffortPhysiqueJustification <> Value Then
                 SetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.EffortPhysique, Value)
-                EstValeurChangerParUtisaleur = True
+                EstValeurChangeeParUtilisateur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("EffortPhysiqueJustification"))
             End If
         End Set
@@ -553,7 +553,7 @@ Partial Public Class EvaluationCategoriesViewModel
         Set(ByVal value As Integer)
             If Inconvenient <> value Then
                 SetCritereJustificationValeur(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Inconvenient, value)
-                EstValeurChangerParUtisaleur = True
+                EstValeurChangeeParUtilisateur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("Inconvenient"))
             End If
         End Set
@@ -566,7 +566,7 @@ Partial Public Class EvaluationCategoriesViewModel
         Set(ByVal Value As String)
             If InconvenientJustification <> Value Then
                 SetCritereJustificationJustification(SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.Inconvenient, Value)
-                EstValeurChangerParUtisaleur = True
+                EstValeurChangeeParUtilisateur = True
                 OnPropertyChanged(New PropertyChangedEventArgs("InconvenientJustification"))
             End If
         End Set
@@ -713,13 +713,13 @@ Partial Public Class EvaluationCategoriesViewModel
     End Property
 
     'EST UNE VALEUR CHANGER PAR L'UTILISATEUR
-    Private _EstValeurChangerParUtisaleur As Boolean = False
-    Public Property EstValeurChangerParUtisaleur As Boolean
+    Private _estValeurChangeeParUtilisateur As Boolean = False
+    Public Property EstValeurChangeeParUtilisateur As Boolean
         Get
-            Return _EstValeurChangerParUtisaleur
+            Return _estValeurChangeeParUtilisateur
         End Get
         Set(ByVal value As Boolean)
-            _EstValeurChangerParUtisaleur = value
+            _estValeurChangeeParUtilisateur = value
         End Set
     End Property
 
@@ -979,7 +979,7 @@ Partial Public Class EvaluationCategoriesViewModel
             _justification = value
             ' Assigning Nothing, as happens on reload, does not mark the screen as changed.
             If value IsNot Nothing Then
-                EstValeurChangerParUtisaleur = True
+                EstValeurChangeeParUtilisateur = True
             End If
 
             OnPropertyChanged(New PropertyChangedEventArgs("Justification"))
@@ -1080,7 +1080,7 @@ Partial Public Class EvaluationCategoriesViewModel
             End If
 
             ' A mode switch leaves the change flag as it was. EstEtatChange reads
-            ' EstValeurChangerParUtisaleur, which this setter does not touch, and
+            ' EstValeurChangeeParUtilisateur, which this setter does not touch, and
             ' SetEstEtatChange does nothing in this class.
             Dim estChanger As Boolean = EstEtatChange
             OnPropertyChanged(New PropertyChangedEventArgs("ModeSaisieAssistant"))
@@ -1296,17 +1296,17 @@ Partial Public Class EvaluationCategoriesViewModel
     End Sub
 
     ''' <summary>
-    ''' The changed state is exactly the EstValeurChangerParUtisaleur flag, which the property
+    ''' The changed state is exactly the EstValeurChangeeParUtilisateur flag, which the property
     ''' setters of this class set to True.
     ''' </summary>
     Public Overrides ReadOnly Property EstEtatChange As Boolean
         Get
-            Return EstValeurChangerParUtisaleur
+            Return EstValeurChangeeParUtilisateur
         End Get
     End Property
 
     ''' <summary>
-    ''' Empty on purpose for this class: calls from the base leave EstValeurChangerParUtisaleur
+    ''' Empty on purpose for this class: calls from the base leave EstValeurChangeeParUtilisateur
     ''' untouched.
     ''' </summary>
     Protected Overrides Sub SetEstEtatChange(ByVal value As Boolean)

@@ -452,15 +452,15 @@ Partial Public Class EvaluationCategories : Inherits System.Windows.Controls.Pag
     ''' </summary>
     Private Sub dtgEvaluationCategories_SelectionChanged()
         If ValiderChangement() Then
-            If EvaluationCategoriesVM.EstValeurChangerParUtisaleur Then
-                EvaluationCategoriesVM.EstValeurChangerParUtisaleur = False
+            If EvaluationCategoriesVM.EstValeurChangeeParUtilisateur Then
+                EvaluationCategoriesVM.EstValeurChangeeParUtilisateur = False
                 Sauvegarder()
 
 
-                EvaluationCategoriesVM.EstValeurChangerParUtisaleur = False
+                EvaluationCategoriesVM.EstValeurChangeeParUtilisateur = False
             End If
         Else
-            EvaluationCategoriesVM.EstValeurChangerParUtisaleur = False
+            EvaluationCategoriesVM.EstValeurChangeeParUtilisateur = False
         End If
     End Sub
 
@@ -474,7 +474,7 @@ Partial Public Class EvaluationCategories : Inherits System.Windows.Controls.Pag
         If ev IsNot Nothing Then
             If ev.evaluation_just_valeur <> CInt(cbo.SelectedValue) Then
                 'dessous: pour resynchroniser le textbox de justification
-                EvaluationCategoriesVM.EstValeurChangerParUtisaleur = True
+                EvaluationCategoriesVM.EstValeurChangeeParUtilisateur = True
             End If
         End If
     End Sub
@@ -483,7 +483,7 @@ Partial Public Class EvaluationCategories : Inherits System.Windows.Controls.Pag
     ''' Any text change counts as a user edit.
     ''' </summary>
     Private Sub TextBoxEvaluation_just_texte_TextChanged(sender As Object, e As TextChangedEventArgs)
-        EvaluationCategoriesVM.EstValeurChangerParUtisaleur = True
+        EvaluationCategoriesVM.EstValeurChangeeParUtilisateur = True
     End Sub
 
 End Class
