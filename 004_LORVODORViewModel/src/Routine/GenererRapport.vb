@@ -956,7 +956,7 @@ Namespace Routine
         End Function
 
         Private Sub AjouterSectionInformationsSurEvenements(rapport As SectionReport, listeEvenementCategorie As List(Of EvenementCategorie), libelleTypeSousDossier As String)
-            rapport.Document.Pages.AddRange(InitialiserSectionInfoEvenenementsPourEcartsSalariaux(listeEvenementCategorie, libelleTypeSousDossier).Document.Pages)
+            rapport.Document.Pages.AddRange(InitialiserSectionInfoEvenementsPourEcartsSalariaux(listeEvenementCategorie, libelleTypeSousDossier).Document.Pages)
         End Sub
 
         Private Function InitialiserRapportEvolutionEcartsSalariaux(rapportDefn As LORVODOR3.x.xml.Rapport, donnees As DataTable, listeDateEntetes As List(Of IntervalleDates), libelleTypeSousDossier As String) As List(Of SectionReport)
@@ -1021,7 +1021,7 @@ Namespace Routine
         ''' Builds and runs the events section: its own layout plus a header subreport carrying the
         ''' sous-dossier identification. The subtitle goes on the main report.
         ''' </summary>
-        Private Function InitialiserSectionInfoEvenenementsPourEcartsSalariaux(listeEvenementCategorie As List(Of EvenementCategorie), libelleTypeSousDossier As String) As SectionReport
+        Private Function InitialiserSectionInfoEvenementsPourEcartsSalariaux(listeEvenementCategorie As List(Of EvenementCategorie), libelleTypeSousDossier As String) As SectionReport
             Dim cheminRapport As String = "Layouts/EvolutionEcartsSalariauxEvenements.rpx"
             Dim cheminEntete As String = "Layouts/SrEvolutionEcartSalariauxEntete.rpx"
 
@@ -1263,14 +1263,14 @@ Namespace Routine
         End Function
 
         Private Sub AjouterDetailsDesEvenements(documentRapport As SectionReport, libelleTypeSousDossier As String, sousTitreRapport As String, listeEvenementCategorie As List(Of EvenementCategorie))
-            documentRapport.Document.Pages.AddRange(InitialiserRapportEvenenementsPourEcartsSalariaux(listeEvenementCategorie, libelleTypeSousDossier, sousTitreRapport).Document.Pages)
+            documentRapport.Document.Pages.AddRange(InitialiserRapportEvenementsPourEcartsSalariaux(listeEvenementCategorie, libelleTypeSousDossier, sousTitreRapport).Document.Pages)
         End Sub
 
         Private Function InitialiserRapportEvolutionEcartsSalariauxAffichage(rapportDefn As LORVODOR3.x.xml.Rapport, libelleTypeSousDossier As String, sousTitreRapport As String, donnees As DataTable, listeDateEntetes As List(Of IntervalleDates)) As List(Of SectionReport)
             Return GenererRapportEvolutionEcartsSalariaux(rapportDefn, donnees, listeDateEntetes, libelleTypeSousDossier, AddressOf AjouterUnGroupeDeColonnesNouvelAffichage, sousTitreRapport)
         End Function
 
-        Private Function InitialiserRapportEvenenementsPourEcartsSalariaux(listeEvenementCategorie As List(Of EvenementCategorie), libelleTypeSousDossier As String, sousTitreRapport As String) As SectionReport
+        Private Function InitialiserRapportEvenementsPourEcartsSalariaux(listeEvenementCategorie As List(Of EvenementCategorie), libelleTypeSousDossier As String, sousTitreRapport As String) As SectionReport
             Dim cheminRapport As String = "Layouts/EvolutionEcartsSalariauxNouvelAffichageEvenements.rpx"
             Dim cheminEntete As String = "Layouts/SrEvolutionEcartSalariauxNouvelAffichageEntete.rpx"
 
