@@ -393,7 +393,7 @@ Namespace Routine
                 ' The three maintien variants share one assembly and differ only in their start
                 ' and end parts.
                 Case "MaintienEmployeurSeul", "MaintienAssociation", "MaintienComite"
-                    Return ImprimerRapportMantient(rapportDefinition)
+                    Return ImprimerRapportMaintien(rapportDefinition)
                 Case Else
                     ' Unknown IDs return a new, empty report that was never run.
                     Return New SectionReport
@@ -659,18 +659,18 @@ Namespace Routine
             End If
         End Sub
 
-        Private Function ImprimerRapportMantient(rapportDefinition1 As LORVODOR3.x.xml.Rapport) As SectionReport
+        Private Function ImprimerRapportMaintien(rapportDefinition As LORVODOR3.x.xml.Rapport) As SectionReport
             ' Each part is run before concatenation because pages exist only after Run. The output
             ' order is: start, middle, the gap table when gaps exist, then the end part. The end
             ' part's ID is the report ID plus "Fin", for example "MaintienComiteFin".
-            Dim rapportDebut As SectionReport = InitialiserRapport(rapportDefinition1)
+            Dim rapportDebut As SectionReport = InitialiserRapport(rapportDefinition)
             Imprimer(rapportDebut)
 
             Dim definitionMilieu As LORVODOR3.x.xml.Rapport = ObtenirRapportDefinition("MaintientMilieu")
             Dim rapportMilieu As SectionReport = InitialiserRapport(definitionMilieu)
             Imprimer(rapportMilieu)
 
-            Dim definitionFin As LORVODOR3.x.xml.Rapport = ObtenirRapportDefinition(rapportDefinition1.RapportID & "Fin")
+            Dim definitionFin As LORVODOR3.x.xml.Rapport = ObtenirRapportDefinition(rapportDefinition.RapportID & "Fin")
             Dim rapportFin As SectionReport = InitialiserRapport(definitionFin)
             Imprimer(rapportFin)
 
