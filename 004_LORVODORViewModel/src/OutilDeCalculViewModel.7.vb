@@ -624,15 +624,15 @@ Partial Public Class OutilDeCalculViewModel
     End Property
 
     ''' <summary>
-    ''' True when numero is Nothing or equals valeurNule. For example, (Nothing, 0) and (0D, 0)
-    ''' give True, and (5D, 0) gives False. numero must be convertible to Decimal, or CType
+    ''' True when valeur is Nothing or equals valeurVide. For example, (Nothing, 0) and (0D, 0)
+    ''' give True, and (5D, 0) gives False. valeur must be convertible to Decimal, or CType
     ''' throws.
     ''' </summary>
-    Private Function IsNothingOrValide(numero As Object, valeurNule As Decimal) As Boolean
+    Private Function EstVideOuEgal(valeur As Object, valeurVide As Decimal) As Boolean
 
-        If numero IsNot Nothing Then
+        If valeur IsNot Nothing Then
 
-            If CType(numero, Decimal).Equals(valeurNule) = False Then
+            If CType(valeur, Decimal).Equals(valeurVide) = False Then
 
                 Return False
 

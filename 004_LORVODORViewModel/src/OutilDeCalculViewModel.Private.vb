@@ -482,18 +482,18 @@ Partial Public Class OutilDeCalculViewModel
                     For Each dr As Vacance_serviceDataSet.vacance_serviceRow In VacancesServices
 
                         ' Valider l'obligation d'entrée des valeur min, max et nb_hreq.
-                        If (Me.IsNothingOrValide(dr.vac_nbr_an_min, 0D) = Me.IsNothingOrValide(dr.vac_nbr_an_max, 0D)) Then
-                            If (Me.IsNothingOrValide(dr.vac_nbr_an_min, 0D) <> Me.IsNothingOrValide(dr.vac_nbr_sem, 0D)) Then
+                        If (Me.EstVideOuEgal(dr.vac_nbr_an_min, 0D) = Me.EstVideOuEgal(dr.vac_nbr_an_max, 0D)) Then
+                            If (Me.EstVideOuEgal(dr.vac_nbr_an_min, 0D) <> Me.EstVideOuEgal(dr.vac_nbr_sem, 0D)) Then
                                 sb.AppendFormat("- {0}{1}", Me.GetDomaineValeurMessage("OCC-000026"), Environment.NewLine)
                             End If
                         Else
                             sb.AppendFormat("- {0}{1}", Me.GetDomaineValeurMessage("OCC-000026"), Environment.NewLine)
                         End If
 
-                        ' A lone tier row whose three fields all pass IsNothingOrValide is
+                        ' A lone tier row whose three fields all pass EstVideOuEgal is
                         ' also rejected, so the table cannot be left with a single row in that
                         ' state.
-                        If (Me.IsNothingOrValide(dr.vac_nbr_an_min, 0D) AndAlso Me.IsNothingOrValide(dr.vac_nbr_an_max, 0D) AndAlso Me.IsNothingOrValide(dr.vac_nbr_sem, 0D) AndAlso VacancesServices.Count = 1) Then
+                        If (Me.EstVideOuEgal(dr.vac_nbr_an_min, 0D) AndAlso Me.EstVideOuEgal(dr.vac_nbr_an_max, 0D) AndAlso Me.EstVideOuEgal(dr.vac_nbr_sem, 0D) AndAlso VacancesServices.Count = 1) Then
                             sb.AppendFormat("- {0}{1}", Me.GetDomaineValeurMessage("OCC-000026"), Environment.NewLine)
                         End If
 
@@ -579,7 +579,7 @@ Partial Public Class OutilDeCalculViewModel
                     For Each autreCongeDr As Autre_congeDataSet.Autre_congeRow In Me.AutreConge
                         ' A description and a day count must be given together. A row that has
                         ' only one of them is an error.
-                        If (String.IsNullOrEmpty(autreCongeDr.Autre_conge_desc) <> Me.IsNothingOrValide(autreCongeDr.Autre_conge_nbr_jrs, 0D)) Then
+                        If (String.IsNullOrEmpty(autreCongeDr.Autre_conge_desc) <> Me.EstVideOuEgal(autreCongeDr.Autre_conge_nbr_jrs, 0D)) Then
                             sb.AppendFormat("- {0}{1}", Me.GetDomaineValeurMessage("OCC-000026"), Environment.NewLine)
                         End If
                     Next
