@@ -675,10 +675,10 @@ Namespace Routine
                         queryPointage.AppendLine("    WHERE categories.cat_id = @cat_id ")
                         queryPointage.AppendLine("          AND categories.cat_date_effectif = @cat_date_effectif ")
 
-                        Using commandPonctage As New OleDbCommand(queryPointage.ToString(), connection)
-                            commandPonctage.Parameters.AddWithValue("@cat_id", ToInteger(reader("cat_id")).Value)
-                            commandPonctage.Parameters.AddWithValue("@cat_date_effectif", ToDateTime(reader("cat_date_effectif")))
-                            Using readerEvaluation As OleDbDataReader = commandPonctage.ExecuteReader()
+                        Using commandPointage As New OleDbCommand(queryPointage.ToString(), connection)
+                            commandPointage.Parameters.AddWithValue("@cat_id", ToInteger(reader("cat_id")).Value)
+                            commandPointage.Parameters.AddWithValue("@cat_date_effectif", ToDateTime(reader("cat_date_effectif")))
+                            Using readerEvaluation As OleDbDataReader = commandPointage.ExecuteReader()
                                 If readerEvaluation.Read() Then
                                     Trace.WriteLine("Conversion des pointages")
 
@@ -699,10 +699,10 @@ Namespace Routine
                         queryRemuneration.AppendLine("    WHERE categories.cat_id = @cat_id ")
                         queryRemuneration.AppendLine("          AND categories.cat_date_effectif = @cat_date_effectif ")
 
-                        Using commandPonctage As New OleDbCommand(queryRemuneration.ToString(), connection)
-                            commandPonctage.Parameters.AddWithValue("@cat_id", ToInteger(reader("cat_id")).Value)
-                            commandPonctage.Parameters.AddWithValue("@cat_date_effectif", ToDateTime(reader("cat_date_effectif")))
-                            Using readerEvaluation As OleDbDataReader = commandPonctage.ExecuteReader()
+                        Using commandRemuneration As New OleDbCommand(queryRemuneration.ToString(), connection)
+                            commandRemuneration.Parameters.AddWithValue("@cat_id", ToInteger(reader("cat_id")).Value)
+                            commandRemuneration.Parameters.AddWithValue("@cat_date_effectif", ToDateTime(reader("cat_date_effectif")))
+                            Using readerEvaluation As OleDbDataReader = commandRemuneration.ExecuteReader()
                                 If readerEvaluation.Read() Then
                                     Trace.WriteLine("Conversion de la rémumération")
 
