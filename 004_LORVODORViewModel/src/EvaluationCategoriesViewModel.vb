@@ -43,12 +43,12 @@ Partial Public Class EvaluationCategoriesViewModel
             If CriterJustIdSelectionne <> SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.NonDefini AndAlso
                 CriterJustIdSelectionne <> SousFacteurCritereJustification.SousFacteurCritereJustificationValeur.NonDefini Then
 
-                Dim sousfactuer As SousFacteurCritereJustification.SousFacteurCritereJustificationValeur = SousFacteurCritereJustification.ToSousFacteurCritereJustification(CriterJustIdSelectionne)
-                _idNiveauSousFacteurSelectionne = GetCritereJustificationValeur(sousfactuer)
+                Dim sousFacteur As SousFacteurCritereJustification.SousFacteurCritereJustificationValeur = SousFacteurCritereJustification.ToSousFacteurCritereJustification(CriterJustIdSelectionne)
+                _idNiveauSousFacteurSelectionne = GetCritereJustificationValeur(sousFacteur)
                 ' This marks the selected sub-factor as the one whose help is shown, and
                 ' clears the help flag of every other sub-factor.
-                SetAideSousFacteur(sousfactuer, True)
-                _justification = GetCritereJustificationJustification(sousfactuer)
+                SetAideSousFacteur(sousFacteur, True)
+                _justification = GetCritereJustificationJustification(sousFacteur)
 
                 Dim critere As Critere_JustificationDataSet.Critere_JustificationRow =
                     (From crit As Critere_JustificationDataSet.Critere_JustificationRow In CriteresJustification
@@ -143,21 +143,21 @@ Partial Public Class EvaluationCategoriesViewModel
                         If Not cat.Isevaluation_just_valeurNull AndAlso cat.evaluation_just_valeur > 0 Then
                             valeur = cat.evaluation_just_valeur
                         End If
-                        Dim justificaiton As String = Nothing
+                        Dim justificationCategorie As String = Nothing
                         If Not cat.Isevaluation_just_texteNull AndAlso Not String.IsNullOrEmpty(cat.evaluation_just_texte) Then
-                            justificaiton = cat.evaluation_just_texte
+                            justificationCategorie = cat.evaluation_just_texte
                         End If
 
                         ' A row with no level above 0 and no text is skipped, so a row already
                         ' stored for that pair stays as it was.
-                        If valeur.HasValue OrElse Not String.IsNullOrEmpty(justificaiton) Then
+                        If valeur.HasValue OrElse Not String.IsNullOrEmpty(justificationCategorie) Then
                             ' A level of 0 is passed when only text was entered;
                             ' EnregistrerEvaluationJustification stores it as a null value.
                             Dim v As Integer = 0
                             If valeur.HasValue Then
                                 v = valeur.Value
                             End If
-                            EnregistrerEvaluationJustification(cat.criter_just_ID, cat.categ_empl_ID, justificaiton, v)
+                            EnregistrerEvaluationJustification(cat.criter_just_ID, cat.categ_empl_ID, justificationCategorie, v)
                         End If
                     Next
                 Else 'si mode saisie detailler
@@ -1123,18 +1123,18 @@ Partial Public Class EvaluationCategoriesViewModel
     Public ReadOnly Property NiveauxFormation() As NiveauFormation()
         Get
             If _niveauxFormation Is Nothing Then
-                Dim listeForamtion As New List(Of NiveauFormation)
+                Dim listeFormation As New List(Of NiveauFormation)
                 Dim IDNiveau As Integer = 1
 
                 ' One level is created per description, numbered from 1 in description order.
                 ' Example: with three descriptions the values are 1, 2 and 3, and the second
                 ' has Text "2" and Desc "2 - " followed by its description.
                 For Each desc As String In SousFacteurCritereJustification.DescriptionNiveaux(CriterJustIdSelectionne)
-                    listeForamtion.Add(New NiveauFormation() With {.Value = IDNiveau, .Text = IDNiveau.ToString, .Desc = String.Concat(IDNiveau.ToString(), " - ", desc)})
+                    listeFormation.Add(New NiveauFormation() With {.Value = IDNiveau, .Text = IDNiveau.ToString, .Desc = String.Concat(IDNiveau.ToString(), " - ", desc)})
                     IDNiveau += 1
                 Next
 
-                _niveauxFormation = listeForamtion.ToArray()
+                _niveauxFormation = listeFormation.ToArray()
             End If
 
             Return _niveauxFormation

@@ -294,14 +294,14 @@ Partial Public Class OutilDeCalculViewModel
         Get
             ' This is rebuilt on every read. ImportRow copies the rows, so edits made to the
             ' returned table do not reach Categories.
-            Dim categorisDisponibl As New Categorie_EmploiDataSet.Categorie_EmploiDataTable
+            Dim tableCategoriesDisponibles As New Categorie_EmploiDataSet.Categorie_EmploiDataTable
 
             'Récupérer une collection de catégorie avec les champs  groupe_avantage_id = null
             Dim categorieDisponiblesRows = Categories.Where(Function(cat) cat.IsGroupe_avantage_idNull).ToArray
             For Each cat In categorieDisponiblesRows
-                categorisDisponibl.ImportRow(cat)
+                tableCategoriesDisponibles.ImportRow(cat)
             Next
-            _categoriesDisponibles = categorisDisponibl
+            _categoriesDisponibles = tableCategoriesDisponibles
 
             Return _categoriesDisponibles
         End Get
@@ -314,14 +314,14 @@ Partial Public Class OutilDeCalculViewModel
     ''' <remarks></remarks>
     Public ReadOnly Property CategoriesAssignes() As Categorie_EmploiDataSet.Categorie_EmploiDataTable
         Get
-            Dim categorisAssign As New Categorie_EmploiDataSet.Categorie_EmploiDataTable
+            Dim tableCategoriesAssignees As New Categorie_EmploiDataSet.Categorie_EmploiDataTable
             'Récupérer une collection de categir avec les champs  groupe_avantage_id = pk.Groupe_avantage_id
             ' A category outside every group holds no group id (CategoriesDisponibles, RetirerCategorie).
             Dim categorieAssignesRows = Categories.Where(Function(cat) Not cat.Isgroupe_avantage_idNull AndAlso cat.groupe_avantage_id = GroupeAvantageId).ToArray
             For Each cat In categorieAssignesRows
-                categorisAssign.ImportRow(cat)
+                tableCategoriesAssignees.ImportRow(cat)
             Next
-            _categoriesAssignes = categorisAssign
+            _categoriesAssignes = tableCategoriesAssignees
 
             Return _categoriesAssignes
         End Get
