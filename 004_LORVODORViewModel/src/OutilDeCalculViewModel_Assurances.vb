@@ -80,8 +80,8 @@ Partial Public Class OutilDeCalculViewModel
             Dim avantageValPecs = avantageValPecuniaireService.GetData(New Avantage_val_pecuniaireCritere With {.Groupe_avantage_id = groupeAvantage.Groupe_avantage_id})
             ' Supprimer les avantages val pecs appartenant au groupe avantage
             '  sans appeler la propriété Delete de la sous vue (pour éviter l'exev 305.. le delete est géré ici)
-            For Each avantageValPecunaire In avantageValPecs
-                avantageValPecuniaireService.Delete(avantageValPecunaire.avp_id)
+            For Each avantageValPecuniaire In avantageValPecs
+                avantageValPecuniaireService.Delete(avantageValPecuniaire.avp_id)
             Next
         Else
             ' Requires at least one detail row, since Count - 1 is -1 on an empty table. The

@@ -70,8 +70,8 @@ Partial Public Class OutilDeCalculViewModel
 
             ' Supprimer les avantages val pecs appartenant au groupe avantage
             '  sans appeler la propriété Delete de la sous vue (pour éviter l'exev 305.. le delete est géré ici)
-            For Each avantageValPecunaire In avantageValPecs
-                avantageValPecuniaireService.Delete(avantageValPecunaire.avp_id)
+            For Each avantageValPecuniaire In avantageValPecs
+                avantageValPecuniaireService.Delete(avantageValPecuniaire.avp_id)
             Next
         Else
             ' Matches on avp_id, so the first row sharing the last row's avp_id is the one

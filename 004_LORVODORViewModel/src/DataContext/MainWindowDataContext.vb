@@ -869,13 +869,13 @@ Namespace DataContext
         End Sub
 
         Public Sub RechargerDossier(demeurerALaMemeEtape As Boolean)
-            Dim idEtapcourante As String = Nothing
+            Dim idEtapeDestination As String = Nothing
 
             If demeurerALaMemeEtape Then
-                idEtapcourante = Me.IDEtapeCourante
+                idEtapeDestination = Me.IDEtapeCourante
             End If
 
-            RechargerDossier(idEtapcourante)
+            RechargerDossier(idEtapeDestination)
         End Sub
 
         Public Sub RechargerDossier(naviguerAEtapeID As String)

@@ -1608,10 +1608,10 @@ Namespace Routine
             Return New List(Of CalculIndemnite)()
         End Function
 
-        Private Function ObtenirUnCalculIndemnite(iDindemnite As Integer) As CalculIndemnite
+        Private Function ObtenirUnCalculIndemnite(idIndemnite As Integer) As CalculIndemnite
             Dim service As LORVODOR.Model.IServiceCalculIndemnite = New LORVODOR.Model.ServiceCalculIndemnite(MainWindowDataContext.DossiersID)
             Dim idSousDossier As Integer = Me.ContexteDynamique.SousDossierCourant.Sous_dossierID
-            Return service.ObtenirCalculIndemnite(New IntrantObtenirCalculIndemnite With {.IdSousDossier = idSousDossier, .IdIndemnite = iDindemnite}).ListeCalculIndemnite.FirstOrDefault()
+            Return service.ObtenirCalculIndemnite(New IntrantObtenirCalculIndemnite With {.IdSousDossier = idSousDossier, .IdIndemnite = idIndemnite}).ListeCalculIndemnite.FirstOrDefault()
         End Function
 
         Private Function ObtenirLesDatesDeVersements() As List(Of String)
