@@ -7,16 +7,16 @@ Public Class FermerDossier
 
     Public Property SousDossier As Sous_dossierDataSet.Sous_dossierRow
 
-    Private Property NomProcessusPrecedant As String
+    Private Property NomProcessusPrecedent As String
     Private Property CheminFichierSauvegarde As String
 
     Public Sub New(ByVal mainWindowDataContext As DataContext.MainWindowDataContext _
                    , sousDossier As Sous_dossierDataSet.Sous_dossierRow _
-                   , ByVal nomProcessusPrecedant As String)
+                   , ByVal nomProcessusPrecedent As String)
         MyBase.New(mainWindowDataContext)
         ' Assigns the backing field directly rather than going through the property.
         _sousDossier = sousDossier
-        Me.NomProcessusPrecedant = nomProcessusPrecedant
+        Me.NomProcessusPrecedent = nomProcessusPrecedent
     End Sub
 
 
@@ -98,7 +98,7 @@ Public Class FermerDossier
         Get
             ' The previous process name, a newline and the backup path fill the message in that
             ' order.
-            Return String.Format(MainWindowDataContext.GetDomaineValeurMessageCommun("AFF-020000"), NomProcessusPrecedant, ControlChars.NewLine, CheminFichierSauvegarde)
+            Return String.Format(MainWindowDataContext.GetDomaineValeurMessageCommun("AFF-020000"), NomProcessusPrecedent, ControlChars.NewLine, CheminFichierSauvegarde)
         End Get
     End Property
 
