@@ -277,12 +277,12 @@ Public MustInherit Class ViewModelBase
     ''' </summary>
     Protected Function RMU_02_ValiderEmploisEtCategorie() As PropertyExceptionArgs
         Dim messageErreur As New System.Text.StringBuilder
-        Dim prORet As PropertyExceptionArgs = Nothing
+        Dim resultat As PropertyExceptionArgs = Nothing
 
-        prORet = RMU_01_ValiderDossierEntreprise()
+        resultat = RMU_01_ValiderDossierEntreprise()
         ' Each rule first runs the one before it and returns that error unchanged. The message
         ' shown is always the one from the earliest failing step.
-        If prORet Is Nothing Then
+        If resultat Is Nothing Then
             Dim categorieEmploiBO As New LORVODOR.Model.Categorie_Emploi(Me.MainContext.DossiersID)
             Dim emploiBO As New LORVODOR.Model.Emplois(Me.MainContext.DossiersID)
 
@@ -294,11 +294,11 @@ Public MustInherit Class ViewModelBase
             End If
 
             If messageErreur.Length > 0 Then
-                prORet = New PropertyExceptionArgs(messageErreur.ToString())
+                resultat = New PropertyExceptionArgs(messageErreur.ToString())
             End If
         End If
 
-        Return prORet
+        Return resultat
     End Function
 
     ''' <summary>
@@ -307,10 +307,10 @@ Public MustInherit Class ViewModelBase
     ''' <remarks>Appel RMU 2</remarks>
     Protected Function RMU_03_ValiderPredominance(ByVal args As String) As PropertyExceptionArgs
         Dim messageErreur As New System.Text.StringBuilder
-        Dim prORet As PropertyExceptionArgs = Nothing
+        Dim resultat As PropertyExceptionArgs = Nothing
 
-        prORet = RMU_02_ValiderEmploisEtCategorie()
-        If prORet Is Nothing Then
+        resultat = RMU_02_ValiderEmploisEtCategorie()
+        If resultat Is Nothing Then
             Dim typeResultat As ResultatOperation.ResultatEnum = ResultatOperation.ResultatEnum.NonDefini
             'On vérifie s'il y a des catégories sans aucune prédominance
             Dim categorieEmploiBO As New LORVODOR.Model.Categorie_Emploi(Me.MainContext.DossiersID)
@@ -343,13 +343,13 @@ Public MustInherit Class ViewModelBase
             End If
 
             If messageErreur.Length > 0 Then
-                prORet = New PropertyExceptionArgs(messageErreur.ToString())
+                resultat = New PropertyExceptionArgs(messageErreur.ToString())
                 ' Type stays NonDefini for the undecided-category message.
-                prORet.Type = typeResultat
+                resultat.Type = typeResultat
             End If
         End If
 
-        Return prORet
+        Return resultat
     End Function
 
 
@@ -358,14 +358,14 @@ Public MustInherit Class ViewModelBase
     ''' </summary>
     ''' <remarks>Appel RMU 3</remarks>
     Protected Function RMU_11_ValiderMethodeEvaluationLORVODOR(ByVal args As String) As PropertyExceptionArgs
-        Dim prORet As PropertyExceptionArgs = RMU_03_ValiderPredominance(args)
+        Dim resultat As PropertyExceptionArgs = RMU_03_ValiderPredominance(args)
 
         ' A null evaluation mode passes this check; only MethodeAutre blocks.
-        If prORet Is Nothing AndAlso Me.MainContext.SousDossier.Issdoss_mode_evaluationNull = False AndAlso ModeEvaluation.ToModeEvaluation(Me.MainContext.SousDossier.sdoss_mode_evaluation) = ModeEvaluation.ModeEval.MethodeAutre Then
-            prORet = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-240000"))
+        If resultat Is Nothing AndAlso Me.MainContext.SousDossier.Issdoss_mode_evaluationNull = False AndAlso ModeEvaluation.ToModeEvaluation(Me.MainContext.SousDossier.sdoss_mode_evaluation) = ModeEvaluation.ModeEval.MethodeAutre Then
+            resultat = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-240000"))
         End If
 
-        Return prORet
+        Return resultat
     End Function
 
     ''' <summary>
@@ -374,19 +374,19 @@ Public MustInherit Class ViewModelBase
     ''' <returns>Retourne null si la validation ne comporte aucune erreur sinon retourne le message d'erreur correspondant</returns>
     ''' <remarks>Appel RMU 4</remarks>
     Protected Function RMU_12_ValiderNiveauxFormationCategorie(ByVal args As String) As PropertyExceptionArgs
-        Dim prORet As PropertyExceptionArgs = RMU_11_ValiderMethodeEvaluationLORVODOR(args)
+        Dim resultat As PropertyExceptionArgs = RMU_11_ValiderMethodeEvaluationLORVODOR(args)
 
-        If prORet Is Nothing Then
+        If resultat Is Nothing Then
             Dim categorieEmploiBO As New LORVODOR.Model.Categorie_Emploi(Me.MainContext.DossiersID)
             If categorieEmploiBO.ValiderNiveauxFormationCategorie(Me.MainContext.SousDossierID) = False Then
                 'Lorsque nous désirons afficher la page Résultat du sous-dossier, on ne bloque pas l'affichage
                 If String.IsNullOrEmpty(args) OrElse args.Contains("Affichage") = False Then
-                    prORet = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-250000"))
+                    resultat = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-250000"))
                 End If
             End If
         End If
 
-        Return prORet
+        Return resultat
     End Function
 
 
@@ -396,19 +396,19 @@ Public MustInherit Class ViewModelBase
     ''' <returns>Retourne null si la validation ne comporte aucune erreur sinon retourne le message d'erreur correspondant</returns>
     ''' <remarks>Appel RMU 5</remarks>
     Protected Function RMU_13_ValiderPonderationSousDossier(ByVal args As String) As PropertyExceptionArgs
-        Dim prORet As PropertyExceptionArgs = RMU_12_ValiderNiveauxFormationCategorie(args)
+        Dim resultat As PropertyExceptionArgs = RMU_12_ValiderNiveauxFormationCategorie(args)
 
-        If prORet Is Nothing Then
+        If resultat Is Nothing Then
             Dim sousDossierBO As New LORVODOR.Model.Sous_dossier(Me.MainContext.DossiersID)
             If sousDossierBO.ValiderPonderationSousDossier(Me.MainContext.SousDossierID) = False Then
                 'Lorsque nous désirons afficher la page Résultat du sous-dossier, on ne bloque pas l'affichage
                 If String.IsNullOrEmpty(args) OrElse args.Contains("Affichage") = False Then
-                    prORet = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-260000"))
+                    resultat = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-260000"))
                 End If
             End If
         End If
 
-        Return prORet
+        Return resultat
     End Function
 
 
@@ -418,7 +418,7 @@ Public MustInherit Class ViewModelBase
     ''' <returns>Retourne null si la validation ne comporte aucune erreur sinon retourne le message d'erreur correspondant</returns>
     ''' <remarks>Appel RMU 6</remarks>
     Protected Function RMU_15_ValiderMethodeEvaluation(ByVal args As String) As PropertyExceptionArgs
-        Dim prORet As PropertyExceptionArgs = Nothing
+        Dim resultat As PropertyExceptionArgs = Nothing
         Dim modeEval As ModeEvaluation.ModeEval = ModeEvaluation.ModeEval.NonDefini
 
         If Me.MainContext.SousDossier.Issdoss_mode_evaluationNull = False Then
@@ -430,21 +430,21 @@ Public MustInherit Class ViewModelBase
         ' category.
         Select Case modeEval
             Case ModeEvaluation.ModeEval.NonDefini, ModeEvaluation.ModeEval.MethodeLORVODOR
-                prORet = RMU_13_ValiderPonderationSousDossier(args)
+                resultat = RMU_13_ValiderPonderationSousDossier(args)
             Case ModeEvaluation.ModeEval.MethodeAutre
                 'S'il n'y a pas toutes les prédominances d'inscrites
-                prORet = RMU_03_ValiderPredominance(args)
-                If prORet Is Nothing Then
+                resultat = RMU_03_ValiderPredominance(args)
+                If resultat Is Nothing Then
                     Dim cateEmploiBO As New LORVODOR.Model.Categorie_Emploi(Me.MainContext.DossiersID)
                     Dim nbPonderationNulle As Integer = cateEmploiBO.GetNbPonderationNullMethodeAutreSousDossier(Me.MainContext.SousDossierID)
                     If nbPonderationNulle > 0 Then
-                        prORet = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-350000"))
+                        resultat = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-350000"))
                     End If
                 End If
         End Select
 
         ' The company-size check runs only when the evaluation checks above passed.
-        If prORet Is Nothing AndAlso Me.MainContext.SousDossier.Issdoss_taille_entrepriseNull = False Then
+        If resultat Is Nothing AndAlso Me.MainContext.SousDossier.Issdoss_taille_entrepriseNull = False Then
 
             Dim taille As TailleEntreprise.TailleEntrepriseEnum = TailleEntreprise.ToTailleEntreprise(Me.MainContext.SousDossier.sdoss_taille_entreprise)
             If taille = TailleEntreprise.TailleEntrepriseEnum.De50A99 OrElse taille = TailleEntreprise.TailleEntrepriseEnum.CentEtPlus Then
@@ -452,12 +452,12 @@ Public MustInherit Class ViewModelBase
                 ' while a type other than EA2 or ENA2 blocks only in ResultatDeuxiemeCalcul_08.
                 If Me.MainContext.SousDossier.Issdoss_typeNull OrElse (Me.MainContext.SousDossier.sdoss_type <> "EA2" AndAlso Me.MainContext.SousDossier.sdoss_type <> "ENA2") _
                         AndAlso Me.MainContext.EtatApplication = EnumEtatApplication.ResultatDeuxiemeCalcul_08 Then
-                    prORet = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-270000"))
+                    resultat = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-270000"))
                 End If
             End If
         End If
 
-        Return prORet
+        Return resultat
     End Function
 
     ''' <summary>
@@ -466,9 +466,9 @@ Public MustInherit Class ViewModelBase
     ''' <returns>Retourne null si la validation ne comporte aucune erreur sinon retourne le message d'erreur correspondant</returns>
     ''' <remarks>Appel RMU 7</remarks>
     Protected Function RMU_16_ValiderMethodeEstimation(ByVal args As String) As PropertyExceptionArgs
-        Dim prORet As PropertyExceptionArgs = RMU_15_ValiderMethodeEvaluation(args)
+        Dim resultat As PropertyExceptionArgs = RMU_15_ValiderMethodeEvaluation(args)
 
-        If prORet Is Nothing Then
+        If resultat Is Nothing Then
             Dim modeEstimation As MethodeEstimationEcart.MethodeEstimationEcartEnum = MethodeEstimationEcart.MethodeEstimationEcartEnum.NonDefini
             ' The row is re-read from the database rather than taken from MainContext, so the
             ' saved estimation method is used. A row must exist for SousDossierID.
@@ -482,7 +482,7 @@ Public MustInherit Class ViewModelBase
                     Dim categorieEmploiBO As New LORVODOR.Model.Categorie_Emploi(Me.MainContext.DossiersID)
                     Dim nb As Integer = categorieEmploiBO.GetNbCategorieChoixModaliteNulle(Me.MainContext.SousDossierID)
                     If nb > 0 Then
-                        prORet = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-360000"))
+                        resultat = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-360000"))
                     End If
                 End If
             Else
@@ -490,12 +490,12 @@ Public MustInherit Class ViewModelBase
                 If String.IsNullOrEmpty(args) OrElse args.Contains("Affichage") = False Then
                     ' A missing estimation method blocks the other screens but not the results
                     ' display.
-                    prORet = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-280000"))
+                    resultat = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-280000"))
                 End If
             End If
         End If
 
-        Return prORet
+        Return resultat
     End Function
 
     ''' <summary>
@@ -503,7 +503,7 @@ Public MustInherit Class ViewModelBase
     ''' </summary>
     ''' <returns>Retourne null si la validation ne comporte aucune erreur sinon retourne le message d'erreur correspondant</returns>
     Protected Function RMU_21_ValiderEcartSalariaux(ByVal args As String) As PropertyExceptionArgs
-        Dim prORet As PropertyExceptionArgs = Nothing
+        Dim resultat As PropertyExceptionArgs = Nothing
         Dim modeEval As ModeEvaluation.ModeEval = ModeEvaluation.ModeEval.NonDefini
         If Me.MainContext.SousDossier.Issdoss_mode_evaluationNull = False Then
             modeEval = ModeEvaluation.ToModeEvaluation(Me.MainContext.SousDossier.sdoss_mode_evaluation)
@@ -514,19 +514,19 @@ Public MustInherit Class ViewModelBase
         Dim nbPonderationNulle As Integer
         Select Case modeEval
             Case ModeEvaluation.ModeEval.MethodeAutre
-                prORet = RMU_03_ValiderPredominance(args)
-                If prORet Is Nothing Then
+                resultat = RMU_03_ValiderPredominance(args)
+                If resultat Is Nothing Then
                     nbPonderationNulle = categorieEmploiBO.GetNbPonderationNullMethodeAutreSousDossier(Me.MainContext.SousDossierID)
                     If nbPonderationNulle > 0 Then
-                        prORet = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-350000"))
+                        resultat = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-350000"))
                     End If
                 End If
             Case Else
-                prORet = RMU_13_ValiderPonderationSousDossier(args)
+                resultat = RMU_13_ValiderPonderationSousDossier(args)
         End Select
 
         'Écart salariaux requis
-        If prORet Is Nothing Then
+        If resultat Is Nothing Then
             Dim nbCategorieEcart As Integer = categorieEmploiBO.GetNbCategorieEcartNull(Me.MainContext.SousDossierID)
             If nbCategorieEcart > 0 OrElse ((nbCategorieEcart > 0) AndAlso (Me.MainContext.SousDossier.Issdoss_date_premier_versementNull)) Then
                 ' With gaps missing, the second-result state always blocks, and the first-result
@@ -534,11 +534,11 @@ Public MustInherit Class ViewModelBase
                 ' empty, so the size check below still runs.
                 Select Case Me.MainContext.EtatApplication
                     Case EnumEtatApplication.ResultatDeuxiemeCalcul_08
-                        prORet = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-290000"))
+                        resultat = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-290000"))
 
                     Case EnumEtatApplication.ResultatPremierCalcul_04
                         If Me.MainContext.SousDossier.Issdoss_date_premier_versementNull Then
-                            prORet = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-300000"))
+                            resultat = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-300000"))
                         End If
                 End Select
             Else
@@ -549,7 +549,7 @@ Public MustInherit Class ViewModelBase
                         ' For 50 to 99 and 100 or more employees, the type must be EA2, ENA2 or a
                         ' maintenance type. A null type always blocks.
                         If Me.MainContext.SousDossier.Issdoss_typeNull OrElse (Me.MainContext.SousDossier.sdoss_type <> "EA2" AndAlso Me.MainContext.SousDossier.sdoss_type <> "ENA2" AndAlso TypeSousDossier.EstDossierMaintient(Me.MainContext.SousDossier.sdoss_type) = False) Then
-                            prORet = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-270000"))
+                            resultat = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-270000"))
                         End If
                     End If
                 End If
@@ -557,17 +557,17 @@ Public MustInherit Class ViewModelBase
         End If
 
         'Vérifie si le sous dossier est un dossier 2
-        If prORet Is Nothing AndAlso Me.MainContext.SousDossier.Issdoss_taille_entrepriseNull() = False Then
+        If resultat Is Nothing AndAlso Me.MainContext.SousDossier.Issdoss_taille_entrepriseNull() = False Then
 
             Dim taille As TailleEntreprise.TailleEntrepriseEnum = TailleEntreprise.ToTailleEntreprise(Me.MainContext.SousDossier.sdoss_taille_entreprise)
             If taille = TailleEntreprise.TailleEntrepriseEnum.De50A99 OrElse taille = TailleEntreprise.TailleEntrepriseEnum.CentEtPlus Then
                 If Me.MainContext.SousDossier.Issdoss_typeNull OrElse (Me.MainContext.SousDossier.sdoss_type <> "EA2" AndAlso Me.MainContext.SousDossier.sdoss_type <> "ENA2" AndAlso TypeSousDossier.EstDossierMaintient(Me.MainContext.SousDossier.sdoss_type) = False) Then
-                    prORet = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-270000"))
+                    resultat = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-270000"))
                 End If
             End If
         End If
 
-        Return prORet
+        Return resultat
     End Function
 
     ''' <summary>
@@ -577,48 +577,48 @@ Public MustInherit Class ViewModelBase
     Protected Function RMU_22_ValiderPremierAffichage() As PropertyExceptionArgs
         ' The first display stops at male predominance. Unlike RMU_03, it neither checks female
         ' predominance nor sets Type.
-        Dim prORet As PropertyExceptionArgs = RMU_02_ValiderEmploisEtCategorie()
-        If prORet Is Nothing Then
+        Dim resultat As PropertyExceptionArgs = RMU_02_ValiderEmploisEtCategorie()
+        If resultat Is Nothing Then
             Dim categorieEmploiBO As New LORVODOR.Model.Categorie_Emploi(Me.MainContext.DossiersID)
             Dim nbCatSansDecisions As Integer = categorieEmploiBO.GetNombreCategorieSansDecision(New LORVODOR.Data.Entites.Categorie_EmploiCritere() With {.Sous_dossierID = Me.MainContext.SousDossierID})
 
             If nbCatSansDecisions > 0 Then
-                prORet = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-210000"))
+                resultat = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-210000"))
             ElseIf categorieEmploiBO.GetNombreCategoriePredominance(New LORVODOR.Data.Entites.Categorie_EmploiCritere() With {.Categ_decis_predomin = LORVODOR.ViewModel.Enums.Sexe.SexeToString(LORVODOR.ViewModel.Enums.Sexe.SexeValeur.Masculin), .Sous_dossierID = Me.MainContext.SousDossierID}) = 0 Then
-                prORet = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-220000"))
+                resultat = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-220000"))
             End If
         End If
 
-        Return prORet
+        Return resultat
     End Function
     ''' <summary>
     ''' Validation DeuxiemeAffichage
     ''' </summary>
     ''' <returns>Retourne null si la validation ne comporte aucune erreur sinon retourne le message d'erreur correspondant</returns>
     Protected Function RMU_23_ValiderDeuxiemeAffichage(ByVal args As String) As PropertyExceptionArgs
-        Dim prORet As PropertyExceptionArgs = RMU_16_ValiderMethodeEstimation(args)
-        If prORet Is Nothing Then
+        Dim resultat As PropertyExceptionArgs = RMU_16_ValiderMethodeEstimation(args)
+        If resultat Is Nothing Then
             Dim categorieEmploiBO As New LORVODOR.Model.Categorie_Emploi(Me.MainContext.DossiersID)
             ' This blocks only when some category lacks a gap and no first payment date is
             ' recorded.
             If (categorieEmploiBO.GetNbCategorieEcartNull(Me.MainContext.SousDossierID) > 0) AndAlso Me.MainContext.SousDossier.Issdoss_date_premier_versementNull() Then
-                prORet = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-290000"))
+                resultat = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-290000"))
             End If
         End If
 
-        Return prORet
+        Return resultat
     End Function
     ''' <summary>
     ''' Valide s'il n'a aucun calcul d'indemnité en cours.
     ''' </summary>
     ''' <param name="args">Nom de l'écran appelant le RMU.</param>
     Protected Function RMU_24_ValiderEtatCalculsIndemnites(ByVal args As String) As PropertyExceptionArgs
-        Dim proRetour As PropertyExceptionArgs = Nothing
+        Dim resultat As PropertyExceptionArgs = Nothing
         ' Any calculation still flagged EstACalculer blocks navigation.
         If Me.ObtenirNombreCalculsIndemnitesIncomplets() > 0 Then
-            proRetour = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-000113"))
+            resultat = New PropertyExceptionArgs(Me.GetDomaineValeurMessage("NAV-000113"))
         End If
-        Return proRetour
+        Return resultat
     End Function
 
     ''' <summary>
@@ -633,12 +633,12 @@ Public MustInherit Class ViewModelBase
     ''' Valide s'il y a date du premier versement d'enregistré dans la base de données.
     ''' </summary>
     Protected Function RMU_25_ValiderDatePremierVersement() As PropertyExceptionArgs
-        Dim proRetour As PropertyExceptionArgs = Nothing
+        Dim resultat As PropertyExceptionArgs = Nothing
         ' This check stands alone and does not run the earlier rules.
         If MainContext.SousDossier.Issdoss_date_premier_versementNull Then
-            proRetour = New PropertyExceptionArgs(GetDomaineValeurMessage("NAV-000005"))
+            resultat = New PropertyExceptionArgs(GetDomaineValeurMessage("NAV-000005"))
         End If
-        Return proRetour
+        Return resultat
     End Function
 
     Private _domaineValeurs As DomaineValeurDataSet.DomaineValeurDataTable
