@@ -979,11 +979,11 @@ Namespace Routine
                                            Select s).Count = 1
                 If Not exist Then
                     Trace.Write("Création ...")
-                    Dim sdossp = leModelSousDossier.DupliquerSousDossier(sousDossier.Sous_dossierID, typeSousDossiers(index), False, radom)
-                    Trace.Write(String.Format(" (Duplique à partir de {0} (ID : {1}) vers {2} (ID : {3}))", sousDossier.sdoss_type, sousDossier.Sous_dossierID, sdossp.sdoss_type, sdossp.Sous_dossierID))
+                    Dim nouveauSousDossier = leModelSousDossier.DupliquerSousDossier(sousDossier.Sous_dossierID, typeSousDossiers(index), False, radom)
+                    Trace.Write(String.Format(" (Duplique à partir de {0} (ID : {1}) vers {2} (ID : {3}))", sousDossier.sdoss_type, sousDossier.Sous_dossierID, nouveauSousDossier.sdoss_type, nouveauSousDossier.Sous_dossierID))
 
                     Dim hist = New Historique_Affichage(sousDossier.DossierID)
-                    hist.DupliquerHistorique(sousDossier.Sous_dossierID, sdossp.Sous_dossierID)
+                    hist.DupliquerHistorique(sousDossier.Sous_dossierID, nouveauSousDossier.Sous_dossierID)
                 Else
                     Trace.Write("Valide!")
                 End If
