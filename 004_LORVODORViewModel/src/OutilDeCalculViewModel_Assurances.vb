@@ -306,7 +306,7 @@ Partial Public Class OutilDeCalculViewModel
     ''' column and sub-types 20, 21, 22 and AutresID are checked, and any other case passes.
     ''' </summary>
     Protected Function ValidationAssurances(ByVal columnName As String) As String
-        Dim error1 As String = Nothing
+        Dim messageErreur As String = Nothing
         Dim sbError As New System.Text.StringBuilder
 
         If SousTypeAvantageAssSelectionne IsNot Nothing Then
@@ -349,8 +349,8 @@ Partial Public Class OutilDeCalculViewModel
         End If
         ' Strips the leading "- " of the first message. Example: two errors A and B give "A",
         ' newline, "- B", newline.
-        If sbError.Length > 0 Then error1 = sbError.ToString.Substring(2)
-        Return error1
+        If sbError.Length > 0 Then messageErreur = sbError.ToString.Substring(2)
+        Return messageErreur
     End Function
 
     Private _categEmplIdSelectionne As Integer
