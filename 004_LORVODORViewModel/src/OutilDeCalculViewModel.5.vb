@@ -127,11 +127,11 @@ Partial Public Class OutilDeCalculViewModel
             Dim sousTypeAvantageDataTable As New V_sous_type_avantageDataSet.V_sous_type_avantageDataTable
             ' Only sub-types 11 to 14 are listed here. These are the ids the Commissions,
             ' Pourboires, ALaPiece and Bonis flags test for.
-            For Each SousTypeAvantage As V_sous_type_avantageDataSet.V_sous_type_avantageRow In SousTypesAvantages.Where(Function(s) s.Sous_type_avntg_id = 11 OrElse _
+            For Each sousTypeAvantageRow As V_sous_type_avantageDataSet.V_sous_type_avantageRow In SousTypesAvantages.Where(Function(s) s.Sous_type_avntg_id = 11 OrElse _
                                                                                                                                           s.Sous_type_avntg_id = 12 OrElse _
                                                                                                                                           s.Sous_type_avntg_id = 13 OrElse _
                                                                                                                                           s.Sous_type_avntg_id = 14)
-                sousTypeAvantageDataTable.ImportRow(SousTypeAvantage)
+                sousTypeAvantageDataTable.ImportRow(sousTypeAvantageRow)
             Next
 
             ' This row exists only in memory and is not taken from SousTypesAvantages. It gives
