@@ -514,11 +514,11 @@ Partial Public Class OutilDeCalculViewModel
                 ' Sub-types 6 to 10 are matched through their type, using ToTypeAvantage against
                 ' Type_avantage_id. Every other sub-type is matched on its own id. With a Nothing
                 ' value the previous sub-type selection is left as it is.
-                If _hreChomeePayeeSelectionne.Sous_type_avntg_id = 6 OrElse
-                   _hreChomeePayeeSelectionne.Sous_type_avntg_id = 7 OrElse
-                _hreChomeePayeeSelectionne.Sous_type_avntg_id = 8 OrElse
-                _hreChomeePayeeSelectionne.Sous_type_avntg_id = 9 OrElse
-                _hreChomeePayeeSelectionne.Sous_type_avntg_id = 10 Then
+                If _hreChomeePayeeSelectionne.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.CPAutre01 OrElse
+                   _hreChomeePayeeSelectionne.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.CPAutre02 OrElse
+                _hreChomeePayeeSelectionne.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.CPAutre03 OrElse
+                _hreChomeePayeeSelectionne.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.CPAutre04 OrElse
+                _hreChomeePayeeSelectionne.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.CPAutre05 Then
                     _sousTypeAvantageCPSelectionne = SousTypesAvantagesHeuresChomeesEtPayees.Where(Function(X) X.Type_avantage_id = SousTypeAvantage.ToTypeAvantage(_hreChomeePayeeSelectionne.Sous_type_avntg_id)).FirstOrDefault()
                 Else
                     _sousTypeAvantageCPSelectionne = SousTypesAvantagesHeuresChomeesEtPayees.Where(Function(X) X.Sous_type_avntg_id = _hreChomeePayeeSelectionne.Sous_type_avntg_id).FirstOrDefault()

@@ -127,10 +127,10 @@ Partial Public Class OutilDeCalculViewModel
             Dim sousTypeAvantageDataTable As New V_sous_type_avantageDataSet.V_sous_type_avantageDataTable
             ' Only sub-types 11 to 14 are listed here. These are the ids the Commissions,
             ' Pourboires, ALaPiece and Bonis flags test for.
-            For Each sousTypeAvantageRow As V_sous_type_avantageDataSet.V_sous_type_avantageRow In SousTypesAvantages.Where(Function(s) s.Sous_type_avntg_id = 11 OrElse _
-                                                                                                                                          s.Sous_type_avntg_id = 12 OrElse _
-                                                                                                                                          s.Sous_type_avntg_id = 13 OrElse _
-                                                                                                                                          s.Sous_type_avntg_id = 14)
+            For Each sousTypeAvantageRow As V_sous_type_avantageDataSet.V_sous_type_avantageRow In SousTypesAvantages.Where(Function(s) s.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.Commissions OrElse _
+                                                                                                                                          s.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.Pourboires OrElse _
+                                                                                                                                          s.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.ALaPiece OrElse _
+                                                                                                                                          s.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.Bonis)
                 sousTypeAvantageDataTable.ImportRow(sousTypeAvantageRow)
             Next
 
@@ -150,7 +150,7 @@ Partial Public Class OutilDeCalculViewModel
         Get
             Dim result As Boolean = False
             If SousTypeAvantageRFSelectionne IsNot Nothing Then
-                result = SousTypeAvantageRFSelectionne.Sous_type_avntg_id = 11
+                result = SousTypeAvantageRFSelectionne.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.Commissions
             End If
             Return result
         End Get
@@ -159,7 +159,7 @@ Partial Public Class OutilDeCalculViewModel
         Get
             Dim result As Boolean = False
             If SousTypeAvantageRFSelectionne IsNot Nothing Then
-                result = SousTypeAvantageRFSelectionne.Sous_type_avntg_id = 12
+                result = SousTypeAvantageRFSelectionne.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.Pourboires
             End If
             Return result
         End Get
@@ -168,7 +168,7 @@ Partial Public Class OutilDeCalculViewModel
         Get
             Dim result As Boolean = False
             If SousTypeAvantageRFSelectionne IsNot Nothing Then
-                result = SousTypeAvantageRFSelectionne.Sous_type_avntg_id = 13
+                result = SousTypeAvantageRFSelectionne.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.ALaPiece
             End If
             Return result
         End Get
@@ -177,7 +177,7 @@ Partial Public Class OutilDeCalculViewModel
         Get
             Dim result As Boolean = False
             If SousTypeAvantageRFSelectionne IsNot Nothing Then
-                result = SousTypeAvantageRFSelectionne.Sous_type_avntg_id = 14
+                result = SousTypeAvantageRFSelectionne.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.Bonis
             End If
             Return result
         End Get
@@ -238,11 +238,11 @@ Partial Public Class OutilDeCalculViewModel
             If _remunerationFlexibleSelectionne IsNot Nothing Then
                 ' Sub-types 15 to 19 are all shown as the single Autres entry. Any other id is
                 ' matched directly and gives Nothing if it is not among 11 to 14.
-                If _remunerationFlexibleSelectionne.Sous_type_avntg_id = 15 OrElse _
-                        _remunerationFlexibleSelectionne.Sous_type_avntg_id = 16 OrElse _
-                        _remunerationFlexibleSelectionne.Sous_type_avntg_id = 17 OrElse _
-                        _remunerationFlexibleSelectionne.Sous_type_avntg_id = 18 OrElse _
-                        _remunerationFlexibleSelectionne.Sous_type_avntg_id = 19 Then
+                If _remunerationFlexibleSelectionne.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.RFAutre01 OrElse _
+                        _remunerationFlexibleSelectionne.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.RFAutre02 OrElse _
+                        _remunerationFlexibleSelectionne.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.RFAutre03 OrElse _
+                        _remunerationFlexibleSelectionne.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.RFAutre04 OrElse _
+                        _remunerationFlexibleSelectionne.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.RFAutre05 Then
                     ' If the new value is Nothing, this branch is skipped and the previous
                     ' sub-type selection is kept.
                     _sousTypeAvantageRFSelectionne = SousTypesAvantagesRemunerationFlexible.Where(Function(ss) ss.Sous_type_avntg_id = AutresID).FirstOrDefault()

@@ -137,11 +137,11 @@ Partial Public Class OutilDeCalculViewModel
                 ' Sub-type ids 30 to 34 are looked up by their own id. AjouterRetraite numbers
                 ' "Autres" rows from 30 upward. Every other row is looked up by its benefit
                 ' type.
-                If _avantageValPecuniaireRTSelectionne.Sous_type_avntg_id = 30 OrElse
-                    _avantageValPecuniaireRTSelectionne.Sous_type_avntg_id = 31 OrElse
-                    _avantageValPecuniaireRTSelectionne.Sous_type_avntg_id = 32 OrElse
-                    _avantageValPecuniaireRTSelectionne.Sous_type_avntg_id = 33 OrElse
-                    _avantageValPecuniaireRTSelectionne.Sous_type_avntg_id = 34 Then
+                If _avantageValPecuniaireRTSelectionne.Sous_type_avntg_id = Enums.SousTypeAvantage.SousTypeAvantageValeur.RTAutre01 OrElse
+                    _avantageValPecuniaireRTSelectionne.Sous_type_avntg_id = Enums.SousTypeAvantage.SousTypeAvantageValeur.RTAutre02 OrElse
+                    _avantageValPecuniaireRTSelectionne.Sous_type_avntg_id = Enums.SousTypeAvantage.SousTypeAvantageValeur.RTAutre03 OrElse
+                    _avantageValPecuniaireRTSelectionne.Sous_type_avntg_id = Enums.SousTypeAvantage.SousTypeAvantageValeur.RTAutre04 OrElse
+                    _avantageValPecuniaireRTSelectionne.Sous_type_avntg_id = Enums.SousTypeAvantage.SousTypeAvantageValeur.RTAutre05 Then
 
                     _sousTypeAvantageRTSelectionne = (From sta In SousTypesAvantagesRetraite
                                                     Where sta.Sous_type_avntg_id = _avantageValPecuniaireRTSelectionne.Sous_type_avntg_id).FirstOrDefault
@@ -210,7 +210,7 @@ Partial Public Class OutilDeCalculViewModel
 
             Else
 
-                avpDR.Sous_type_avntg_id = 30
+                avpDR.Sous_type_avntg_id = Enums.SousTypeAvantage.SousTypeAvantageValeur.RTAutre01
 
             End If
 

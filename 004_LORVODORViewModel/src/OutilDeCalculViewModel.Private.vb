@@ -284,7 +284,7 @@ Partial Public Class OutilDeCalculViewModel
             maladieDr.Autre_conge_nbr_jrs = Me.MaladieNbrJrs
             ' Sick leave is stored in the same table as other leave. It is told apart by the
             ' fixed sub-type 4, while other leave starts at 6.
-            maladieDr.Sous_type_avntg_id = 4
+            maladieDr.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.Maladie
             ' The sick row has no description, since it is identified by its sub-type alone.
             maladieDr.Autre_conge_desc = String.Empty
 

@@ -108,7 +108,7 @@ Partial Public Class OutilDeCalculViewModel
             newAvantHSRow.Sous_type_avntg_id = LastAvantHS.Sous_type_avntg_id + 1
         Else
             ' An empty table always starts numbering at 35.
-            newAvantHSRow.Sous_type_avntg_id = 35
+            newAvantHSRow.Sous_type_avntg_id = Enums.SousTypeAvantage.SousTypeAvantageValeur.HSAutre01
         End If
         ' Every row added here is flagged as an other benefit, with a zero value, an empty
         ' description and type 0. In that state it raises no validation message until it is filled

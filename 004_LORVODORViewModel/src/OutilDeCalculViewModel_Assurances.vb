@@ -213,11 +213,11 @@ Partial Public Class OutilDeCalculViewModel
                 ' Master rows 23 to 27 all map to the single sub-type
                 ' SousTypeAvantage.SousTypeAvantageValeur.AssAutre01. 23 is also the first id given to a new
                 ' "other" row.
-                If value.Sous_type_avntg_id = 23 OrElse _
-                   value.Sous_type_avntg_id = 24 OrElse _
-                   value.Sous_type_avntg_id = 25 OrElse _
-                   value.Sous_type_avntg_id = 26 OrElse _
-                   value.Sous_type_avntg_id = 27 Then
+                If value.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.AssAutre01 OrElse _
+                   value.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.AssAutre02 OrElse _
+                   value.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.AssAutre03 OrElse _
+                   value.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.AssAutre04 OrElse _
+                   value.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.AssAutre05 Then
                     _sousTypeAvantageAssSelectionne = SousTypesAvantagesAssurances.Where(Function(sta As V_sous_type_avantageDataSet.V_sous_type_avantageRow) sta.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.AssAutre01).FirstOrDefault
                 Else
                     _sousTypeAvantageAssSelectionne = SousTypesAvantagesAssurances.Where(Function(sta As V_sous_type_avantageDataSet.V_sous_type_avantageRow) sta.Sous_type_avntg_id = value.Sous_type_avntg_id).FirstOrDefault
@@ -259,7 +259,7 @@ Partial Public Class OutilDeCalculViewModel
             If lastAutreAvantage IsNot Nothing Then
                 newAssurance.Sous_type_avntg_id = lastAutreAvantage.Sous_type_avntg_id + 1
             Else
-                newAssurance.Sous_type_avntg_id = 23
+                newAssurance.Sous_type_avntg_id = SousTypeAvantage.SousTypeAvantageValeur.AssAutre01
             End If
             newAssurance.IsAutreAvantage = 1
         Else
