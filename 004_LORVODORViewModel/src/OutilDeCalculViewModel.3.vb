@@ -606,10 +606,10 @@ Partial Public Class OutilDeCalculViewModel
 
     Private Sub ValiderSequence(ByVal vacancesServicesDT As Vacance_serviceDataSet.vacance_serviceDataTable, ByRef erreurs As StringBuilder)
         ' Nothing on a Decimal gives 0, which the test below takes as no previous tier.
-        Dim precdValue As Decimal = Nothing
+        Dim maxPalierPrecedent As Decimal = Nothing
 
         ' Rows are checked in ascending vac_nbr_an_min order, so all-zero rows come first and
-        ' leave precdValue at 0. The first real tier is then never compared with a predecessor.
+        ' leave maxPalierPrecedent at 0. The first real tier is then never compared with a predecessor.
         ' Example: tiers 1-5 and 6-10 pass, while tiers 1-5 and 7-10 fail because 7 is not 5 + 1.
         For Each vacServRow As Vacance_serviceDataSet.vacance_serviceRow In vacancesServicesDT.OrderBy(Function(x) x.vac_nbr_an_min)
 
@@ -618,13 +618,13 @@ Partial Public Class OutilDeCalculViewModel
             End If
             ' A gap or overlap adds one message and ends the check. Min greater than max only adds
             ' a message and goes on, so the same message code can appear more than once. A row
-            ' with min 0 skips this test but still sets precdValue to its max.
-            If precdValue <> 0 AndAlso vacServRow.vac_nbr_an_min <> 0 AndAlso vacServRow.vac_nbr_an_min <> precdValue + 1 Then
+            ' with min 0 skips this test but still sets maxPalierPrecedent to its max.
+            If maxPalierPrecedent <> 0 AndAlso vacServRow.vac_nbr_an_min <> 0 AndAlso vacServRow.vac_nbr_an_min <> maxPalierPrecedent + 1 Then
                 erreurs.AppendFormat("- {0}{1}", GetDomaineValeurMessage("OCC-000013"), Environment.NewLine)
                 Exit Sub
             End If
 
-            precdValue = vacServRow.vac_nbr_an_max
+            maxPalierPrecedent = vacServRow.vac_nbr_an_max
         Next
 
     End Sub

@@ -509,8 +509,8 @@ Partial Public Class OutilDeCalculViewModel
                     Dim lastDr As Vacance_serviceDataSet.vacance_serviceRow = VacancesServices.OrderBy(Function(dr) dr.vac_nbr_an_max).LastOrDefault()
 
                     If (lastDr IsNot Nothing AndAlso lastDr.vac_nbr_an_max <> 0) Then
-                        Dim annesSupp As Decimal = lastDr.vac_nbr_an_max
-                        If (annesSupp <> Me.VacNbrAnRepresentatif) Then
+                        Dim anneesMax As Decimal = lastDr.vac_nbr_an_max
+                        If (anneesMax <> Me.VacNbrAnRepresentatif) Then
                             sb.AppendFormat("- {0}{1}", Me.GetDomaineValeurMessage("OCC-000014"), Environment.NewLine)
                         End If
                     End If

@@ -48,24 +48,24 @@ Public Class PredominanceSexuelleViewModel
                 dt.Columns.Add(New DataColumn("SoixantePerc", System.Type.GetType("System.String")))
 
                 Dim nbrFemme As Integer?
-                Dim nbrhomme As Integer?
+                Dim nbrHomme As Integer?
                 For Each row As DataRow In dt.Rows
                     ' Reset on every row so a count from the previous row is not carried over when
                     ' this row's column is null.
                     nbrFemme = Nothing
-                    nbrhomme = Nothing
+                    nbrHomme = Nothing
 
                     If row.Item("categ_nbr_femme") IsNot DBNull.Value Then
                         nbrFemme = Convert.ToInt32(row.Item("categ_nbr_femme"))
                     End If
 
                     If row.Item("categ_nbr_homme") IsNot DBNull.Value Then
-                        nbrhomme = Convert.ToInt32(row.Item("categ_nbr_homme"))
+                        nbrHomme = Convert.ToInt32(row.Item("categ_nbr_homme"))
                     End If
 
                     ' The column holds the string form of the result so the list can bind to it
                     ' directly.
-                    row.Item("SoixantePerc") = PredominanceSexuelle.PredominanceSexuelleToString(Determiner60Pourcent(nbrFemme, nbrhomme))
+                    row.Item("SoixantePerc") = PredominanceSexuelle.PredominanceSexuelleToString(Determiner60Pourcent(nbrFemme, nbrHomme))
                 Next
 
                 _categoriesEmploisCalculee = dt.AsDataView
@@ -83,13 +83,13 @@ Public Class PredominanceSexuelleViewModel
         Dim retour = PredominanceSexuelle.PredominanceSexuelleValeur.NonDefini
         If nbFemmes.HasValue AndAlso nbHomme.HasValue Then
             Dim nbFemme = nbFemmes.Value
-            Dim nbMale = nbHomme.Value
-            Dim nbTotal = nbFemme + nbMale
+            Dim nbHommes = nbHomme.Value
+            Dim nbTotal = nbFemme + nbHommes
             ' "/" on two Integers yields a Double. With 0 women and 0 men both tests see 0 / 0 =
             ' NaN, which is never >= 0.6, so the result is Neutre.
             If nbFemme / nbTotal >= 0.6 Then
                 retour = PredominanceSexuelle.PredominanceSexuelleValeur.Feminin
-            ElseIf nbMale / nbTotal >= 0.6 Then
+            ElseIf nbHommes / nbTotal >= 0.6 Then
                 retour = PredominanceSexuelle.PredominanceSexuelleValeur.Masculin
 
             Else

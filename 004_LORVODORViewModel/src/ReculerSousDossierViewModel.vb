@@ -91,9 +91,9 @@ Public Class ReculerSousDossierViewModel
 
 					' This separate view ignores the DefaultView filter, so V rows count here.
 					' OriginalRows leaves out rows added and not yet accepted.
-					Dim cdReevalues As New System.Data.DataView(Me.SousDossiers, "sdoss_type like '%N%' AND sdoss_date_effective is null", "", DataViewRowState.OriginalRows)
+					Dim sousDossiersNonEvalues As New System.Data.DataView(Me.SousDossiers, "sdoss_type like '%N%' AND sdoss_date_effective is null", "", DataViewRowState.OriginalRows)
 
-					Return cdReevalues.Count > 0 	  'Reset à permis de remettre en jeu le dernier CD.  
+					Return sousDossiersNonEvalues.Count > 0 	  'Reset à permis de remettre en jeu le dernier CD.  
 
 				End If
 			End If
