@@ -707,7 +707,6 @@ Public Class CalculIndemniteViewModel
         Dim servCalcul As ServiceCalculIndemnite = New ServiceCalculIndemnite(MainContext.DossiersID)
         Dim calcPrecedent As CalculIndemnite
         Dim dateCalcul As Date? = Nothing
-        Dim water As Boolean = False
         If Not ValiderCoherenceTitulaire(CategEmploi, Titulaire, estAjoutEnMasse) Then
             Return False
         End If
