@@ -110,7 +110,7 @@ Partial Public Class HistoriqueViewModel
         Get
             Dim rapports = (From r In RapportsDetaillesOutilCalculSommeForfaitaire
                             Where r.EstSelectionne
-                            Select CType(r, Data.Entites.LORVODOR3.x.xml.Rapport)).ToArray()
+                            Select r).ToArray()
 
             ' With no detailed reports, 0 equals 0 and this returns True.
             Return rapports.Count = RapportsDetaillesOutilCalculSommeForfaitaire.Count
