@@ -251,9 +251,7 @@ Partial Public Class EvaluationCategoriesViewModel
     ''' </summary>
     Protected Overrides ReadOnly Property Validation(ByVal columnName As String) As String
         Get
-            Dim errorMessage As String = Nothing
-
-            Return errorMessage
+            Return Nothing
         End Get
     End Property
 

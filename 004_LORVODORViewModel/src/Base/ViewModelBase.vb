@@ -727,10 +727,7 @@ Public MustInherit Class ViewModelBase
     End Sub
 
     Public Function Supprimer() As Boolean
-        Dim estSupprime As Boolean = False
-        estSupprime = SupprimerElement()
-
-        Return estSupprime
+        Return SupprimerElement()
     End Function
 
     ''' <summary>

@@ -194,8 +194,7 @@ Namespace DataContext
         Public ReadOnly Property NomBaseDonnees As String
             Get
                 ' Always empty, so NomEntreprise gets nothing appended.
-                Dim nomBd As String = ""
-                Return nomBd
+                Return ""
 
             End Get
         End Property

@@ -722,8 +722,7 @@ Namespace Routine
             Dim rapports As List(Of SectionReport) = InitialiserTableauEvolutionEcartsSalariaux(rapportDefn, donnees.TableEvenementCategorie, ObtenirIntervallesDatesPourEntetesColonnes(donnees.ListeEvenementCategorie), libelleTypeSousDossier)
             ' These are only the column pages. The enclosing maintien document numbers all pages
             ' once it is assembled.
-            Dim rapport As SectionReport = ImprimerEtAssemblerRapportNombreColonnesVariable(rapports, 0)
-            Return rapport
+            Return ImprimerEtAssemblerRapportNombreColonnesVariable(rapports, 0)
         End Function
 
         Private Function InitialiserTableauEvolutionEcartsSalariaux(rapportDefn As LORVODOR3.x.xml.Rapport, donnees As DataTable, listeDateEntetes As List(Of IntervalleDates), libelleTypeSousDossier As String) As List(Of SectionReport)
