@@ -58,7 +58,6 @@ Namespace Routine
                 Return Path.Combine(Chemin, NomFichier)
             End Get
         End Property
-        ''--PM-0001182-20170816
         ''Ajout de la variable booléenne 'EcraserFichierConversion'
         Public Property EcraserFichierConversion As Boolean
 
@@ -68,7 +67,6 @@ Namespace Routine
 #Region "Affichage"
 
         Public Property PresenceOutilCalculConfirmee As Boolean
-        ''--PM-0001297-20170928
         ''L'utilisateur doit saisir le répertoire où se trouve les PDF pour la conversion
         ''c'est pourquoi j'ajoute la variable ValiderCheminPDF qui m'indique si certaines validations dépendantes du dossier PDF doivent etre effectuées
         Public Property ValiderCheminPDF As Boolean
@@ -129,7 +127,6 @@ Namespace Routine
 
 #Region "Validations"
 
-        ''--PM-0001297-20170928
         ''Modification de la méthode pour valider seulement si l'utilisateur à spécifier un répertoire à vérifier
         Private Function ValiderCheminDossierPDF(ByVal connection As OleDbConnection) As Boolean
             Dim result = True
@@ -150,7 +147,6 @@ Namespace Routine
             Return result
         End Function
 
-        ''--PM-0001417-20180710
         ''Modification de la méthode ValiderPresenceOutilCalcul pour chercher le .occ
         Private Function ValiderPresenceOutilCalcul() As Boolean
             Dim result = False
@@ -319,13 +315,11 @@ Namespace Routine
 
         Private Sub ConvertirSousDossier(ByVal connection As OleDbConnection, ByVal sousDossiers As Sous_dossierDataSet.Sous_dossierDataTable)
             Dim query As New StringBuilder()
-            ''--PM-0001122-20170630
             query.AppendLine("SELECT Sim_date_effectif, sim_taille_entreprise, sim_date_termine, Sim_mode_Evaluation, ")
             query.AppendLine("       sim_mode_verse, sim_new_Situation_A ")
             query.AppendLine("    FROM Simulation;")
 
             Trace.WriteLine("Extraction des données du sous-dossier à convertir")
-            ''--PM-0001122-20170630
             Using command As New OleDbCommand(query.ToString(), connection)
                 Using reader As OleDbDataReader = command.ExecuteReader()
                     While reader.Read()
@@ -460,10 +454,8 @@ Namespace Routine
         Private Sub ConvertirCategories(ByVal connection As OleDbConnection, ByVal sousDossier As Sous_dossierDataSet.Sous_dossierRow, ByVal conversionDataSet As DataSet)
             Dim categories As Categorie_EmploiDataSet.Categorie_EmploiDataTable = DirectCast(conversionDataSet.Tables("Categorie_Emploi"), Categorie_EmploiDataSet.Categorie_EmploiDataTable)
             Dim emplois As EmploisDataSet.EmploisDataTable = DirectCast(conversionDataSet.Tables("Emplois"), EmploisDataSet.EmploisDataTable)
-            ''--PM-0001179-20170815-----(Début)
             ''« Oublier » de transposer une information
             Dim evaluationJustifications As Evaluation_JustificationDataSet.Evaluation_JustificationDataTable = DirectCast(conversionDataSet.Tables("Evaluation_Justification"), Evaluation_JustificationDataSet.Evaluation_JustificationDataTable)
-            ''--PM-0001179-20170815-----(Fin)
             Dim dateEffective As DateTime = DATE_NULL
             If Not sousDossier.Issdoss_date_effectiveNull Then
                 dateEffective = sousDossier.sdoss_date_effective
@@ -490,7 +482,6 @@ Namespace Routine
                         If ToDecimal(reader("cat_taux")).HasValue Then
                             cat.categ_taux_horaire = ToDecimal(reader("cat_taux")).Value
                         End If
-                        ''--PM-0001124-20170630
                         If Not sousDossier.Issdoss_date_effectiveNull Then
                             If ToInteger(reader("cat_nbr_versement")).HasValue Then
                                 If ToInteger(reader("cat_nbr_versement")).Value > 0 Then
@@ -498,7 +489,6 @@ Namespace Routine
                                 End If
                             End If
                         End If
-                        ''--PM-0001124-20170630
                         categories.AddCategorie_EmploiRow(cat)
 
                         Dim queryEmploi As New StringBuilder()
@@ -566,7 +556,6 @@ Namespace Routine
                         ' every sub-file's copy of a category reads the same row.
                         queryVersement.AppendLine("   WHERE cat_id = @cat_id ")
 
-                        ''--PM-0001217-20171012
                         ''L'information tblVersement.choix n'est pas correctement transposée
                         ''C'est l'information 'tblVersement.methode' qui peut nous aider.
                         ''Cependant elle ne contient pas les informations suivantes :
@@ -574,7 +563,6 @@ Namespace Routine
                         ''    -Règle de trois
                         ''Car la comboBox ne contient aucune valeur.  L'information n'est donc pas conservée dans le VelocityDB
 
-                        ''--PM-0001222-20171020
                         ''Si c'est la méthode 2 des versements, il faut convertir cette information
                         ''Une fois la conversion faite, la colonne « Méthode versement » sera effacée
                         ''La conversion des Méthodes des versements se fera seulement à partir de la colonne Méthode versement
@@ -744,7 +732,6 @@ Namespace Routine
                 evaluationJustificationRow.evaluation_just_valeur = ToInteger(valeur).Value
                 Dim query As String = ("SELECT Justification01, Justification02, " & "       Justification03, Justification04" & "    FROM Evaluation_Justification" & "    WHERE Critere_id = @Critere_id AND " & "         Cat_id = @Cat_id AND " & "         Eval_date_effectif = @Eval_date_effectif ")
                 Dim justification As New StringBuilder()
-                ''--PM-0001179-20170815-----(Début)
                 Using command As New OleDbCommand(String.Format(query, critereID), connection)
                     ' Parameters bind by position, so Critere_id, Cat_id and Eval_date_effectif
                     ' must be added in the query's order; the different letter case of the names
@@ -770,7 +757,6 @@ Namespace Routine
                 evaluationJustificationRow.evaluation_just_texte = justification.ToString()
                 evaluationJustificationRow.SetParentRow(categorieParent)
                 dt.AddEvaluation_JustificationRow(evaluationJustificationRow)
-                ''--PM-0001179-20170815-----(Fin)
             End If
         End Sub
 
@@ -785,7 +771,7 @@ Namespace Routine
             queryEmploi.AppendLine("       emp_num, emp_titre, emp_sexe, emp_salaire, ")
             queryEmploi.AppendLine("       emp_justification ")
             queryEmploi.AppendLine("   FROM emplois")
-            queryEmploi.AppendLine("   WHERE (emplois.cat_id IS NULL OR ") ''--PM-0001287-20170913	Ajout de la vérification.
+            queryEmploi.AppendLine("   WHERE (emplois.cat_id IS NULL OR ") ''Ajout de la vérification.
             queryEmploi.AppendLine("          emplois.cat_id = 0) ")
             queryEmploi.AppendLine("         AND emp_titre IS NOT NULL  ")
             queryEmploi.AppendLine("         AND emp_titre <> """"  ")
