@@ -1,5 +1,5 @@
 ' Stand-in for SQL Server Management Objects (Microsoft.SqlServer.Management.Common): the connection
-' wrapper and event arguments that 006 BD.vb uses, on top of the System.Data.SqlClient connection it is given.
+' wrapper and event arguments that LORVODOR.Utilitaires BD.vb uses, on top of the System.Data.SqlClient connection it is given.
 Imports System.Data.SqlClient
 
 Namespace Common

@@ -1,5 +1,5 @@
 ' Stand-in for SQL Server Management Objects (Microsoft.SqlServer.Management.Smo): only the types and members
-' that 006 BD.vb calls. Each member sends, through the System.Data.SqlClient connection it was given, the T-SQL
+' that LORVODOR.Utilitaires BD.vb calls. Each member sends, through the System.Data.SqlClient connection it was given, the T-SQL
 ' that SQL Server runs for it; the SQL Server stand-in (stubs/TdsServer) answers those statements.
 Imports System.Collections.Specialized
 Imports System.Data.SqlClient

@@ -5,7 +5,7 @@ Imports LORVODOR.ViewModel.DataContext
 Imports Xunit
 
 ''' <summary>
-''' The step pages' jobs through the model classes (002), each test on a new dossier made as CreerDossier makes one
+''' The step pages' jobs through the model classes (LORVODOR.Model), each test on a new dossier made as CreerDossier makes one
 ''' (maintenance sub-file M1A), removed afterwards.
 ''' </summary>
 <Collection("BaseDeDonnees")>
