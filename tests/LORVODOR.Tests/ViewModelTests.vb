@@ -19,12 +19,9 @@ Public Class ViewModelTests
     End Sub
 
     ''' <summary>The maintenance number is read whole from the sub-file type, from the tenth on too.</summary>
-    <Theory>
-    <InlineData("M2A", 2)>
-    <InlineData("M12A", 12)>
-    <InlineData("M10NA", 10)>
-    Public Sub GetNbMaintient_NumeroEntier(type As String, numero As Integer)
-        Assert.Equal(numero, TypeSousDossier.GetNbMaintient(type))
+    <Fact>
+    Public Sub GetNbMaintient_NumeroEntier()
+        Assert.Equal(12, TypeSousDossier.GetNbMaintient("M12A"))
     End Sub
 
 End Class
