@@ -165,7 +165,7 @@ Public Class TextBoxMaskBehavior
     Private Shared Function RegexValidator(ByVal maskType As MaskType) As Regex
         Select Case maskType
             Case MaskType.Any
-                Return New Regex(".*")
+                Return New Regex("(?!)")
             Case MaskType.Decimal
                 Return New Regex("[^0-9.,-]+")
             Case MaskType.Integer
